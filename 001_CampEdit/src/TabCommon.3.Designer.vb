@@ -1,0 +1,4 @@
+Partial Public Class TabCommon
+    Inherits CampEdit.ucBase
+
+End Class

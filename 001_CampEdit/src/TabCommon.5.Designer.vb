@@ -1,0 +1,4 @@
+Partial Class TabCommon
+    Inherits ucBase
+
+End Class
