@@ -328,6 +328,18 @@ Public Class Helper
     End Structure
 
     ''' <summary>
+    ''' Byte0 to Byte3 overlay the four bytes of IntValue, Byte0 the low byte, as in Int16Type.
+    ''' </summary>
+    <Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Explicit)> _
+    Public Structure Int32Type
+        <Runtime.InteropServices.FieldOffset(0)> Public IntValue As Integer
+        <Runtime.InteropServices.FieldOffset(0)> Public Byte0 As Byte
+        <Runtime.InteropServices.FieldOffset(1)> Public Byte1 As Byte
+        <Runtime.InteropServices.FieldOffset(2)> Public Byte2 As Byte
+        <Runtime.InteropServices.FieldOffset(3)> Public Byte3 As Byte
+    End Structure
+
+    ''' <summary>
     ''' Holds one property name with its read values. For indexed properties, params(i) holds the
     ''' index arguments that produced values(i).
     ''' </summary>

@@ -248,7 +248,7 @@ Public Overridable Property ParamAil2() As Boolean
         End If
     End Set
 End Property
-Protected bt__ParamAil2 As Integer = 0
+Public bt__ParamAil2 As Integer = 0
 Protected bt__ParamAil2Bit As Integer = 1
 
     Public Overridable Property TrimDisp() As Boolean
@@ -397,13 +397,16 @@ Default Public Overridable Property TrimStep(ByVal Channel As Integer) As Byte
 End Property
 Protected bt__TrimStep As Integer = 8
 
-    Public Overridable ReadOnly Property Reverse(ByVal Channel As Integer) As Boolean
+    Public Overridable Property Reverse(ByVal Channel As Integer) As Boolean
         Get
             ' One byte holds the reverse flags of all channels. Helper.GetChannelBit gives the
             ' mask for the channel, and the flag is set only when all bits of that mask are
             ' set.
             Return ((Me.Memory(bt__Reverse) And Helper.GetChannelBit(Channel)) = Helper.GetChannelBit(Channel))
         End Get
+        Set(ByVal Value As Boolean)
+            Memory(bt__Reverse) = Helper.SetBit(Memory(bt__Reverse), Channel, Value)
+        End Set
     End Property
     Protected bt__Reverse As Integer = 12
     Protected bt__FailSafe As Integer = 13
@@ -421,20 +424,20 @@ Protected bt__TrimStep As Integer = 8
     Protected bt__DRStickPos As Integer = 41
     Protected bt__NormalRateValue As Integer = 44
     Protected bt__DualRateValue As Integer = 45
-    Protected bt__TripleRateValue As Integer = -1
+    Public bt__TripleRateValue As Integer = -1
     Protected brChannelRateMult As Integer = 2
     Protected brDualRateSideMult As Integer = 1
-    Protected btA_DRSwitchValue2 As Integer = -1
+    Public btA_DRSwitchValue2 As Integer = -1
     Protected bt__NormalExpoValue As Integer = 50
     Protected bt__DualExpoValue As Integer = 51
     Protected bt__TripleExpoValue As Integer = -1
     Protected bt__ExpoValueThrottle As Integer = 83
-    Protected blTrimTwoBytes As Boolean = True
+    Public blTrimTwoBytes As Boolean = True
 #End Region
 
 #Region "SubTrim"
     Protected bt__SubTrim As Integer = 64 'SByte
-    Protected bt__AuxChannel5 As Integer = -1 'SByte
+    Public bt__AuxChannel5 As Integer = -1 'SByte
     Protected bt__AuxChannel9 As Integer = -1 'SByte
     Protected bt__AuxChannel9Reverse As Integer = -1 'SByte
     Protected bt__AuxChannel9ReverseBit As Integer = 0
@@ -498,7 +501,7 @@ Protected brPMIXesOffset As Integer = 7
     Protected bt__PMIXCurveLinkBit As Integer = 6
     Protected bt__PMIXCurvePoint As Integer = -1
     Protected brPMIXesCurveOffset As Integer = 8
-    Protected brPMIXesCurvePointCount As Integer = 5
+    Public brPMIXesCurvePointCount As Integer = 5
 #End Region
 
 #Region "Throttle Needle"
@@ -510,14 +513,14 @@ Protected brPMIXesOffset As Integer = 7
     ''' </summary>
     Protected btA_ThrottleNeedlePoint As Integer = 85
     Protected btA_ThrottleNeedleAccel As Integer = 90
-    Protected brPointFactor As Integer = 1
+    Public brPointFactor As Integer = 1
     Protected brNeedlePointCount As Integer = 5
     Protected brNeedlePointOffset As Integer = 1
 #End Region
 
 #Region "Engine Starter"
     Protected bt__EngineStarterChannel As Integer = 92
-    Protected blHasEngineStarter As Boolean = True
+    Public blHasEngineStarter As Boolean = True
 #End Region
 
 #Region "Normail Delay"
@@ -550,7 +553,7 @@ Protected brPMIXesOffset As Integer = 7
     ''' Up and down rates both default to byte 148.
     ''' </summary>
     Protected btA_EleToFlpRateDown As Integer = 148
-    Protected btA_EleToFlpSwitch As Integer = -1
+    Public btA_EleToFlpSwitch As Integer = -1
 #End Region
 
 #Region "Aileron Diff"
@@ -561,7 +564,7 @@ Protected brPMIXesOffset As Integer = 7
 ''' </summary>
 Protected btA_AileronDiff As Integer = 128
 Protected btA_AileronDiffBit As Integer = 1
-Protected btA_AileronDiffFlapCh As Integer = -1
+Public btA_AileronDiffFlapCh As Integer = -1
 Protected btA_AileronDiffFlapChBit As Integer = 0
 Protected btA_AileronDiffAileron1 As Integer = -1
 Protected btA_AileronDiffAileron2 As Integer = -1
@@ -635,9 +638,9 @@ Protected btA_AilvatorElevator1 As Integer = 144
     ''' </summary>
     Protected btA_SnapRollEnable As Integer = 162
     Protected btA_SnapRollEnableBit As Integer = 7
-    Protected btA_SnapRollSafety As Integer = 162
+    Public btA_SnapRollSafety As Integer = 162
     Protected btA_SnapRollSafetyBit As Integer = 6
-    Protected btA_SnapRollSafetyOn As Integer = 162
+    Public btA_SnapRollSafetyOn As Integer = 162
     Protected btA_SnapRollSafetyOnBit As Integer = 1
     Protected btA_SnapRollValue As Integer = 165
 #End Region
@@ -651,7 +654,7 @@ Protected btA_AilvatorElevator1 As Integer = 144
 ''' All G1 offsets are -1 here, so every normal glider setting is absent unless a derived class
 ''' maps it.
 ''' </summary>
-Protected btG1_StartOffsetEnable As Integer = -1
+Public btG1_StartOffsetEnable As Integer = -1
 Protected btG1_StartOffsetEnableBit As Integer = 0
 Protected btG1_StartOffsetAileron1 As Integer = -1
 Protected btG1_StartOffsetAileron2 As Integer = -1
@@ -659,7 +662,7 @@ Protected btG1_StartOffsetElevator As Integer = -1
 Protected btG1_StartOffsetFlap1 As Integer = -1
 Protected btG1_StartOffsetFlap2 As Integer = -1
 Protected btG1_StartOffsetControl As Integer = -1
-Protected btG1_SpeedOffsetEnable As Integer = -1
+Public btG1_SpeedOffsetEnable As Integer = -1
 Protected btG1_SpeedOffsetEnableBit As Integer = 0
 Protected btG1_SpeedOffsetAileron1 As Integer = -1
 Protected btG1_SpeedOffsetAileron2 As Integer = -1
@@ -669,7 +672,7 @@ Protected btG1_SpeedOffsetFlap2 As Integer = -1
 Protected btG1_SpeedOffsetControl As Integer = -1
 Protected btG1_SwitchSelectButterfly As Integer = -1
 Protected btG1_SwitchSelectButterflyTrim As Integer = -1
-Protected btG1_ButterflyEnable As Integer = -1
+Public btG1_ButterflyEnable As Integer = -1
 Protected btG1_ButterflyEnableBit As Integer = 0
 Protected btG1_ButterflyAileron As Integer = -1
 Protected btG1_ButterflyElevator As Integer = -1
@@ -688,7 +691,7 @@ Protected btG1_EleToFlpEnable As Integer = -1
 Protected btG1_EleToFlpEnableBit As Integer = 7
 Protected btG1_EleToFlpRateDown As Integer = -1
 Protected btG1_EleToFlpRateUp As Integer = -1
-Protected btG1_EleToFlpSwitch As Integer = -1
+Public btG1_EleToFlpSwitch As Integer = -1
 Protected btG1_EleToFlpRange As Integer = -1
 Protected btG1_FlapTrim As Integer = -1
 Protected btG1_FlapTrimBit As Integer = 7
@@ -728,7 +731,7 @@ Protected btG1_ButterflyMode As Integer = -1
 
 #Region "Ailerons"
 
-    Protected btG2_StartOffsetEnable As Integer = -1
+    Public btG2_StartOffsetEnable As Integer = -1
     Protected btG2_StartOffsetEnableBit As Integer = 0
     Protected btG2_StartOffsetAileron1 As Integer = -1
     Protected btG2_StartOffsetAileron2 As Integer = -1
@@ -736,7 +739,7 @@ Protected btG1_ButterflyMode As Integer = -1
     Protected btG2_StartOffsetFlap1 As Integer = -1
     Protected btG2_StartOffsetFlap2 As Integer = -1
     Protected btG2_StartOffsetControl As Integer = -1
-    Protected btG2_SpeedOffsetEnable As Integer = -1
+    Public btG2_SpeedOffsetEnable As Integer = -1
     Protected btG2_SpeedOffsetEnableBit As Integer = 0
     Protected btG2_SpeedOffsetAileron1 As Integer = -1
     Protected btG2_SpeedOffsetAileron2 As Integer = -1
@@ -744,7 +747,7 @@ Protected btG1_ButterflyMode As Integer = -1
     Protected btG2_SpeedOffsetFlap1 As Integer = -1
     Protected btG2_SpeedOffsetFlap2 As Integer = -1
     Protected btG2_SpeedOffsetControl As Integer = -1
-    Protected btG2_ButterflyEnable As Integer = -1
+    Public btG2_ButterflyEnable As Integer = -1
     Protected btG2_ButterflyEnableBit As Integer = 0
     Protected btG2_ButterflyAileron As Integer = -1
     Protected btG2_ButterflyElevator As Integer = -1
@@ -779,7 +782,7 @@ Protected btG1_ButterflyMode As Integer = -1
     Protected btG2_FlapTrimValue As Integer = 139
 
     'Flaps to Ailerons
-Protected btG2_AilToFlapEnable As Integer = -1
+Public btG2_AilToFlapEnable As Integer = -1
 Protected btG2_AilToFlapFlap1Value As Integer = -1
 Protected btG2_AilToFlapFlap2Value As Integer = -1
 Protected btG2_AilToFlapSwitch As Integer = -1
@@ -792,10 +795,10 @@ Protected btG2_AilToFlapSwitch As Integer = -1
     Protected btG2_EleToFlpAilDown As Integer = -1
     Protected btG2_EleToFlpAilUp As Integer = -1
     Protected btG2_EleToFlpRange As Integer = -1
-    Protected btG2_EleToFlpSwitch As Integer = -1
+    Public btG2_EleToFlpSwitch As Integer = -1
 
     'Flap to Aileron
-    Protected btG2_FlapToAilEnable As Integer = -1
+    Public btG2_FlapToAilEnable As Integer = -1
     Protected btG2_FlapToAilRate As Integer = -1
     Protected btG2_FlapToAilOffset As Integer = -1
     Protected btG2_FlapToAilSwitch As Integer = -1
@@ -816,7 +819,7 @@ Protected btG2_SwitchSelectOffsetMode As Integer = -1
 Protected btG3_SwitchSelectButterfly As Integer = -1
 Protected btG3_SwitchSelectButterflyMode As Integer = -1
 
-Protected btG3_ButterflyEnable As Integer = -1
+Public btG3_ButterflyEnable As Integer = -1
 Protected btG3_ButterflyEnableBit As Integer = 0
 Protected btG3_ButterflyAileron As Integer = -1
 Protected btG3_ButterflyElevator As Integer = -1
@@ -826,15 +829,15 @@ Protected btG3_ButterflyElevatorDelay As Integer = -1
 Protected btG3_ButterflyPreset As Integer = -1
 
     'Mix Aileron Diff.
-    Protected btG3_AileronDiff As Integer = 128
-    Protected btG3_AileronDiff0Ail1 As Integer = -1
-Protected btG3_AileronDiff0Ail2 As Integer = -1
-Protected btG3_AileronDiff1Ail1 As Integer = -1
-Protected btG3_AileronDiff1Ail2 As Integer = -1
-Protected btG3_AileronDiff2Ail1 As Integer = -1
-Protected btG3_AileronDiff2Ail2 As Integer = -1
-Protected btG3_AileronDiff3Ail1 As Integer = -1
-Protected btG3_AileronDiff3Ail2 As Integer = -1
+    Public btG3_AileronDiff As Integer = 128
+    Public btG3_AileronDiff0Ail1 As Integer = -1
+Public btG3_AileronDiff0Ail2 As Integer = -1
+Public btG3_AileronDiff1Ail1 As Integer = -1
+Public btG3_AileronDiff1Ail2 As Integer = -1
+Public btG3_AileronDiff2Ail1 As Integer = -1
+Public btG3_AileronDiff2Ail2 As Integer = -1
+Public btG3_AileronDiff3Ail1 As Integer = -1
+Public btG3_AileronDiff3Ail2 As Integer = -1
 
     Protected btG3_VTail As Integer = 128
     Protected btG3_VTailBit As Integer = 3
@@ -855,7 +858,7 @@ Protected btG3_AileronDiff3Ail2 As Integer = -1
     Protected btG3_FlapTrimValue As Integer = 139
 
     'Butterfly Elevator
-    Protected btG3_BFlyToElePMidRate As Integer = -1
+    Public btG3_BFlyToElePMidRate As Integer = -1
     Protected btG3_BFlyToElePMidPos As Integer = -1
     Protected btG3_BFlyToElePEndRate As Integer = -1
     Protected btG3_BFlyToElePEndPos As Integer = -1
@@ -868,16 +871,16 @@ Protected btG3_BFlyToEleDelay As Integer = -1
     Protected btG3_EleToFlpAilUp As Integer = -1
     Protected btG3_EleToFlpAilDown As Integer = -1
     Protected btG3_EleToFlpRange As Integer = -1
-    Protected btG3_EleToFlpSwitch As Integer = -1
+    Public btG3_EleToFlpSwitch As Integer = -1
 
     'Flap to Aileron
     Protected btG3_AilToFlapEnable As Integer = -1
     Protected btG3_AilToFlapFlap1Value As Integer = -1
     Protected btG3_AilToFlapFlap2Value As Integer = -1
-    Protected btG3_AilToFlapSwitch As Integer = -1
+    Public btG3_AilToFlapSwitch As Integer = -1
 
     'Offset
-    Protected btG3_Offset1Enable As Integer = -1
+    Public btG3_Offset1Enable As Integer = -1
 Protected btG3_Offset1Value As Integer = -1
 Protected btG3_Offset2Enable As Integer = -1
 Protected btG3_Offset2Value As Integer = -1
@@ -886,26 +889,26 @@ Protected btG3_Offset2Value As Integer = -1
 Protected btG3_Offset3Value As Integer = -1
 Protected btG_SwitchSelectOffset3 As Integer = -1
 
-Protected btG3_Camber0VRControl As Integer = -1
-Protected btG3_Camber0AilDown As Integer = -1
-Protected btG3_Camber0AilUp As Integer = -1
-Protected btG3_Camber0FlapDown As Integer = -1
-Protected btG3_Camber0FlapUp As Integer = -1
-Protected btG3_Camber1VRControl As Integer = -1
-Protected btG3_Camber1AilDown As Integer = -1
-Protected btG3_Camber1AilUp As Integer = -1
-Protected btG3_Camber1FlapDown As Integer = -1
-Protected btG3_Camber1FlapUp As Integer = -1
-Protected btG3_Camber2VRControl As Integer = -1
-Protected btG3_Camber2AilDown As Integer = -1
-Protected btG3_Camber2AilUp As Integer = -1
-Protected btG3_Camber2FlapDown As Integer = -1
-Protected btG3_Camber2FlapUp As Integer = -1
-Protected btG3_Camber3VRControl As Integer = -1
-Protected btG3_Camber3AilDown As Integer = -1
-Protected btG3_Camber3AilUp As Integer = -1
-Protected btG3_Camber3FlapDown As Integer = -1
-Protected btG3_Camber3FlapUp As Integer = -1
+Public btG3_Camber0VRControl As Integer = -1
+Public btG3_Camber0AilDown As Integer = -1
+Public btG3_Camber0AilUp As Integer = -1
+Public btG3_Camber0FlapDown As Integer = -1
+Public btG3_Camber0FlapUp As Integer = -1
+Public btG3_Camber1VRControl As Integer = -1
+Public btG3_Camber1AilDown As Integer = -1
+Public btG3_Camber1AilUp As Integer = -1
+Public btG3_Camber1FlapDown As Integer = -1
+Public btG3_Camber1FlapUp As Integer = -1
+Public btG3_Camber2VRControl As Integer = -1
+Public btG3_Camber2AilDown As Integer = -1
+Public btG3_Camber2AilUp As Integer = -1
+Public btG3_Camber2FlapDown As Integer = -1
+Public btG3_Camber2FlapUp As Integer = -1
+Public btG3_Camber3VRControl As Integer = -1
+Public btG3_Camber3AilDown As Integer = -1
+Public btG3_Camber3AilUp As Integer = -1
+Public btG3_Camber3FlapDown As Integer = -1
+Public btG3_Camber3FlapUp As Integer = -1
 
 Protected btG3_SwitchSelectOffset1 As Integer = -1
 
@@ -935,7 +938,7 @@ Protected btG3_SwitchSelectBFlyMode As Integer = -1
     'G3
     Protected btH_ThrottleNeedlePoint As Integer = 209
     'G4
-    Protected btH_ThrottleNeedlePoint2 As Integer = -1
+    Public btH_ThrottleNeedlePoint2 As Integer = -1
 #End Region
 
 #Region "Invert Cross"
@@ -959,11 +962,11 @@ Protected btG3_SwitchSelectBFlyMode As Integer = -1
 #End Region
 
 #Region "Delay"
-    Protected btH_DelayValueAileron As Integer = 174
-    Protected btH_DelayValueElevator As Integer = 175
-    Protected btH_DelayValueRudder As Integer = 176
-    Protected btH_DelayValueThrottle As Integer = -1
-    Protected btH_DelayValuePitch As Integer = -1
+    Public btH_DelayValueAileron As Integer = 174
+    Public btH_DelayValueElevator As Integer = 175
+    Public btH_DelayValueRudder As Integer = 176
+    Public btH_DelayValueThrottle As Integer = -1
+    Public btH_DelayValuePitch As Integer = -1
 #End Region
 
 #Region "Idle Up 1" 'Adjusted - Position of bytes
@@ -993,65 +996,65 @@ Protected btG3_SwitchSelectBFlyMode As Integer = -1
     Protected btH_IdleUpSwitchIdleUp1 As Integer = 112
     Protected btH_IdleUpSwitchIdleUp2 As Integer = 112
     Protected btH_IdleUpSwitchIdleUp3 As Integer = -1
-    Protected brIdleUpPointCount As Integer = 5
+    Public brIdleUpPointCount As Integer = 5
     Protected brIdleUpPointOffset As Integer = 5
     Protected btH_IdleUpPoint As Integer = 117
     Protected btH_PitchPoint As Integer = 137
     '
     'Hover Throttle
     '
-    Protected btH_HoverThrottleEnable As Integer = 162
+    Public btH_HoverThrottleEnable As Integer = 162
     Protected btH_HoverThrottleEnableBit As Integer = 7
     Protected btH_HoverThrottleRate As Integer = 216
-    Protected btH_HoverThrottleControl As Integer = -1
+    Public btH_HoverThrottleControl As Integer = -1
     Protected btH_HoverThrottleMode As Integer = -1
     Protected btH_HoverThrottleModeBit As Integer = 0
     '
     'Hover Pitch
     '
-    Protected btH_HoverPitchEnable As Integer = 163
+    Public btH_HoverPitchEnable As Integer = 163
     Protected btH_HoverPitchEnableBit As Integer = 7
     Protected btH_HoverPitchRate As Integer = 217
-    Protected btH_HoverPitchControl As Integer = -1
+    Public btH_HoverPitchControl As Integer = -1
     Protected btH_HoverPitchMode As Integer = -1
     Protected btH_HoverPitchModeBit As Integer = 0
 #End Region
 
 #Region "Offset"
-    Protected btH_OffsetEnable As Integer = 168
+    Public btH_OffsetEnable As Integer = 168
     Protected btH_OffsetEnableBit As Integer = 7
     Protected btH_OffsetSwitch As Integer = 169
     Protected btH_OffsetValue As Integer = 171
-    Protected brH_OffsetCount As Integer = 2
+    Public brH_OffsetCount As Integer = 2
 #End Region
 
 #Region "Revo Mix" 'Adjusted - Position of bytes
     Protected btH_RevoEnable As Integer = 186
     Protected btH_RevoEnableBit As Integer = 7
     Protected btH_RevoPoint As Integer = 189
-    Protected brH_RevoPointCount As Integer = 5
+    Public brH_RevoPointCount As Integer = 5
     Protected brH_RevoPointOffset As Integer = 2
-    Protected btH_RevoPointIdle2 As Integer = -1
+    Public btH_RevoPointIdle2 As Integer = -1
 #End Region
 
 #Region "Swash AFR"
-    Protected btH_SwashAFR As Integer = -1
+    Public btH_SwashAFR As Integer = -1
 #End Region
 
 #Region "Gyro"
-    Protected btH_GyroEnable As Integer = -1
+    Public btH_GyroEnable As Integer = -1
     Protected btH_GyroEnableBit As Integer = 5
 
     Protected btH_GyroGYModeBit As Integer = 4
     Protected btH_GyroSwitch As Integer = -1
     Protected btH_GyroValue As Integer = -1
-    Protected brGyroValuesCount As Integer = 0
+    Public brGyroValuesCount As Integer = 0
 
 #End Region
 
 #Region "AirBrake Gyro"
     ' (AirBrake CH2)
-    Protected btA_GyroEnable As Integer = -1
+    Public btA_GyroEnable As Integer = -1
     Protected btA_GyroEnableBit As Integer = 5
     Protected btA_GyroSwitch As Integer = -1
     Protected btA_GyroValue As Integer = -1
@@ -1063,7 +1066,7 @@ Protected btG3_SwitchSelectBFlyMode As Integer = -1
 #End Region
 
 #Region "Gov"
-    Protected btH_GovEnable As Integer = -1
+    Public btH_GovEnable As Integer = -1
     Protected btH_GovEnableBit As Integer = 3
     Protected btH_GovSwitch As Integer = -1
     Protected btH_GovCutSwitch As Integer = -1
@@ -1075,13 +1078,13 @@ Protected btG3_SwitchSelectBFlyMode As Integer = -1
 #End Region
 
 #Region "Pitch Limit"
-    Protected btH_PitchLimitValue As Integer = -1
+    Public btH_PitchLimitValue As Integer = -1
     Protected btH_PitchLimitAdjustMode As Integer = -1
     Protected btH_PitchLimitControl As Integer = -1
 #End Region
 
 #Region "Swash to Throttle"
-    Protected btH_SwashToThrottleMixEnable As Integer = -1
+    Public btH_SwashToThrottleMixEnable As Integer = -1
     Protected btH_SwashToThrottleValue As Integer = -1
 #End Region
 

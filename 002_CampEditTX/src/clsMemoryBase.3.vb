@@ -3,13 +3,6 @@ Partial Public MustInherit Class clsMemoryBase
 
 #Region " properties"
 
-  Public Overridable WriteOnly Property Reverse(ByVal Channel As Integer) As Boolean
-    Set(ByVal Value As Boolean)
-      Memory(bt__Reverse) = Helper.SetBit(Memory(bt__Reverse), Channel, Value)
-
-    End Set
-  End Property
-
   Public Overridable Property FailSafe(ByVal Channel As Integer) As Boolean
     Get
       Return (Memory(bt__FailSafe) And Helper.GetChannelBit(Channel)) = Helper.GetChannelBit(Channel)
@@ -21,7 +14,7 @@ Partial Public MustInherit Class clsMemoryBase
 
   Public Overridable Property FailSafeValue(ByVal Channel As Integer) As Short
     Get
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         ' The throttle failsafe uses its own byte conversion instead of the signed scaling used by
         ' the other channels.
         Return Helper.ByteToFailSafeThrottleValue(Memory(bt__FailSafeValue + Channel))
@@ -33,7 +26,7 @@ Partial Public MustInherit Class clsMemoryBase
     End Get
     Set(ByVal Value As Short)
 
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         Memory(bt__FailSafeValue + Channel) = Helper.FailSafeThrottleValueToByte(Value)
 
       Else
@@ -97,7 +90,7 @@ Partial Public MustInherit Class clsMemoryBase
 
         ' The throttle channel has no second dual-rate switch. The original Channel is tested
         ' because NewChannel may already have been folded.
-        If Channel <> Channels.THR Then
+        If Channel <> clsMemoryBase.Channel.Throttle Then
           If btA_DRSwitchValue2 >= 0 Then
             If NewChannel <= 2 Then
               Memory(btA_DRSwitchValue2 + NewChannel * brDRSwtichCount) = Value
@@ -189,7 +182,7 @@ Partial Public MustInherit Class clsMemoryBase
 
   Public Overridable Property NormalExpoValue(ByVal Channel As Integer, ByVal DualRateSide As Integer) As Short
     Get
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         ' The throttle has a single expo byte for all rate sides, so DualRateSide is ignored here.
         ' If that offset is -1, the throttle falls through to the shared table at its own channel
         ' index.
@@ -209,7 +202,7 @@ Partial Public MustInherit Class clsMemoryBase
     End Get
 
     Set(ByVal Value As Short)
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         ' Every rate level writes the throttle expo to this same byte, so Normal, Dual and Triple
         ' overwrite each other for the throttle.
         If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1)
@@ -227,7 +220,7 @@ Partial Public MustInherit Class clsMemoryBase
 
   Public Overridable Property DualExpoValue(ByVal Channel As Integer, ByVal DualRateSide As Integer) As Short
     Get
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         If bt__ExpoValueThrottle > -1 Then Return Memory(bt__ExpoValueThrottle)
       ElseIf Channel = 3 Then
         Channel = 2
@@ -241,7 +234,7 @@ Partial Public MustInherit Class clsMemoryBase
     End Get
 
     Set(ByVal Value As Short)
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1)
       ElseIf Channel = 3 Then
         Channel = 2
@@ -257,7 +250,7 @@ Partial Public MustInherit Class clsMemoryBase
 
   Public Overridable Property TripleExpoValue(ByVal Channel As Integer, ByVal DualRateSide As Integer) As Short
     Get
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         If bt__ExpoValueThrottle > -1 Then Return Memory(bt__ExpoValueThrottle)
       ElseIf Channel = 3 Then
         Channel = 2
@@ -271,7 +264,7 @@ Partial Public MustInherit Class clsMemoryBase
     End Get
 
     Set(ByVal Value As Short)
-      If Channel = Channels.THR Then
+      If Channel = clsMemoryBase.Channel.Throttle Then
         If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1)
       ElseIf Channel = 3 Then
         Channel = 2
@@ -371,7 +364,7 @@ Partial Public MustInherit Class clsMemoryBase
 
   Public Overridable Property AuxChannelSwitch(ByVal Channel As Integer) As Byte
     Get
-      If Channel = Channels.AX9 Then
+      If Channel = clsMemoryBase.Channel.Channel9 Then
         If bt__AuxChannel9 > -1 Then
           Return Memory(bt__AuxChannel9)
         End If
@@ -379,13 +372,13 @@ Partial Public MustInherit Class clsMemoryBase
         If bt__AuxChannel5 > -1 Then
           ' AX9 has its own byte. The other aux channels are contiguous from bt__AuxChannel5,
           ' indexed as Channel − AX5.
-          Return Memory(bt__AuxChannel5 + Channel - Channels.AX5)
+          Return Memory(bt__AuxChannel5 + Channel - clsMemoryBase.Channel.GearGyro)
         End If
       End If
     End Get
     Set(ByVal Value As Byte)
 
-      If Channel = Channels.AX9 Then
+      If Channel = clsMemoryBase.Channel.Channel9 Then
 
         If bt__AuxChannel9 > -1 Then
           Memory(bt__AuxChannel9) = Value
@@ -393,7 +386,7 @@ Partial Public MustInherit Class clsMemoryBase
       Else
 
         If bt__AuxChannel5 > -1 Then
-          Memory(bt__AuxChannel5 + Channel - Channels.AX5) = Value
+          Memory(bt__AuxChannel5 + Channel - clsMemoryBase.Channel.GearGyro) = Value
         End If
 
 
@@ -828,14 +821,6 @@ Partial Public MustInherit Class clsMemoryBase
         Me.Memory(bt__PMIXSwitch + (Mixer - 1) * brPMIXesOffset) = Value
       End If
     End Set
-  End Property
-
-  Public Overridable ReadOnly Property PMIXSwitchStickPos(ByVal Mixer As Integer) As Byte
-    Get
-      If Me.bt__PMIXSwitchStickPos >= 0 AndAlso Mixer <= PMIXActualCount + PMIXCurveCount Then
-        Return Helper.ByteToStickPos(Me.Memory(bt__PMIXSwitchStickPos + (Mixer - 1) * brPMIXesOffset))
-      End If
-    End Get
   End Property
 #End Region
 

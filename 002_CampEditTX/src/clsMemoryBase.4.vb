@@ -8,8 +8,9 @@ Partial Public MustInherit Class clsMemoryBase
     ''' </summary>
     Public Overridable Property PMIXSwitchStickPos(ByVal Mixer As Integer) As Byte
         Get
-            Dim stickByte As Byte = Memory(bt__PMIXSwitchStickPos + (Mixer - 1) * brPMIXesOffset)
-            Return Helper.ByteToStickPos(stickByte)
+            If Me.bt__PMIXSwitchStickPos >= 0 AndAlso Mixer <= PMIXActualCount + PMIXCurveCount Then
+                Return Helper.ByteToStickPos(Me.Memory(bt__PMIXSwitchStickPos + (Mixer - 1) * brPMIXesOffset))
+            End If
         End Get
         Set(ByVal Value As Byte)
             ' The write is skipped, with no error, when the offset is negative or Mixer is past
@@ -356,10 +357,11 @@ Partial Public MustInherit Class clsMemoryBase
     End Property
 
     ''' <summary>
-    ''' There is no setter, so the enable flags of this group can be read here but not changed
-    ''' through this property.
+    ''' Reads and writes the G3 enable flags. Mixer types not listed here, such as Flaperon,
+    ''' Elevon, Ailvator and Airbrake, and any Mix value outside MixerType are silently ignored. A
+    ''' negative address reads False and skips the write.
     ''' </summary>
-    Public Overridable ReadOnly Property G3_MixEnable(ByVal Mix As Integer) As Boolean
+    Public Overridable Property G3_MixEnable(ByVal Mix As Integer) As Boolean
         Get
             Select Case Mix
                 Case MixerType.Butterfly
@@ -381,6 +383,25 @@ Partial Public MustInherit Class clsMemoryBase
                     If btG3_FlapTrim >= 0 Then Return (Memory(btG3_FlapTrim) And GetBitValue(btG3_FlapTrimBit)) = GetBitValue(btG3_FlapTrimBit)
             End Select
         End Get
+        Set(ByVal Value As Boolean)
+            Select Case CType(Mix, clsMemoryBase.MixerType)
+                Case clsMemoryBase.MixerType.Butterfly
+                    ' SetBit changes one bit and keeps the rest of the byte. Each flag has its own
+                    ' address and bit number, so several flags can share one byte without
+                    ' overwriting each other.
+                    If btG3_ButterflyEnable >= 0 Then Memory(btG3_ButterflyEnable) = SetBit(Memory(btG3_ButterflyEnable), btG3_ButterflyEnableBit, Value)
+                Case clsMemoryBase.MixerType.AileronDiff
+                    If btG3_AileronDiff >= 0 Then Memory(btG3_AileronDiff) = SetBit(Memory(btG3_AileronDiff), btG3_AileronDiffBit, Value)
+                Case clsMemoryBase.MixerType.VTail
+                    If btG3_VTail >= 0 Then Memory(btG3_VTail) = SetBit(Memory(btG3_VTail), btG3_VTailBit, Value)
+                Case clsMemoryBase.MixerType.AilToFlap
+                    If btG3_AilToFlapEnable >= 0 Then Memory(btG3_AilToFlapEnable) = SetBit(Memory(btG3_AilToFlapEnable), btG3_AilToFlapEnableBit, Value)
+                Case clsMemoryBase.MixerType.EleToFlp
+                    If btG3_EleToFlpEnable >= 0 Then Memory(btG3_EleToFlpEnable) = SetBit(Memory(btG3_EleToFlpEnable), btG3_EleToFlpEnableBit, Value)
+                Case clsMemoryBase.MixerType.FlapTrim
+                    If btG3_FlapTrim >= 0 Then Memory(btG3_FlapTrim) = SetBit(Memory(btG3_FlapTrim), btG3_FlapTrimBit, Value)
+            End Select
+        End Set
     End Property
 
 #End Region

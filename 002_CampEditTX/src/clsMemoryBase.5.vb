@@ -1,4 +1,4 @@
-Imports CampEdit.Base.Helper
+Imports CampEdit.TX.Helper
 
 Partial Public MustInherit Class clsMemoryBase
     Implements IDisposable
@@ -21,32 +21,6 @@ Partial Public MustInherit Class clsMemoryBase
 
     'Byte-Adressen - Gruppe 3
 
-    ''' <summary>
-    ''' Write-only switch for the G3 enable flags. Mixer types not listed here, such as Flaperon,
-    ''' Elevon, Ailvator and Airbrake, and any Mix value outside MixerType are silently ignored. A
-    ''' negative address also skips the write.
-    ''' </summary>
-    Public Overridable WriteOnly Property G3_MixEnable(ByVal Mix As Integer) As Boolean
-        Set(ByVal Value As Boolean)
-            Select Case CType(Mix, clsMemoryBase.MixerType)
-                Case clsMemoryBase.MixerType.Butterfly
-                    ' SetBit changes one bit and keeps the rest of the byte. Each flag has its own
-                    ' address and bit number, so several flags can share one byte without
-                    ' overwriting each other.
-                    If btG3_ButterflyEnable >= 0 Then Memory(btG3_ButterflyEnable) = SetBit(Memory(btG3_ButterflyEnable), btG3_ButterflyEnableBit, Value)
-                Case clsMemoryBase.MixerType.AileronDiff
-                    If btG3_AileronDiff >= 0 Then Memory(btG3_AileronDiff) = SetBit(Memory(btG3_AileronDiff), btG3_AileronDiffBit, Value)
-                Case clsMemoryBase.MixerType.VTail
-                    If btG3_VTail >= 0 Then Memory(btG3_VTail) = SetBit(Memory(btG3_VTail), btG3_VTailBit, Value)
-                Case clsMemoryBase.MixerType.AilToFlap
-                    If btG3_AilToFlapEnable >= 0 Then Memory(btG3_AilToFlapEnable) = SetBit(Memory(btG3_AilToFlapEnable), btG3_AilToFlapEnableBit, Value)
-                Case clsMemoryBase.MixerType.EleToFlp
-                    If btG3_EleToFlpEnable >= 0 Then Memory(btG3_EleToFlpEnable) = SetBit(Memory(btG3_EleToFlpEnable), btG3_EleToFlpEnableBit, Value)
-                Case clsMemoryBase.MixerType.FlapTrim
-                    If btG3_FlapTrim >= 0 Then Memory(btG3_FlapTrim) = SetBit(Memory(btG3_FlapTrim), btG3_FlapTrimBit, Value)
-            End Select
-        End Set
-    End Property
     ''' <summary>
     ''' Reads or writes one signed byte of the A layout, selected by mixer type and channel number.
     ''' If the mixer or channel is not matched, or the address is negative, the getter converts the

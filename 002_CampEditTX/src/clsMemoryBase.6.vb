@@ -21,7 +21,7 @@ Partial Public MustInherit Class clsMemoryBase
                     Select Case CType(MixChannel, MixerChannel)
                         Case MixerChannel.Aileron
                             If btG2_ButterflyAileron >= 0 Then Value = Me.Memory(btG2_ButterflyAileron)
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG2_ButterflyElevator >= 0 Then Value = Me.Memory(btG2_ButterflyElevator)
                         Case MixerChannel.Flap__Pitch
                             If btG2_ButterflyFlap >= 0 Then Value = Me.Memory(btG2_ButterflyFlap)
@@ -61,7 +61,7 @@ Partial Public MustInherit Class clsMemoryBase
                     End Select
                 Case MixerType.VTail
                     Select Case MixChannel
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG2_VTailElevator1 >= 0 Then Value = Me.Memory(btG2_VTailElevator1)
                         Case MixerChannel.Elevator2
                             If btG2_VTailElevator2 >= 0 Then Value = Me.Memory(btG2_VTailElevator2)
@@ -91,7 +91,7 @@ Partial Public MustInherit Class clsMemoryBase
                             If btG2_ButterflyAileron >= 0 Then Me.Memory(btG2_ButterflyAileron) = Helper.SignedIntToByte(Value, 1)
                         Case MixerChannel.Aileron2
                             If btG2_ButterflyAileron2 >= 0 Then Me.Memory(btG2_ButterflyAileron2) = Helper.SignedIntToByte(Value, 1)
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG2_ButterflyElevator >= 0 Then Me.Memory(btG2_ButterflyElevator) = Helper.SignedIntToByte(Value, 1)
                         Case MixerChannel.Flap__Pitch
                             If btG2_ButterflyFlap >= 0 Then Me.Memory(btG2_ButterflyFlap) = Helper.SignedIntToByte(Value, 1)
@@ -126,7 +126,7 @@ Partial Public MustInherit Class clsMemoryBase
                     End Select
                 Case MixerType.VTail
                     Select Case MixChannel
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG2_VTailElevator1 >= 0 Then Me.Memory(btG2_VTailElevator1) = Helper.SignedIntToByte(Value, 1)
                         Case MixerChannel.Elevator2
                             If btG2_VTailElevator2 >= 0 Then Me.Memory(btG2_VTailElevator2) = Helper.SignedIntToByte(Value, 1)
@@ -159,7 +159,7 @@ Partial Public MustInherit Class clsMemoryBase
                     Select Case CType(MixChannel, MixerChannel)
                         Case MixerChannel.Aileron
                             If btG3_ButterflyAileron >= 0 Then Value = Me.Memory(btG3_ButterflyAileron)
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG3_ButterflyElevator >= 0 Then Value = Me.Memory(btG3_ButterflyElevator)
                         Case MixerChannel.Flap__Pitch
                             If btG3_ButterflyFlap >= 0 Then Value = Me.Memory(btG3_ButterflyFlap)
@@ -192,7 +192,7 @@ Partial Public MustInherit Class clsMemoryBase
                     End Select
                 Case MixerType.VTail
                     Select Case MixChannel
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG3_VTailElevator1 >= 0 Then Value = Me.Memory(btG3_VTailElevator1)
                         Case MixerChannel.Elevator2
                             If btG3_VTailElevator2 >= 0 Then Value = Me.Memory(btG3_VTailElevator2)
@@ -223,7 +223,7 @@ Partial Public MustInherit Class clsMemoryBase
                             If btG3_ButterflyAileron >= 0 Then Me.Memory(btG3_ButterflyAileron) = Helper.SignedIntToByte(Value, 1)
                         Case MixerChannel.Aileron2
                             If btG3_ButterflyAileron2 >= 0 Then Me.Memory(btG3_ButterflyAileron2) = Helper.SignedIntToByte(Value, 1)
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG3_ButterflyElevator >= 0 Then Me.Memory(btG3_ButterflyElevator) = Helper.SignedIntToByte(Value, 1)
                         Case MixerChannel.Flap__Pitch
                             If btG3_ButterflyFlap >= 0 Then Me.Memory(btG3_ButterflyFlap) = Helper.SignedIntToByte(Value, 1)
@@ -239,7 +239,7 @@ Partial Public MustInherit Class clsMemoryBase
                     End Select
                 Case MixerType.VTail
                     Select Case MixChannel
-                        Case MixerChannel.Elevator__Gyro
+                        Case MixerChannel.Elevator
                             If btG3_VTailElevator1 >= 0 Then Me.Memory(btG3_VTailElevator1) = Helper.SignedIntToByte(Value, 1)
                         Case MixerChannel.Elevator2
                             If btG3_VTailElevator2 >= 0 Then Me.Memory(btG3_VTailElevator2) = Helper.SignedIntToByte(Value, 1)
@@ -570,29 +570,79 @@ Partial Public MustInherit Class clsMemoryBase
 
 
     ''' <summary>
-    ''' Read-only. IdleUp is compared against ModelType members, and each member other than Normal
-    ''' reads its own flag bit.
+    ''' Flag per flight condition: 0 is Normal, 1 to 3 are idle-ups, 4 is inverted
+    ''' and 5 is hold. A negative address means the field is absent from this memory layout, and
+    ''' the write is then skipped. Normal has no flag: it reads as enabled and index 0 writes nothing.
     ''' </summary>
-    Public Overridable ReadOnly Property H_IdleUpEnable(ByVal IdleUp As Integer) As Boolean
+    Public Overridable Property H_IdleUpEnable(ByVal IdleUp As Integer) As Boolean
         Get
             Select Case IdleUp
                 ' Normal has no stored flag and is always enabled, whatever the memory holds.
-                Case Devices.TX.clsMemory.ModelType.Normal
+                Case IdleUpName.Normal
                     Return True
-                Case Devices.TX.clsMemory.ModelType.Inverted
+                Case IdleUpName.Inverted
                     ' When this model lacks the offset, or IdleUp matches no case, the getter
                     ' falls through to the Boolean default of False.
                     If Me.btH_IdleUpEnableInverted >= 0 Then Return (Me.Memory(Me.btH_IdleUpEnableInverted) And Helper.GetBitValue(Me.btH_IdleUpEnableInvertedBit)) = Helper.GetBitValue(Me.btH_IdleUpEnableInvertedBit)
-                Case Devices.TX.clsMemory.ModelType.ThrottleHold
+                Case IdleUpName.Hold
                     If Me.btH_IdleUpEnableHold >= 0 Then Return (Me.Memory(Me.btH_IdleUpEnableHold) And Helper.GetBitValue(Me.btH_IdleUpEnableHoldBit)) = Helper.GetBitValue(Me.btH_IdleUpEnableHoldBit)
-                Case Devices.TX.clsMemory.ModelType.IdleUp1
+                Case IdleUpName.IdleUp1
                     If Me.btH_IdleUpEnableIdleUp1 >= 0 Then Return (Me.Memory(Me.btH_IdleUpEnableIdleUp1) And Helper.GetBitValue(Me.btH_IdleUpEnableIdleUp1Bit)) = Helper.GetBitValue(Me.btH_IdleUpEnableIdleUp1Bit)
-                Case Devices.TX.clsMemory.ModelType.IdleUp2
+                Case IdleUpName.IdleUp2
                     If Me.btH_IdleUpEnableIdleUp2 >= 0 Then Return (Me.Memory(Me.btH_IdleUpEnableIdleUp2) And Helper.GetBitValue(Me.btH_IdleUpEnableIdleUp2Bit)) = Helper.GetBitValue(Me.btH_IdleUpEnableIdleUp2Bit)
-                Case Devices.TX.clsMemory.ModelType.IdleUp3
+                Case IdleUpName.IdleUp3
                     If Me.btH_IdleUpEnableIdleUp3 >= 0 Then Return (Me.Memory(Me.btH_IdleUpEnableIdleUp3) And Helper.GetBitValue(Me.btH_IdleUpEnableIdleUp3Bit)) = Helper.GetBitValue(Me.btH_IdleUpEnableIdleUp3Bit)
             End Select
         End Get
+        Set(ByVal Value As Boolean)
+            Select Case IdleUp
+                Case 0 ' Normal
+                Case 4 ' Invertiert
+                    ' The inverted flag always sits in bit 7, unlike the other conditions,
+                    ' whose bit number comes from a field.
+                    If btH_IdleUpEnableInverted >= 0 Then
+                        Memory(btH_IdleUpEnableInverted) = _
+                            Helper.SetBit(Memory(btH_IdleUpEnableInverted), _
+                                    7, Value)
+                    End If
+                Case 5 ' Hold
+                    If btH_IdleUpEnableHold >= 0 Then
+                        Memory(btH_IdleUpEnableHold) = _
+                            Helper.SetBit(Memory(btH_IdleUpEnableHold), _
+                                    btH_IdleUpEnableHoldBit, Value)
+                    End If
+                Case 1 ' IdleUp 1
+                    If btH_IdleUpEnableIdleUp1 >= 0 Then
+                        Memory(btH_IdleUpEnableIdleUp1) = _
+                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp1), _
+                                    btH_IdleUpEnableIdleUp1Bit, Value)
+                    End If
+                Case 2 ' IdleUp 2
+                    If btH_IdleUpEnableIdleUp2 >= 0 Then
+                        Memory(btH_IdleUpEnableIdleUp2) = _
+                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp2), _
+                                    btH_IdleUpEnableIdleUp2Bit, Value)
+                    End If
+                Case 3 ' IdleUp 3
+                    If btH_IdleUpEnableIdleUp3 >= 0 Then
+                        Memory(btH_IdleUpEnableIdleUp3) = _
+                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp3), _
+                                    btH_IdleUpEnableIdleUp3Bit, Value)
+                    End If
+                ' Indices above 5 are placed after the idle-up 1 flag in steps of three bytes,
+                ' using idle-up 1's bit. For example, IdleUp 6 writes at
+                ' btH_IdleUpEnableIdleUp1 + 15. This happens only while IdleUp does not exceed
+                ' H_IdleUpCount.
+                Case Else
+                    ' "And" does not short-circuit, so both sides are always evaluated.
+                    ' Neither side has side effects here.
+                    If btH_IdleUpEnableIdleUp1 >= 0 And IdleUp <= H_IdleUpCount Then
+                        Memory(btH_IdleUpEnableIdleUp1 + (IdleUp - 1) * 3) = _
+                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp1 + (IdleUp - 1) * 3), _
+                                    btH_IdleUpEnableIdleUp1Bit, Value)
+                    End If
+            End Select
+        End Set
     End Property
 #End Region
 #End Region

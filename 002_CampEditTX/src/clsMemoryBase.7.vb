@@ -3,62 +3,6 @@ Partial Public MustInherit Class clsMemoryBase
 
 #Region " 'H_IdleUpx' Struktur Wrapper Eigenschaften "
 
-    ''' <summary>
-    ''' Write-only flag per flight condition: 0 is Normal, 1 to 3 are idle-ups, 4 is inverted
-    ''' and 5 is hold. A negative address means the field is absent from this memory layout, and
-    ''' the write is then skipped. Normal has no flag, so index 0 writes nothing.
-    ''' </summary>
-    Public Overridable WriteOnly Property H_IdleUpEnable(ByVal IdleUp As Integer) As Boolean
-        Set(ByVal Value As Boolean)
-            Select Case IdleUp
-                Case 0 ' Normal
-                Case 4 ' Invertiert
-                    ' The inverted flag always sits in bit 7, unlike the other conditions,
-                    ' whose bit number comes from a field.
-                    If btH_IdleUpEnableInverted >= 0 Then
-                        Memory(btH_IdleUpEnableInverted) = _
-                            Helper.SetBit(Memory(btH_IdleUpEnableInverted), _
-                                    7, Value)
-                    End If
-                Case 5 ' Hold
-                    If btH_IdleUpEnableHold >= 0 Then
-                        Memory(btH_IdleUpEnableHold) = _
-                            Helper.SetBit(Memory(btH_IdleUpEnableHold), _
-                                    btH_IdleUpEnableHoldBit, Value)
-                    End If
-                Case 1 ' IdleUp 1
-                    If btH_IdleUpEnableIdleUp1 >= 0 Then
-                        Memory(btH_IdleUpEnableIdleUp1) = _
-                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp1), _
-                                    btH_IdleUpEnableIdleUp1Bit, Value)
-                    End If
-                Case 2 ' IdleUp 2
-                    If btH_IdleUpEnableIdleUp2 >= 0 Then
-                        Memory(btH_IdleUpEnableIdleUp2) = _
-                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp2), _
-                                    btH_IdleUpEnableIdleUp2Bit, Value)
-                    End If
-                Case 3 ' IdleUp 3
-                    If btH_IdleUpEnableIdleUp3 >= 0 Then
-                        Memory(btH_IdleUpEnableIdleUp3) = _
-                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp3), _
-                                    btH_IdleUpEnableIdleUp3Bit, Value)
-                    End If
-                ' Indices above 5 are placed after the idle-up 1 flag in steps of three bytes,
-                ' using idle-up 1's bit. For example, IdleUp 6 writes at
-                ' btH_IdleUpEnableIdleUp1 + 15. This happens only while IdleUp does not exceed
-                ' H_IdleUpCount.
-                Case Else
-                    ' "And" does not short-circuit, so both sides are always evaluated.
-                    ' Neither side has side effects here.
-                    If btH_IdleUpEnableIdleUp1 >= 0 And IdleUp <= H_IdleUpCount Then
-                        Memory(btH_IdleUpEnableIdleUp1 + (IdleUp - 1) * 3) = _
-                            Helper.SetBit(Memory(btH_IdleUpEnableIdleUp1 + (IdleUp - 1) * 3), _
-                                    btH_IdleUpEnableIdleUp1Bit, Value)
-                    End If
-            End Select
-        End Set
-    End Property
 
     ''' <summary>
     ''' Switch byte per flight condition, using the same index scheme as H_IdleUpEnable. For

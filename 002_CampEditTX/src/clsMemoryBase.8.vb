@@ -48,6 +48,7 @@ Partial Public MustInherit Class clsMemoryBase
         Butterfly = &H100
         AilToFlap = &H200
         ButterflyToEle = &H400
+        Standart = &H1
     End Enum
     Enum SwitchTypes
         Normal = &H0

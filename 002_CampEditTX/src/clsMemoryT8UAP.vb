@@ -145,7 +145,7 @@ Option Strict On
     ''' </summary>
     Public Overrides Property A_ThrottleDelayEnable() As Boolean
         Get
-            Return Not ((Me.Memory(btA_ThrottleDelayEnable) And Helper.GetBitValue(btA_ThrottleDelayEnableBit)) = Helper.GetBitValue(btA_ThrottleDelayEnableBit))
+            Return Not ((Me.Memory(btA_ThrottleDelayEnable) And Helper.GetBitValue(CByte(btA_ThrottleDelayEnableBit))) = Helper.GetBitValue(CByte(btA_ThrottleDelayEnableBit)))
         End Get
         Set(ByVal value As Boolean)
             Me.Memory(btA_ThrottleDelayEnable) = CByte(Helper.SetBit(Me.Memory(btA_ThrottleDelayEnable), btA_ThrottleDelayEnableBit, Not value))

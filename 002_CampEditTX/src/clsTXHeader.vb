@@ -51,7 +51,7 @@ Public MustInherit Class clsTXHeaderBase
                     ' That is 16 entries, one per bit of the 16-bit model enable flags.
                     Do While MdlCondLoc <= Memory.Length - rxModelHdrSize
                         Dim mdl(rxModelHdrSize - 1) As Byte
-                        Dim i16 As New Structures.Int16Type
+                        Dim i16 As New Helper.Int16Type
                         MdlIdx += 1
                         System.Buffer.BlockCopy(Memory, MdlCondLoc, mdl, 0, rxModelHdrSize)
                         ' Bytes 11 and 10 are txModelEnable1to8 and txModelEnable9to16 in
@@ -60,7 +60,7 @@ Public MustInherit Class clsTXHeaderBase
                         i16.Byte0 = Memory(11)
                         i16.Byte1 = Memory(10)
                         Dim ModelCondition As New clsCondition( _
-                            MdlIdx, CondIdx, mdl, i16, New Structures.Int32Type, txModelStart, trModelSize)
+                            MdlIdx, CondIdx, mdl, i16, New Helper.Int32Type, txModelStart, trModelSize)
                         If ModelCondition.ModelEnabled Then
                             ' CondIdx counts only enabled models, so Location is the packed
                             ' slot and ModelAddress is txModelStart + Location * trModelSize.
@@ -76,7 +76,7 @@ Public MustInherit Class clsTXHeaderBase
                     CondIdx = 0
                     Do While MdlCondLoc > txConditionMap
                         Dim cond((rxCondHdrSize - 1)) As Byte
-                        Dim i32 As New Structures.Int32Type
+                        Dim i32 As New Helper.Int32Type
                         MdlIdx += 1
                         System.Buffer.BlockCopy(Memory, MdlCondLoc, cond, 0, rxCondHdrSize)
                         ' Bytes 17, 16 and 15 are txCondLocation1to8, 9to16 and 17to24, again
@@ -85,7 +85,7 @@ Public MustInherit Class clsTXHeaderBase
                         i32.Byte1 = Memory(16)
                         i32.Byte2 = Memory(15)
                         Dim CondOnlyCondition As New clsCondition( _
-                            MdlIdx, CondIdx, cond, New Structures.Int16Type, i32, txModelStart, trModelSize)
+                            MdlIdx, CondIdx, cond, New Helper.Int16Type, i32, txModelStart, trModelSize)
                         If CondOnlyCondition.ConditionEnabled Then
                             Dim ConditionIsFound As Boolean = False
                             For Each model As clsCondition In _ConditionList
@@ -169,12 +169,12 @@ Public Class clsCondition
     Private _Index As Integer
     Private _Location As Integer
     Private _Bytes(7) As Byte
-    Private _MdlFlags As Structures.Int16Type
-    Private _CondFlags As Structures.Int32Type
+    Private _MdlFlags As Helper.Int16Type
+    Private _CondFlags As Helper.Int32Type
     Private _ModelStart As Integer
     Private _ModelSize As Integer
 
-    Sub New(ByVal Index As Integer, ByVal Location As Integer, ByVal Bytes() As Byte, ByVal MdlFlags As Structures.Int16Type, ByVal CondFlags As Structures.Int32Type, ByVal ModelStart As Integer, ByVal ModelSize As Integer)
+    Sub New(ByVal Index As Integer, ByVal Location As Integer, ByVal Bytes() As Byte, ByVal MdlFlags As Helper.Int16Type, ByVal CondFlags As Helper.Int32Type, ByVal ModelStart As Integer, ByVal ModelSize As Integer)
         _Index = Index
         _Location = Location
         _MdlFlags = MdlFlags
