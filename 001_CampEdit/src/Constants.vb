@@ -9,9 +9,9 @@ Module Constants
     Friend Function SwitchPositions(ByVal Switch As TX.Helper.SwitchType) As Integer
         Select Case Switch
             ' D and H are tested first, so they give 3 even if they fall at or below B.
-            Case TX.Helper.SwitchType.D, TX.Helper.SwitchType.H
+            Case TX.Helper.SwitchType.SWD, TX.Helper.SwitchType.SWH
                 Return 3
-            Case Is <= TX.Helper.SwitchType.B
+            Case Is <= TX.Helper.SwitchType.SWB
                 Return 2
             Case Else
                 Return 0
@@ -22,7 +22,7 @@ Module Constants
         Select Case Position
             ' These four positions mean a three-position switch, and every other position counts
             ' as two.
-            Case TX.Helper.SwitchPosition.UP, TX.Helper.SwitchPosition.MIDDLE_UP, TX.Helper.SwitchPosition.MIDDLE, TX.Helper.SwitchPosition.DOWN
+            Case TX.Helper.SwitchPosition.UP, TX.Helper.SwitchPosition.Up_or_Centre, TX.Helper.SwitchPosition.Centre, TX.Helper.SwitchPosition.DOWN
                 Return 3
             Case Else
                 Return 2

@@ -13,14 +13,14 @@ Module GraphHelper
                 max = mm.NormalRateValue(Channel, 1)
                 ' Result(0) is still -100 here, so min = -50 - expo / 3, and expo 30 gives -60.
                 min = Result(0) / 2.0F - CType(mm.NormalExpoValue(Channel, 1) / 3.0, Single)
-            Case TX.clsMemoryBase.RateValue.Dual
+            Case TX.clsMemoryBase.RateValue.DualRate
                 max = mm.DualRateValue(Channel, 1)
                 min = Result(0) / 2.0F - CType(mm.DualExpoValue(Channel, 1) / 3.0, Single)
-            Case TX.clsMemoryBase.RateValue.Triple
+            Case TX.clsMemoryBase.RateValue.TripleRate
                 max = mm.TripleRateValue(Channel, 1)
                 min = Result(0) / 2.0F - CType(mm.TripleExpoValue(Channel, 1) / 3.0, Single)
         End Select
-        If Channel <> TX.clsMemoryBase.Channel.Ch3 Then
+        If Channel <> TX.clsMemoryBase.Channel.Throttle Then
             Result(0) = max * -1
             ' The quarter point stays between -rate and 0, so rate 100 and min -60 give -100 and
             ' -60.
@@ -34,23 +34,23 @@ Module GraphHelper
             Result(2) = 100.0
         End If
         ' The center point Result(2) stays 0 in both branches below.
-        If (mm.IsHeli Or Not mm.DualRateDualValues) And Channel <> TX.clsMemoryBase.Channel.Ch3 Then
+        If (mm.IsHeli Or Not mm.DualRateDualValues) And Channel <> TX.clsMemoryBase.Channel.Throttle Then
             ' If DualRate Dual Values are not enabled we only need to take the first DR into account because the Dual Rate value is maintained in the normal Rate
             Result(4) = max
             ' Rate 100 and min -60 give 100 / 2 - 60 = -10, which is clamped to 0.
             Result(3) = Math.Min(Result(4), (Result(4) / 2) + min)
             If Result(3) < 0 Then Result(3) = 0
-        ElseIf Channel <> TX.clsMemoryBase.Channel.Ch3 Then
+        ElseIf Channel <> TX.clsMemoryBase.Channel.Throttle Then
             'channel 3 has three values only (see above)
             Select Case RateValue
                 Case TX.clsMemoryBase.RateValue.Normal
                     max = mm.NormalRateValue(Channel, 0)
                     ' Result(0) now holds the negated left rate, so min here depends on it.
                     min = Result(0) / 2.0F - CType(mm.NormalExpoValue(Channel, 0) / 3.0, Single)
-                Case TX.clsMemoryBase.RateValue.Dual
+                Case TX.clsMemoryBase.RateValue.DualRate
                     max = mm.DualRateValue(Channel, 0)
                     min = Result(0) / 2.0F - CType(mm.DualExpoValue(Channel, 0) / 3.0, Single)
-                Case TX.clsMemoryBase.RateValue.Triple
+                Case TX.clsMemoryBase.RateValue.TripleRate
                     max = mm.TripleRateValue(Channel, 0)
                     min = Result(0) / 2.0F - CType(mm.TripleExpoValue(Channel, 0) / 3.0, Single)
             End Select
@@ -73,21 +73,21 @@ Module GraphHelper
         Result.Min = -140.0
         Result.Max = 140.0
         Result.Add(NormGraph)
-        If (mm.DualRateDualValues Or mm.IsHeli()) And Channel <> TX.clsMemoryBase.Channel.Ch3 Then
+        If (mm.DualRateDualValues Or mm.IsHeli()) And Channel <> TX.clsMemoryBase.Channel.Throttle Then
             'for helicopter models the DualRate dual values will be saved even if not enabled
             'for all other models the DualRate dual values should be taken into account only if it is enabled
             Dim DualRateGraph As New clsGraphData(Words.DualRate, New Pen(Color.DarkGreen))
 
-            DualRateGraph.Points = GetRateGraphPoints(mm, Channel, TX.clsMemoryBase.RateValue.Dual)
+            DualRateGraph.Points = GetRateGraphPoints(mm, Channel, TX.clsMemoryBase.RateValue.DualRate)
             DualRateGraph.CurveGraph = True
             Result.Add(DualRateGraph)
         End If
         ' The triple rate curve is enabled only when the DR switch has more than four positions,
         ' and otherwise it is added disabled and hidden.
-        If mm.bt__TripleRateValue > -1 And Channel <> TX.clsMemoryBase.Channel.Ch3 Then
+        If mm.bt__TripleRateValue > -1 And Channel <> TX.clsMemoryBase.Channel.Throttle Then
             Dim TripleRateGraph As New clsGraphData(Words.TripleRate, New Pen(Color.DarkMagenta))
 
-            TripleRateGraph.Points = GetRateGraphPoints(mm, Channel, TX.clsMemoryBase.RateValue.Triple)
+            TripleRateGraph.Points = GetRateGraphPoints(mm, Channel, TX.clsMemoryBase.RateValue.TripleRate)
             TripleRateGraph.CurveGraph = True
             TripleRateGraph.Enabled = mm.GetSwitchPositionCount(mm.DRSwitchValue(Channel)) > 4
             TripleRateGraph.Hidden = Not TripleRateGraph.Enabled

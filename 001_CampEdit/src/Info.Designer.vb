@@ -2,6 +2,7 @@ Friend Class Info
 
     Friend Class Keys
 
+        Friend Const a As String = "a"
         Friend Const AutoUpdate As String = "AutoUpdate"
         Friend Const Info As String = "Info"
         Friend Const LatestVersion As String = "LatestVersion"
@@ -34,6 +35,12 @@ Friend Class Info
     End Class
 
 #Region "Subclass Accessors"
+
+    Friend Shared ReadOnly Property a() As String
+        Get
+            Return Keys.GetString(Keys.a)
+        End Get
+    End Property
 
     Friend Shared ReadOnly Property AutoUpdate() As String
         Get

@@ -77,14 +77,14 @@ Module Printing
         S = String.Concat(Words.TrimStep, " - ")
         ' Trim steps are listed only for channels 0 through Channel_4, each labelled by its enum
         ' entry name.
-        For ch As clsMemoryBase.Channel = 0 To clsMemoryBase.Channel.Channel_4
-            S = String.Concat(S, " ", GetEnumEntryFromValue(GetType(clsMemoryBase.Channel), ch, True))
+        For ch As clsMemoryBase.Channel = 0 To clsMemoryBase.Channel.Rudder
+            S = String.Concat(S, " ", MemHelper.GetEnumEntryFromValue(GetType(clsMemoryBase.Channel), ch, True))
             S = String.Concat(S, ": ", mm.TrimStep(ch))
         Next
         A.Add(S)
 
         ' Seconds are padded to two digits, so 3 minutes and 5 seconds prints as 3:05.
-        S = String.Concat(Words.Timer, " 1 - ", Words.Time, ": ", GetMinutes(mm.TimerSetting1), ":", GetSeconds(mm.TimerSetting1).ToString("00"), ", ")
+        S = String.Concat(Words.Timer, " 1 - ", Words.Time, ": ", MemHelper.GetMinutes(mm.TimerSetting1), ":", MemHelper.GetSeconds(mm.TimerSetting1).ToString("00"), ", ")
         If mm.TimerCountDown1 Then
             S = String.Concat(S, Words.Down, ", ")
         Else
@@ -93,7 +93,7 @@ Module Printing
         ' When the timer switch is the throttle stick, the stick position is printed with the
         ' switch position text in brackets. Any other switch prints its name and position.
         If mm.SwitchIsStick(mm.TimerSwitch1) Then
-            S = String.Concat(S, Words.Switch, ": ", Words.ThrottleStick, ", ", Words.Position, ": ", ByteToStickPos(mm.TimerStickPosition1))
+            S = String.Concat(S, Words.Switch, ": ", Words.ThrottleStick, ", ", Words.Position, ": ", MemHelper.ByteToStickPos(mm.TimerStickPosition1))
             S = String.Concat(S, " (", mm.GetSwitchPositionTextForValue(mm.TimerSwitch1), ")")
         Else
             S = String.Concat(S, Words.Switch, ": ", mm.GetTextForSwitchValue(mm.TimerSwitch1, clsMemoryBase.SwitchTypes.Normal))
@@ -103,14 +103,14 @@ Module Printing
         ' The timer 2 and timer 3 lines depend on CountOfTimers, so a model with fewer timers gets
         ' fewer lines.
         If mm.CountOfTimers > 1 Then
-            S = String.Concat(Words.Timer, " 2 - ", Words.Time, ": ", GetMinutes(mm.TimerSetting2), ":", GetSeconds(mm.TimerSetting2).ToString("00"), ", ")
+            S = String.Concat(Words.Timer, " 2 - ", Words.Time, ": ", MemHelper.GetMinutes(mm.TimerSetting2), ":", MemHelper.GetSeconds(mm.TimerSetting2).ToString("00"), ", ")
             If mm.TimerCountDown2 Then
                 S = String.Concat(S, Words.Down, ", ")
             Else
                 S = String.Concat(S, Words.Up, ", ")
             End If
             If mm.SwitchIsStick(mm.TimerSwitch2) Then
-                S = String.Concat(S, Words.Switch, ": ", Words.ThrottleStick, ", ", Words.Position, ": ", ByteToStickPos(mm.TimerStickPosition2))
+                S = String.Concat(S, Words.Switch, ": ", Words.ThrottleStick, ", ", Words.Position, ": ", MemHelper.ByteToStickPos(mm.TimerStickPosition2))
                 S = String.Concat(S, " (", mm.GetSwitchPositionTextForValue(mm.TimerSwitch2), ")")
             Else
                 S = String.Concat(S, Words.Switch, ": ", mm.GetTextForSwitchValue(mm.TimerSwitch2, clsMemoryBase.SwitchTypes.Normal))
@@ -120,7 +120,7 @@ Module Printing
         End If
 
         If mm.CountOfTimers > 2 Then
-            S = String.Concat(Words.Timer, " 3 - ", Words.Time, ": ", GetMinutes(mm.TimerSetting1), ":", GetSeconds(mm.TimerSetting1).ToString("00"), ", ")
+            S = String.Concat(Words.Timer, " 3 - ", Words.Time, ": ", MemHelper.GetMinutes(mm.TimerSetting3), ":", MemHelper.GetSeconds(mm.TimerSetting3).ToString("00"), ", ")
             ' TimerCountDown3 takes three values here: 0 for up, 1 for down and 2 for model. Any
             ' other value adds no direction text.
             Select Case mm.TimerCountDown3
@@ -135,7 +135,7 @@ Module Printing
             ' With value 2, no switch details are printed for this timer.
             If mm.TimerCountDown3 <> 2 Then
                 If mm.SwitchIsStick(mm.TimerSwitch3) Then
-                    S = String.Concat(S, Words.Switch, ": ", Words.ThrottleStick, ", ", Words.Position, ": ", ByteToStickPos(mm.TimerStickPosition3))
+                    S = String.Concat(S, Words.Switch, ": ", Words.ThrottleStick, ", ", Words.Position, ": ", MemHelper.ByteToStickPos(mm.TimerStickPosition3))
                     S = String.Concat(S, " (", mm.GetSwitchPositionTextForValue(mm.TimerSwitch3), ")")
                     S = String.Concat(S, " (", mm.GetSwitchPositionTextForValue(mm.TimerSwitch3), ")")
                 Else
@@ -340,7 +340,7 @@ Module Printing
 
             For ch As clsMemoryBase.Channel = 0 To 7
                 ' Trim values exist only for the first four channels; the rest are shaded.
-                If ch <= clsMemoryBase.Channel.Channel_4 Then
+                If ch <= clsMemoryBase.Channel.Rudder Then
                     Columns(ch + 1) = mm.TrimValue(ch).ToString()
                 Else
                     Columns(ch + 1) = _Blank
@@ -474,7 +474,7 @@ Module Printing
                         If ch = 2 Then
                             Columns(ch + 1) = _Blank
                         ElseIf mm.SwitchIsStick(mm.DRSwitchValue(ch)) = True Then
-                            Columns(ch + 1) = ByteToStickPos(mm.DRStickPos(ch)).ToString()
+                            Columns(ch + 1) = MemHelper.ByteToStickPos(mm.DRStickPos(ch)).ToString()
                             brush = True
                         Else
                             Columns(ch + 1) = _Blank
@@ -621,7 +621,7 @@ Module Printing
                                         gr.ShowControls = False : gr.ShowGrid = False : gr.ShowLabels = False : gr.BorderGap = 5
                                         gr.Width = dblWidth * 2 - 2
                                         gr.Height = graphHeight
-                                        gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Channel_1)
+                                        gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Aileron)
                                         gr.DrawKey(True, 75)
                                         ' Graph slots start at table columns 1, 3, 5 and 7,
                                         ' counted after the 27-unit title offset. Two units are
@@ -630,7 +630,7 @@ Module Printing
                                         e.Graphics.DrawImage(gr.Image, e.MarginBounds.Left + 27 + dblWidth, ypos, dblWidth * 2 - 2, graphHeight)
                                         e.Graphics.DrawString(Words.Aileron, labelFont, Brushes.Black, e.MarginBounds.Left + 30 + dblWidth, ypos + 3, New StringFormat)
 
-                                        gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Channel_2)
+                                        gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Elevator)
                                         gr.DrawKey(True, 75)
                                         e.Graphics.DrawImage(gr.Image, e.MarginBounds.Left + 27 + dblWidth * 3, ypos, dblWidth * 2 - 2, graphHeight)
                                         e.Graphics.DrawString(Words.Elevator, labelFont, Brushes.Black, e.MarginBounds.Left + 30 + dblWidth * 3, ypos + 3, New StringFormat)
@@ -639,14 +639,14 @@ Module Printing
                                         ' models with a triple rate. When it is drawn, graphPitch
                                         ' moves the rudder graph from slot 5 to slot 7.
                                         If Not mm.IsHeli And mm.bt__TripleRateValue > -1 Then
-                                            gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Channel_3)
+                                            gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Throttle)
                                             gr.DrawKey(True, 75)
                                             e.Graphics.DrawImage(gr.Image, e.MarginBounds.Left + 27 + dblWidth * 5, ypos, dblWidth * 2 - 2, graphHeight)
                                             e.Graphics.DrawString(Words.Throttle, labelFont, Brushes.Black, e.MarginBounds.Left + 30 + dblWidth * 5, ypos + 3, New StringFormat)
                                             graphPitch += 2
                                         End If
 
-                                        gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Channel_4)
+                                        gr.GraphData = GetRateGraphData(mm, clsMemoryBase.Channel.Rudder)
                                         gr.DrawKey(True, 75)
                                         e.Graphics.DrawImage(gr.Image, e.MarginBounds.Left + 27 + dblWidth * graphPitch, ypos, dblWidth * 2 - 2, graphHeight)
                                         e.Graphics.DrawString(Words.Rudder, labelFont, Brushes.Black, e.MarginBounds.Left + 30 + dblWidth * graphPitch, ypos + 3, New StringFormat)
@@ -812,7 +812,7 @@ Module Printing
                                             Columns(1) = String.Concat(Words.Rate, ":")
                                             Columns(2) = mm.H_HoverThrottleRate.ToString()
                                             Columns(3) = String.Concat(Words.Switch, ":")
-                                            Columns(4) = mm.GetTextForSwitchValue(mm.H_HoverThrottleControl, clsMemoryBase.SwitchTypes.Heli)
+                                            Columns(4) = mm.GetTextForSwitchValue(mm.H_HoverThrottleControl, clsMemoryBase.SwitchTypes.Vr)
                                             Columns(5) = String.Concat(Words.Mode, ":")
                                             Columns(6) = Words.Normal
                                             Columns(6) &= IIf(mm.H_HoverThrottleMode = True, String.Concat(" & ", Words.IdleUp, " 1"), "").ToString
@@ -825,7 +825,7 @@ Module Printing
                                             Columns(1) = String.Concat(Words.Rate, ":")
                                             Columns(2) = mm.H_HoverPitchRate.ToString()
                                             Columns(3) = String.Concat(Words.Switch, ":")
-                                            Columns(4) = mm.GetTextForSwitchValue(mm.H_HoverPitchControl, clsMemoryBase.SwitchTypes.Heli)
+                                            Columns(4) = mm.GetTextForSwitchValue(mm.H_HoverPitchControl, clsMemoryBase.SwitchTypes.Vr)
                                             Columns(5) = String.Concat(Words.Mode, ":")
                                             Columns(6) = Words.Normal
                                             Columns(6) &= IIf(mm.H_HoverPitchMode = True, String.Concat(" & ", Words.IdleUp, " 1"), "").ToString
@@ -939,36 +939,36 @@ Module Printing
                                         Dim MX As clsMemoryBase.MixerType = CType(2 ^ X, clsMemoryBase.MixerType)
                                         Columns(0) = IIf(mm.A_MixEnable(MX) = True, Words.ENA, Words.INH).ToString()
                                         Select Case MX
-                                            Case clsMemoryBase.MixerType.Aileron, clsMemoryBase.MixerType.Aileron_Differential, clsMemoryBase.MixerType.Aileron_to_Rudder
+                                            Case clsMemoryBase.MixerType.AileronDiff, clsMemoryBase.MixerType.Flaperon, clsMemoryBase.MixerType.Elevon
                                                 Columns(1) = String.Concat(Words.Aileron.Substring(0, 3), "1", Words.Left.Substring(0, 1), ": ", mm.A_MixValue(MX, 0, 1))
                                                 Columns(2) = String.Concat(Words.Aileron.Substring(0, 3), "1", Words.Right.Substring(0, 1), ": ", mm.A_MixValue(MX, 0, 0))
-                                                Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Left.Substring(0, 1), ": ", mm.A_MixValue(MX, 16, 1))
-                                                Columns(4) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Right.Substring(0, 1), ": ", mm.A_MixValue(MX, 16, 0))
+                                                Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Left.Substring(0, 1), ": ", mm.A_MixValue(MX, 8, 1))
+                                                Columns(4) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Right.Substring(0, 1), ": ", mm.A_MixValue(MX, 8, 0))
                                                 Select Case MX
-                                                    Case clsMemoryBase.MixerType.Aileron_Differential
+                                                    Case clsMemoryBase.MixerType.Flaperon
                                                         Columns(5) = String.Concat(Words.Flap, "2: ", mm.A_MixValue(MX, 13, 0))
                                                         Columns(6) = String.Concat(Words.Flap, "1: ", mm.A_MixValue(MX, 5, 0))
-                                                    Case clsMemoryBase.MixerType.Aileron
+                                                    Case clsMemoryBase.MixerType.AileronDiff
                                                         If mm.btA_AileronDiffFlapCh > -1 Then
                                                             Columns(5) = String.Concat(Words.Flap, " Ch: ", IIf(mm.A_AilDifFlapChannel = True, "6 & 5", "6").ToString)
                                                         End If
-                                                    Case clsMemoryBase.MixerType.Aileron_to_Rudder
+                                                    Case clsMemoryBase.MixerType.Elevon
                                                         Columns(5) = String.Concat(Words.Elevator.Substring(0, 4), "2: ", mm.A_MixValue(MX, 9, 0))
                                                         Columns(6) = String.Concat(Words.Elevator.Substring(0, 4), "1: ", mm.A_MixValue(MX, 1, 0))
                                                 End Select
-                                            Case clsMemoryBase.MixerType.Rudder
+                                            Case clsMemoryBase.MixerType.FlapTrim
                                                 Columns(1) = String.Concat(Words.Rate, ": ", mm.A_MixValue(MX, 5, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Rudder
+                                            Case clsMemoryBase.MixerType.VTail
                                                 Columns(1) = String.Concat(Words.Elevator.Substring(0, 4), "1: ", mm.A_MixValue(MX, 1, 0))
                                                 Columns(2) = String.Concat(Words.Elevator.Substring(0, 4), "2: ", mm.A_MixValue(MX, 9, 0))
                                                 Columns(3) = String.Concat(Words.Rudder.Substring(0, 4), "2: ", mm.A_MixValue(MX, 10, 0))
                                                 Columns(4) = String.Concat(Words.Rudder.Substring(0, 4), "1: ", mm.A_MixValue(MX, 3, 0))
-                                            Case clsMemoryBase.MixerType.Flap_to_Elevator
+                                            Case clsMemoryBase.MixerType.Ailvator
                                                 Columns(1) = String.Concat(Words.Aileron.Substring(0, 4), "3: ", mm.A_MixValue(MX, 11, 0))
                                                 Columns(2) = String.Concat(Words.Aileron.Substring(0, 4), "4: ", mm.A_MixValue(MX, 12, 0))
                                                 Columns(3) = String.Concat(Words.Elevator.Substring(0, 4), "2: ", mm.A_MixValue(MX, 9, 0))
                                                 Columns(4) = String.Concat(Words.Elevator.Substring(0, 4), "1: ", mm.A_MixValue(MX, 1, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Flap
+                                            Case clsMemoryBase.MixerType.EleToFlp
                                                 Columns(1) = String.Concat(Words.Up, ": ", mm.A_MixValue(MX, 5, 1))
                                                 Columns(2) = String.Concat(Words.Down, ": ", mm.A_MixValue(MX, 5, 0))
                                                 Columns(3) = String.Concat(Words.Switch, ":")
@@ -1005,27 +1005,27 @@ Module Printing
                                                 Columns(4) = String.Concat(Words.Aileron, "2 : ", mm.G1_MixValue(MX, 8, 0))
                                                 Columns(5) = String.Concat(Words.Elevator.Substring(0, 3), " ", Words.Delay, ": ", mm.G1_ButterflyElevatorDelay)
                                                 Columns(6) = String.Concat(Words.Preset, ": ", mm.G1_ButterflyPreset)
-                                            Case clsMemoryBase.MixerType.Aileron, clsMemoryBase.MixerType.Aileron_Differential, clsMemoryBase.MixerType.Aileron_to_Rudder
+                                            Case clsMemoryBase.MixerType.AileronDiff, clsMemoryBase.MixerType.Flaperon, clsMemoryBase.MixerType.Elevon
                                                 Columns(1) = String.Concat(Words.Aileron.Substring(0, 3), "1", Words.Left.Substring(0, 1), ": ", mm.G1_MixValue(MX, 0, 1))
                                                 Columns(2) = String.Concat(Words.Aileron.Substring(0, 3), "1", Words.Right.Substring(0, 1), ": ", mm.G1_MixValue(MX, 0, 0))
-                                                Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Left.Substring(0, 1), ": ", mm.G1_MixValue(MX, 16, 1))
-                                                Columns(4) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Right.Substring(0, 1), ": ", mm.G1_MixValue(MX, 16, 0))
+                                                Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Left.Substring(0, 1), ": ", mm.G1_MixValue(MX, 8, 1))
+                                                Columns(4) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Right.Substring(0, 1), ": ", mm.G1_MixValue(MX, 8, 0))
                                                 Select Case MX
-                                                    Case clsMemoryBase.MixerType.Aileron_Differential
+                                                    Case clsMemoryBase.MixerType.Flaperon
                                                         Columns(5) = String.Concat(Words.Flap, "2: ", mm.G1_MixValue(MX, 13, 0))
                                                         Columns(6) = String.Concat(Words.Flap, "1: ", mm.G1_MixValue(MX, 5, 0))
-                                                    Case clsMemoryBase.MixerType.Aileron_to_Rudder
+                                                    Case clsMemoryBase.MixerType.Elevon
                                                         Columns(5) = String.Concat(Words.Elevator.Substring(0, 4), "2: ", mm.G1_MixValue(MX, 9, 0))
                                                         Columns(6) = String.Concat(Words.Elevator.Substring(0, 4), "1: ", mm.G1_MixValue(MX, 1, 0))
                                                 End Select
-                                            Case clsMemoryBase.MixerType.Rudder
+                                            Case clsMemoryBase.MixerType.FlapTrim
                                                 Columns(1) = String.Concat(Words.Rate, ": ", mm.G1_MixValue(MX, 5, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Rudder
+                                            Case clsMemoryBase.MixerType.VTail
                                                 Columns(1) = String.Concat(Words.Elevator.Substring(0, 4), "1: ", mm.G1_MixValue(MX, 1, 0))
                                                 Columns(2) = String.Concat(Words.Elevator.Substring(0, 4), "2: ", mm.G1_MixValue(MX, 9, 0))
                                                 Columns(3) = String.Concat(Words.Rudder.Substring(0, 4), "2: ", mm.G1_MixValue(MX, 10, 0))
                                                 Columns(4) = String.Concat(Words.Rudder.Substring(0, 4), "1: ", mm.G1_MixValue(MX, 3, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Flap
+                                            Case clsMemoryBase.MixerType.EleToFlp
                                                 Columns(1) = String.Concat(Words.Up, ": ", mm.G1_MixValue(MX, 5, 1))
                                                 Columns(2) = String.Concat(Words.Down, ": ", mm.G1_MixValue(MX, 5, 0))
                                                 Columns(3) = String.Concat(Words.Switch, ": ", mm.GetTextForSwitchValue(mm.G1_EleToFlpSwitch, clsMemoryBase.SwitchTypes.Normal))
@@ -1048,19 +1048,19 @@ Module Printing
                                                 Columns(5) = String.Concat(Words.Elevator.Substring(0, 3), " ", Words.Delay, ": ", mm.G2_ButterflyElevatorDelay)
                                                 Columns(6) = String.Concat(Words.Preset, ": ", mm.G2_ButterflyPreset)
                                                 'Butterfly	ENA	Aileron 1:	60	Elevator 1:	60	Flap:	60	Aileron 2:	0	Elevator: Delay:	30	Preset:	1	
-                                            Case clsMemoryBase.MixerType.Aileron
+                                            Case clsMemoryBase.MixerType.AileronDiff
                                                 Columns(1) = String.Concat(Words.Aileron.Substring(0, 3), "1", Words.Left.Substring(0, 1), ": ", mm.G2_MixValue(MX, 0, 1))
                                                 Columns(2) = String.Concat(Words.Aileron.Substring(0, 3), "1", Words.Right.Substring(0, 1), ": ", mm.G2_MixValue(MX, 0, 0))
-                                                Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Left.Substring(0, 1), ": ", mm.G2_MixValue(MX, 16, 1))
-                                                Columns(4) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Right.Substring(0, 1), ": ", mm.G2_MixValue(MX, 16, 0))
-                                            Case clsMemoryBase.MixerType.Rudder
+                                                Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Left.Substring(0, 1), ": ", mm.G2_MixValue(MX, 8, 1))
+                                                Columns(4) = String.Concat(Words.Aileron.Substring(0, 3), "2", Words.Right.Substring(0, 1), ": ", mm.G2_MixValue(MX, 8, 0))
+                                            Case clsMemoryBase.MixerType.FlapTrim
                                                 Columns(1) = String.Concat(Words.Rate, ": ", mm.G2_MixValue(MX, 5, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Rudder
+                                            Case clsMemoryBase.MixerType.VTail
                                                 Columns(1) = String.Concat(Words.Elevator.Substring(0, 4), "1: ", mm.G2_MixValue(MX, 1, 0))
                                                 Columns(2) = String.Concat(Words.Elevator.Substring(0, 4), "2: ", mm.G2_MixValue(MX, 9, 0))
                                                 Columns(3) = String.Concat(Words.Rudder.Substring(0, 4), "2: ", mm.G2_MixValue(MX, 10, 0))
                                                 Columns(4) = String.Concat(Words.Rudder.Substring(0, 4), "1: ", mm.G2_MixValue(MX, 3, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Flap
+                                            Case clsMemoryBase.MixerType.EleToFlp
                                                 Columns(1) = String.Concat(Words.Flap, " ", Words.Up, ": ", mm.G2_MixValue(MX, 5, 1))
                                                 Columns(2) = String.Concat(Words.Flap, " ", Words.Down, ": ", mm.G2_MixValue(MX, 5, 0))
                                                 Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), " ", Words.Up, ": ", mm.G2_MixValue(MX, 0, 1))
@@ -1068,7 +1068,7 @@ Module Printing
                                                 Columns(5) = String.Concat(Words.Range, ": ", mm.G2_EleToFlpRange)
                                                 Columns(6) = String.Concat(Words.Switch, ": ", mm.GetTextForSwitchValue(mm.G2_EleToFlpSwitch, clsMemoryBase.SwitchTypes.Normal))
                                                 Columns(7) = String.Concat(Words.Position.Substring(0, 3), ": ", mm.GetSwitchPositionTextForValue(mm.G2_EleToFlpSwitch))
-                                            Case clsMemoryBase.MixerType.Aileron_to_Flap
+                                            Case clsMemoryBase.MixerType.AilToFlap
                                                 Columns(1) = String.Concat(Words.Flap, "1 ", Words.Left, ": ", mm.G2_MixValue(MX, 5, 1))
                                                 Columns(2) = String.Concat(Words.Flap, "1 ", Words.Right, ": ", mm.G2_MixValue(MX, 5, 0))
                                                 Columns(3) = String.Concat(Words.Flap, "2 ", Words.Left, ": ", mm.G2_MixValue(MX, 13, 1))
@@ -1102,14 +1102,14 @@ Module Printing
                                                 Columns(3) = String.Concat(Words.Flap, ": ", mm.G3_MixValue(MX, 5, 0))
                                                 Columns(4) = String.Concat(Words.Aileron, "2 : ", mm.G3_MixValue(MX, 8, 0))
                                                 Columns(6) = String.Concat(Words.Preset, ": ", mm.G3_ButterflyPreset)
-                                            Case clsMemoryBase.MixerType.Rudder
+                                            Case clsMemoryBase.MixerType.FlapTrim
                                                 Columns(1) = String.Concat(Words.Rate, ": ", mm.G3_MixValue(MX, 5, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Rudder
+                                            Case clsMemoryBase.MixerType.VTail
                                                 Columns(1) = String.Concat(Words.Elevator.Substring(0, 4), "1: ", mm.G3_MixValue(MX, 1, 0))
                                                 Columns(2) = String.Concat(Words.Elevator.Substring(0, 4), "2: ", mm.G3_MixValue(MX, 9, 0))
                                                 Columns(3) = String.Concat(Words.Rudder.Substring(0, 4), "2: ", mm.G3_MixValue(MX, 10, 0))
                                                 Columns(4) = String.Concat(Words.Rudder.Substring(0, 4), "1: ", mm.G3_MixValue(MX, 3, 0))
-                                            Case clsMemoryBase.MixerType.Elevator_to_Flap
+                                            Case clsMemoryBase.MixerType.EleToFlp
                                                 Columns(1) = String.Concat(Words.Flap, " ", Words.Up, ": ", mm.G3_MixValue(MX, 5, 1))
                                                 Columns(2) = String.Concat(Words.Flap, " ", Words.Down, ": ", mm.G3_MixValue(MX, 5, 0))
                                                 Columns(3) = String.Concat(Words.Aileron.Substring(0, 3), " ", Words.Up, ": ", mm.G3_MixValue(MX, 0, 1))
@@ -1117,14 +1117,14 @@ Module Printing
                                                 Columns(5) = String.Concat(Words.Range, ": ", mm.G3_EleToFlpRange)
                                                 Columns(6) = String.Concat(Words.Switch, ": ", mm.GetTextForSwitchValue(mm.G3_EleToFlpSwitch, clsMemoryBase.SwitchTypes.Normal))
                                                 Columns(7) = String.Concat(Words.Position.Substring(0, 3), ": ", mm.GetSwitchPositionTextForValue(mm.G3_EleToFlpSwitch))
-                                            Case clsMemoryBase.MixerType.Aileron_to_Flap
+                                            Case clsMemoryBase.MixerType.AilToFlap
                                                 Columns(1) = String.Concat(Words.Flap, "1 ", Words.Left, ": ", mm.G3_MixValue(MX, 5, 1))
                                                 Columns(2) = String.Concat(Words.Flap, "1 ", Words.Right, ": ", mm.G3_MixValue(MX, 5, 0))
                                                 Columns(3) = String.Concat(Words.Flap, "2 ", Words.Left, ": ", mm.G3_MixValue(MX, 13, 1))
                                                 Columns(4) = String.Concat(Words.Flap, "2 ", Words.Right, ": ", mm.G3_MixValue(MX, 13, 0))
                                                 Columns(6) = String.Concat(Words.Switch, ": ", mm.GetTextForSwitchValue(mm.G3_AilToFlpSwitch, clsMemoryBase.SwitchTypes.Normal))
                                                 Columns(7) = String.Concat(Words.Position.Substring(0, 3), ": ", mm.GetSwitchPositionTextForValue(mm.G3_AilToFlpSwitch))
-                                            Case clsMemoryBase.MixerType.Butterfly_to_Elevator
+                                            Case clsMemoryBase.MixerType.ButterflyToEle
                                                 Columns(1) = String.Concat("P-Mid ", Words.Rate, ": ", mm.G3_BFlyToElePMidRate)
                                                 Columns(2) = String.Concat("P-Mid ", Words.Position.Substring(0, 3), ": ", mm.G3_BFlyToElePMidPos)
                                                 Columns(3) = String.Concat("P-End ", Words.Rate, ": ", mm.G3_BFlyToElePEndRate)
@@ -1144,7 +1144,7 @@ Module Printing
                                     ' Aileron Differential
                                     If mm.btG3_AileronDiff > -1 Then
                                         ClearValues(Columns, True)
-                                        Columns(0) = IIf(mm.G3_MixEnable(clsMemoryBase.MixerType.Differential) = True, Words.ENA, Words.INH).ToString()
+                                        Columns(0) = IIf(mm.G3_MixEnable(clsMemoryBase.MixerType.AileronDiff) = True, Words.ENA, Words.INH).ToString()
                                         Columns(1) = String.Concat(Words.Aileron, " 1 ", Words.Left)
                                         Columns(2) = String.Concat(Words.Aileron, " 1 ", Words.Right)
                                         Columns(3) = String.Concat(Words.Aileron, " 2 ", Words.Left)
@@ -1199,8 +1199,8 @@ Module Printing
                                     For i As Integer = 1 To mm.PMIXCount
                                         ClearValues(Columns, True)
                                         Columns(0) = IIf(mm.PMIXEnabled(i) = True, Words.ENA, Words.INH).ToString()
-                                        Columns(1) = mm.GetTextForSwitchValue(mm.PMIXMaster(i), clsMemoryBase.SwitchTypes.IsOnOff)
-                                        Columns(2) = mm.GetTextForSwitchValue(mm.PMIXSlave(i), clsMemoryBase.SwitchTypes.IsOnOff)
+                                        Columns(1) = mm.GetTextForSwitchValue(mm.PMIXMaster(i), clsMemoryBase.SwitchTypes.Mixer)
+                                        Columns(2) = mm.GetTextForSwitchValue(mm.PMIXSlave(i), clsMemoryBase.SwitchTypes.Mixer)
                                         Columns(3) = mm.PMIXRateL(i).ToString()
                                         Columns(4) = mm.PMIXRateR(i).ToString()
                                         Columns(5) = IIf(mm.PMIXTrim(i) = True, Words.IsOn, Words.IsOff).ToString()
@@ -1312,7 +1312,7 @@ Module Printing
                                             ' Tx-Model 129
                                             ' AFR	N				
                                             '	Aileron:	0	Elevator:	-37	Pitch:	-8.6	
-                                            If mm.IsHeli AndAlso Not mm.ModelTypeValue = clsMemoryBase.ModelType.H_HeliTriaxial Then
+                                            If mm.IsHeli AndAlso Not mm.ModelTypeValue = clsMemoryBase.ModelType.HELI_SWH1 Then
                                                 ClearValues(Columns, True)
                                                 Columns(0) = ""
                                                 Columns(1) = String.Concat(Words.Aileron, ":")
@@ -1430,7 +1430,7 @@ Module Printing
                                                     Columns(4) = mm.G1_StartOffsetFlap1.ToString()
                                                     Columns(5) = mm.G1_StartOffsetAileron2.ToString()
 
-                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G1_StartOffsetControl, clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G1_StartOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                 End If
                                                 If mm.btG1_SpeedOffsetEnable > -1 Then
@@ -1450,7 +1450,7 @@ Module Printing
                                                     Columns(4) = mm.G1_SpeedOffsetFlap1.ToString()
                                                     Columns(5) = mm.G1_SpeedOffsetAileron2.ToString()
 
-                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G1_SpeedOffsetControl, clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G1_SpeedOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                 End If
                                             End If
@@ -1473,7 +1473,7 @@ Module Printing
                                                     Columns(3) = mm.G2_StartOffsetFlap2.ToString()
                                                     Columns(4) = mm.G2_StartOffsetFlap1.ToString()
                                                     Columns(5) = mm.G2_StartOffsetAileron2.ToString()
-                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G2_StartOffsetControl, clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G2_StartOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                 End If
                                                 If mm.btG1_SpeedOffsetEnable > -1 Then
@@ -1492,7 +1492,7 @@ Module Printing
                                                     Columns(3) = mm.G2_SpeedOffsetFlap2.ToString()
                                                     Columns(4) = mm.G2_SpeedOffsetFlap1.ToString()
                                                     Columns(5) = mm.G2_SpeedOffsetAileron2.ToString()
-                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G2_SpeedOffsetControl, clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(8) = mm.GetTextForSwitchValue(mm.G2_SpeedOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                 End If
                                             End If
@@ -1539,28 +1539,28 @@ Module Printing
                                                     Columns(0) = Words.Normal
                                                     ' The control is read with ByteValue at the stored
                                                     ' offset and named using the Heli switch type.
-                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber0VRControl), clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber0VRControl), clsMemoryBase.SwitchTypes.Vr)
                                                     Columns(2) = mm.ShortValue(mm.btG3_Camber0AilUp).ToString
                                                     Columns(3) = mm.ShortValue(mm.btG3_Camber0AilDown).ToString
                                                     Columns(4) = mm.ShortValue(mm.btG3_Camber0FlapUp).ToString
                                                     Columns(5) = mm.ShortValue(mm.btG3_Camber0FlapDown).ToString
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                     Columns(0) = String.Concat(Words.Offset, " 1")
-                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber1VRControl), clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber1VRControl), clsMemoryBase.SwitchTypes.Vr)
                                                     Columns(2) = mm.ShortValue(mm.btG3_Camber1AilUp).ToString
                                                     Columns(3) = mm.ShortValue(mm.btG3_Camber1AilDown).ToString
                                                     Columns(4) = mm.ShortValue(mm.btG3_Camber1FlapUp).ToString
                                                     Columns(5) = mm.ShortValue(mm.btG3_Camber1FlapDown).ToString
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                     Columns(0) = String.Concat(Words.Offset, " 2")
-                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber2VRControl), clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber2VRControl), clsMemoryBase.SwitchTypes.Vr)
                                                     Columns(2) = mm.ShortValue(mm.btG3_Camber2AilUp).ToString
                                                     Columns(3) = mm.ShortValue(mm.btG3_Camber2AilDown).ToString
                                                     Columns(4) = mm.ShortValue(mm.btG3_Camber2FlapUp).ToString
                                                     Columns(5) = mm.ShortValue(mm.btG3_Camber2FlapDown).ToString
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                     Columns(0) = String.Concat(Words.Offset, " 3")
-                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber3VRControl), clsMemoryBase.SwitchTypes.Heli)
+                                                    Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber3VRControl), clsMemoryBase.SwitchTypes.Vr)
                                                     Columns(2) = mm.ShortValue(mm.btG3_Camber3AilUp).ToString
                                                     Columns(3) = mm.ShortValue(mm.btG3_Camber3AilDown).ToString
                                                     Columns(4) = mm.ShortValue(mm.btG3_Camber3FlapUp).ToString
@@ -1660,12 +1660,12 @@ Module Printing
                                     End If
                                     If Not brush OrElse PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, String.Concat(Words.Aux, " ", Words.Switch), Columns, True) Then
                                         If mm.bt__AuxChannel5 > -1 Then
-                                            Columns(1) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(4), clsMemoryBase.SwitchTypes.GearSwitch)
-                                            Columns(2) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(5), clsMemoryBase.SwitchTypes.GearSwitch)
-                                            Columns(3) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(6), clsMemoryBase.SwitchTypes.GearSwitch)
-                                            Columns(4) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(7), clsMemoryBase.SwitchTypes.GearSwitch)
+                                            Columns(1) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(4), clsMemoryBase.SwitchTypes.Aux)
+                                            Columns(2) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(5), clsMemoryBase.SwitchTypes.Aux)
+                                            Columns(3) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(6), clsMemoryBase.SwitchTypes.Aux)
+                                            Columns(4) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(7), clsMemoryBase.SwitchTypes.Aux)
                                         End If
-                                        If mm.ChannelCount > 8 Then Columns(5) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(8), clsMemoryBase.SwitchTypes.GearSwitch)
+                                        If mm.ChannelCount > 8 Then Columns(5) = mm.GetTextForSwitchValue(mm.AuxChannelSwitch(8), clsMemoryBase.SwitchTypes.Aux)
                                         If Not brush OrElse PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then
                                             ' This line is reached only when every row of the
                                             ' report has fitted.

@@ -112,9 +112,9 @@ Partial Public Class TabCommon
             End If
 
             'dr switch
-            ModelMemory.DRSwitchValue(0) = ModelMemory.GetSwitchValue(rcAileron.Switch, rcAileron.SwitchPos, clsMemoryBase.SwitchTypes.Switch, False)
-            ModelMemory.DRSwitchValue(1) = ModelMemory.GetSwitchValue(rcElevator.Switch, rcElevator.SwitchPos, clsMemoryBase.SwitchTypes.Switch, False)
-            ModelMemory.DRSwitchValue(3) = ModelMemory.GetSwitchValue(rcRudder.Switch, rcRudder.SwitchPos, clsMemoryBase.SwitchTypes.Switch, False)
+            ModelMemory.DRSwitchValue(0) = ModelMemory.GetSwitchValue(rcAileron.Switch, rcAileron.SwitchPos, clsMemoryBase.SwitchTypes.Normal, False)
+            ModelMemory.DRSwitchValue(1) = ModelMemory.GetSwitchValue(rcElevator.Switch, rcElevator.SwitchPos, clsMemoryBase.SwitchTypes.Normal, False)
+            ModelMemory.DRSwitchValue(3) = ModelMemory.GetSwitchValue(rcRudder.Switch, rcRudder.SwitchPos, clsMemoryBase.SwitchTypes.Normal, False)
 
             'trims
             For n As Integer = 0 To 3
@@ -126,14 +126,14 @@ Partial Public Class TabCommon
 
             'the first 2 timers are normal, the 3rd timer is different
             ModelMemory.TimerCountDown1 = Timer1.chkTimerCountDown.Checked
-            ModelMemory.TimerSwitch1 = ModelMemory.GetSwitchValue(Timer1.Switch.Switch, Timer1.Switch.SwitchPos, SwitchTypes.Switch, False)
+            ModelMemory.TimerSwitch1 = ModelMemory.GetSwitchValue(Timer1.Switch.Switch, Timer1.Switch.SwitchPos, SwitchTypes.Normal, False)
             ModelMemory.TimerStickPosition1 = CByte(Timer1.Switch.StickPos)
             ' Stored in whole seconds: 5 minutes 30 seconds gives 5 * 60 + 30 = 330. CShort throws
             ' above 32767 seconds, which ends the save.
             ModelMemory.TimerSetting1 = CShort(Timer1.nudTimerMinutes.Value * 60 + Timer1.nudTimerSeconds.Value)
             If ModelMemory.CountOfTimers >= 2 Then
                 ModelMemory.TimerCountDown2 = Timer2.chkTimerCountDown.Checked
-                ModelMemory.TimerSwitch2 = ModelMemory.GetSwitchValue(Timer2.Switch.Switch, Timer2.Switch.SwitchPos, SwitchTypes.Switch, False)
+                ModelMemory.TimerSwitch2 = ModelMemory.GetSwitchValue(Timer2.Switch.Switch, Timer2.Switch.SwitchPos, SwitchTypes.Normal, False)
                 ModelMemory.TimerStickPosition2 = CByte(Timer2.Switch.StickPos)
                 ModelMemory.TimerSetting2 = CShort(Timer2.nudTimerMinutes.Value * 60 + Timer2.nudTimerSeconds.Value)
             End If
@@ -147,14 +147,14 @@ Partial Public Class TabCommon
                 ElseIf Timer3.rbTimerModel.Checked Then
                     ModelMemory.TimerCountDown3 = 2
                 End If
-                ModelMemory.TimerSwitch3 = ModelMemory.GetSwitchValue(Timer3.Switch.Switch, Timer3.Switch.SwitchPos, SwitchTypes.Switch, False)
+                ModelMemory.TimerSwitch3 = ModelMemory.GetSwitchValue(Timer3.Switch.Switch, Timer3.Switch.SwitchPos, SwitchTypes.Normal, False)
                 ModelMemory.TimerStickPosition3 = CByte(Timer3.Switch.StickPos)
                 ModelMemory.TimerSetting3 = CShort(Timer3.nudTimerMinutes.Value * 60 + Timer3.nudTimerSeconds.Value)
             End If
 
             'engine starter switch (not for gliders)
             If ModelMemory.ModelTypeName.ToLower.IndexOf("glid") = -1 Then
-                ModelMemory.A_EngineStarterSwitch = ModelMemory.GetSwitchValue(cboEngineStarterSwitch.SelectedItem, Nothing, SwitchTypes.Switch, True)
+                ModelMemory.A_EngineStarterSwitch = ModelMemory.GetSwitchValue(cboEngineStarterSwitch.SelectedItem, Nothing, SwitchTypes.Normal, True)
             End If
 
             'pmixes
@@ -165,9 +165,9 @@ Partial Public Class TabCommon
                     ' For a disabled mixer only the enabled flag is saved. Its master, slave,
                     ' rates and other settings keep their stored values.
                     If ucpmCurr.PMixEnabled Then
-                        ModelMemory.PMIXMaster(n) = ModelMemory.GetSwitchValue(ucpmCurr.MasterChannel, Nothing, SwitchTypes.Channel, False)
-                        ModelMemory.PMIXSlave(n) = ModelMemory.GetSwitchValue(ucpmCurr.SlaveChannel, Nothing, SwitchTypes.Channel, False)
-                        ModelMemory.PMIXSwitch(n) = ModelMemory.GetSwitchValue(ucpmCurr.switchSwitchControl.Switch, ucpmCurr.switchSwitchControl.SwitchPos, SwitchTypes.Switch, False)
+                        ModelMemory.PMIXMaster(n) = ModelMemory.GetSwitchValue(ucpmCurr.MasterChannel, Nothing, SwitchTypes.Mixer, False)
+                        ModelMemory.PMIXSlave(n) = ModelMemory.GetSwitchValue(ucpmCurr.SlaveChannel, Nothing, SwitchTypes.Mixer, False)
+                        ModelMemory.PMIXSwitch(n) = ModelMemory.GetSwitchValue(ucpmCurr.switchSwitchControl.Switch, ucpmCurr.switchSwitchControl.SwitchPos, SwitchTypes.Normal, False)
                         ModelMemory.PMIXSwitchStickPos(n) = CByte(ucpmCurr.switchSwitchControl.StickPos)
                         ModelMemory.PMIXOffset(n) = CShort(ucpmCurr.Offset)
                         ModelMemory.PMIXRateL(n) = CShort(ucpmCurr.RateL)
@@ -186,9 +186,9 @@ Partial Public Class TabCommon
                 If Not ucpmCurr Is Nothing Then
                     ModelMemory.PMIXCurveEnabled(n) = ucpmCurr.PMixEnabled
                     If ucpmCurr.PMixEnabled Then
-                        ModelMemory.PMIXCurveMaster(n) = ModelMemory.GetSwitchValue(ucpmCurr.MasterChannel, Nothing, SwitchTypes.Channel, False)
-                        ModelMemory.PMIXCurveSlave(n) = ModelMemory.GetSwitchValue(ucpmCurr.SlaveChannel, Nothing, SwitchTypes.Channel, False)
-                        ModelMemory.PMIXCurveSwitch(n) = ModelMemory.GetSwitchValue(ucpmCurr.switchSwitchControl.Switch, ucpmCurr.switchSwitchControl.SwitchPos, SwitchTypes.Switch, False)
+                        ModelMemory.PMIXCurveMaster(n) = ModelMemory.GetSwitchValue(ucpmCurr.MasterChannel, Nothing, SwitchTypes.Mixer, False)
+                        ModelMemory.PMIXCurveSlave(n) = ModelMemory.GetSwitchValue(ucpmCurr.SlaveChannel, Nothing, SwitchTypes.Mixer, False)
+                        ModelMemory.PMIXCurveSwitch(n) = ModelMemory.GetSwitchValue(ucpmCurr.switchSwitchControl.Switch, ucpmCurr.switchSwitchControl.SwitchPos, SwitchTypes.Normal, False)
                         ModelMemory.PMIXCurveSwitchStickPos(n) = CByte(ucpmCurr.switchSwitchControl.StickPos)
                         ModelMemory.PMIXCurveLink(n) = ucpmCurr.Link
                         ' The point count comes from the graph's first line, so PMIXCurvePoint

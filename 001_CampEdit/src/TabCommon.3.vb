@@ -2,7 +2,7 @@ Imports CampEdit.TX
 Partial Public Class TabCommon
     Inherits CampEdit.ucBase
 
-    Friend Delegate Sub SelectedIndexChangedEventHandler(sender As Object, index As Integer)
+    Public Delegate Sub SelectedIndexChangedEventHandler(sender As Object, index As Integer)
 
     Public Sub DisplayImages()
         ' Control pictures

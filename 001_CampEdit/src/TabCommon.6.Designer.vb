@@ -1224,7 +1224,7 @@ Partial Public Class TabCommon
         '
         'rcRudder
         '
-        Me.rcRudder.Channel = CampEdit.TX.clsMemoryBase.Channel.None
+        Me.rcRudder.Channel = CampEdit.TX.clsMemoryBase.Channel.Aileron
         Me.rcRudder.DockPadding.Top = 2
         Me.rcRudder.Location = New System.Drawing.Point(600, 3)
         Me.rcRudder.Name = "rcRudder"
@@ -1240,7 +1240,7 @@ Partial Public Class TabCommon
         '
         'rcThrottle
         '
-        Me.rcThrottle.Channel = CampEdit.TX.clsMemoryBase.Channel.None
+        Me.rcThrottle.Channel = CampEdit.TX.clsMemoryBase.Channel.Aileron
         Me.rcThrottle.DockPadding.Top = 2
         Me.rcThrottle.Location = New System.Drawing.Point(406, 3)
         Me.rcThrottle.Name = "rcThrottle"
@@ -1256,7 +1256,7 @@ Partial Public Class TabCommon
         '
         'rcElevator
         '
-        Me.rcElevator.Channel = CampEdit.TX.clsMemoryBase.Channel.None
+        Me.rcElevator.Channel = CampEdit.TX.clsMemoryBase.Channel.Aileron
         Me.rcElevator.DockPadding.Top = 2
         Me.rcElevator.Location = New System.Drawing.Point(208, 3)
         Me.rcElevator.Name = "rcElevator"
@@ -1272,7 +1272,7 @@ Partial Public Class TabCommon
         '
         'rcAileron
         '
-        Me.rcAileron.Channel = CampEdit.TX.clsMemoryBase.Channel.None
+        Me.rcAileron.Channel = CampEdit.TX.clsMemoryBase.Channel.Aileron
         Me.rcAileron.DockPadding.Top = 2
         Me.rcAileron.Location = New System.Drawing.Point(8, 3)
         Me.rcAileron.Name = "rcAileron"

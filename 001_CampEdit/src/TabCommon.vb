@@ -111,7 +111,7 @@ Partial Public Class TabCommon
                         Else
                             cboSwitch.SelectedItem = _
                                         ModelMemory.GetTextForSwitchValue( _
-                                CInt(ModelMemory.AuxChannelSwitch(i)), clsMemoryBase.SwitchTypes.SwitchesAux)
+                                CInt(ModelMemory.AuxChannelSwitch(i)), clsMemoryBase.SwitchTypes.Aux)
                             cboSwitch.Enabled = True
                         End If
                     End If
@@ -123,7 +123,7 @@ Partial Public Class TabCommon
                 gbAuxChannel9.Enabled = True
                 cboAux9.SelectedItem = _
                             ModelMemory.GetTextForSwitchValue( _
-                    CInt(ModelMemory.AuxChannelSwitch(8)), clsMemoryBase.SwitchTypes.SwitchesAux)
+                    CInt(ModelMemory.AuxChannelSwitch(8)), clsMemoryBase.SwitchTypes.Aux)
                 rbChannel9Reverse.Checked = ModelMemory.AuxChannel9Reverse
             Else
                 gbAuxChannel9.Enabled = False
@@ -148,9 +148,9 @@ Partial Public Class TabCommon
             rcRudder.InitSwitches(ModelMemory, "STK8")
 
             If ModelMemory.btA_DRSwitchValue2 > -1 Then
-                rcAileron.Switch2 = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.A_G_DRSwitch2Value(0)), clsMemoryBase.SwitchTypes.Switches2Gear)
-                rcElevator.Switch2 = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.A_G_DRSwitch2Value(1)), clsMemoryBase.SwitchTypes.Switches2Gear)
-                rcRudder.Switch2 = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.A_G_DRSwitch2Value(3)), clsMemoryBase.SwitchTypes.Switches2Gear)
+                rcAileron.Switch2 = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.A_G_DRSwitch2Value(0)), clsMemoryBase.SwitchTypes.Normal)
+                rcElevator.Switch2 = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.A_G_DRSwitch2Value(1)), clsMemoryBase.SwitchTypes.Normal)
+                rcRudder.Switch2 = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.A_G_DRSwitch2Value(3)), clsMemoryBase.SwitchTypes.Normal)
             End If
             ' Read failures here are swallowed, so the rate controls keep whatever values they had
             ' before.
@@ -219,15 +219,15 @@ Partial Public Class TabCommon
 
             rcThrottle.Enabled = False
 
-            rcAileron.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.DRSwitchValue(0)), clsMemoryBase.SwitchTypes.SwitchesDualrate)
+            rcAileron.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.DRSwitchValue(0)), clsMemoryBase.SwitchTypes.Normal)
             rcAileron.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.DRSwitchValue(0)))
             rcAileron.StickPos = ModelMemory.DRStickPos(0)
 
-            rcElevator.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.DRSwitchValue(1)), clsMemoryBase.SwitchTypes.SwitchesDualrate)
+            rcElevator.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.DRSwitchValue(1)), clsMemoryBase.SwitchTypes.Normal)
             rcElevator.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.DRSwitchValue(1)))
             rcElevator.StickPos = ModelMemory.DRStickPos(1)
 
-            rcRudder.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.DRSwitchValue(3)), clsMemoryBase.SwitchTypes.SwitchesDualrate)
+            rcRudder.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.DRSwitchValue(3)), clsMemoryBase.SwitchTypes.Normal)
             rcRudder.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.DRSwitchValue(3)))
             rcRudder.StickPos = ModelMemory.DRStickPos(3)
 
@@ -253,7 +253,7 @@ Partial Public Class TabCommon
                     ModelMemory.TrimStep(i)
             Next
             Timer1.chkTimerCountDown.Checked = ModelMemory.TimerCountDown1
-            Timer1.Switch.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.TimerSwitch1), clsMemoryBase.SwitchTypes.SwitchesTimer)
+            Timer1.Switch.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.TimerSwitch1), clsMemoryBase.SwitchTypes.Normal)
             Timer1.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.TimerSwitch1))
             Timer1.Switch.StickPos = ModelMemory.TimerStickPosition1
             ' The stored timer setting is split into separate minutes and seconds fields.
@@ -265,7 +265,7 @@ Partial Public Class TabCommon
                 Timer2.Enabled = True
 
                 Timer2.chkTimerCountDown.Checked = ModelMemory.TimerCountDown2
-                Timer2.Switch.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.TimerSwitch2), clsMemoryBase.SwitchTypes.SwitchesTimer)
+                Timer2.Switch.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.TimerSwitch2), clsMemoryBase.SwitchTypes.Normal)
                 Timer2.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.TimerSwitch2))
                 Timer2.Switch.StickPos = ModelMemory.TimerStickPosition2
                 Timer2.nudTimerMinutes.Value = MemHelper.GetMinutes(ModelMemory.TimerSetting2)
@@ -283,7 +283,7 @@ Partial Public Class TabCommon
                     Case 2
                         Timer3.rbTimerModel.Checked = True
                 End Select
-                Timer3.Switch.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.TimerSwitch3), clsMemoryBase.SwitchTypes.SwitchesTimer)
+                Timer3.Switch.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.TimerSwitch3), clsMemoryBase.SwitchTypes.Normal)
                 Timer3.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.TimerSwitch3))
                 Timer3.Switch.StickPos = ModelMemory.TimerStickPosition3
                 Timer3.nudTimerMinutes.Value = MemHelper.GetMinutes(ModelMemory.TimerSetting3)
@@ -310,9 +310,9 @@ Partial Public Class TabCommon
                 pMix.Filling = True
 
                 pMix.PMixEnabled = ModelMemory.PMIXEnabled(i)
-                pMix.MasterChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXMaster(i)), clsMemoryBase.SwitchTypes.SwitchesNone)
-                pMix.SlaveChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXSlave(i)), clsMemoryBase.SwitchTypes.SwitchesNone)
-                pMix.switchSwitchControl.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXSwitch(i)), clsMemoryBase.SwitchTypes.SwitchesPMIX)
+                pMix.MasterChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXMaster(i)), clsMemoryBase.SwitchTypes.Mixer)
+                pMix.SlaveChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXSlave(i)), clsMemoryBase.SwitchTypes.Mixer)
+                pMix.switchSwitchControl.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXSwitch(i)), clsMemoryBase.SwitchTypes.Normal)
                 pMix.switchSwitchControl.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.PMIXSwitch(i)))
                 pMix.switchSwitchControl.StickPos = ModelMemory.PMIXSwitchStickPos(i)
 
@@ -342,9 +342,9 @@ Partial Public Class TabCommon
                 pmc.Filling = True
 
                 pmc.PMixEnabled = ModelMemory.PMIXCurveEnabled(i)
-                pmc.MasterChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXCurveMaster(i)), clsMemoryBase.SwitchTypes.SwitchesNone)
-                pmc.SlaveChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXCurveSlave(i)), clsMemoryBase.SwitchTypes.SwitchesNone)
-                pmc.switchSwitchControl.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXCurveSwitch(i)), clsMemoryBase.SwitchTypes.SwitchesPMIX)
+                pmc.MasterChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXCurveMaster(i)), clsMemoryBase.SwitchTypes.Mixer)
+                pmc.SlaveChannel = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXCurveSlave(i)), clsMemoryBase.SwitchTypes.Mixer)
+                pmc.switchSwitchControl.Switch = ModelMemory.GetTextForSwitchValue(CInt(ModelMemory.PMIXCurveSwitch(i)), clsMemoryBase.SwitchTypes.Normal)
                 pmc.switchSwitchControl.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(CInt(ModelMemory.PMIXCurveSwitch(i)))
                 pmc.switchSwitchControl.StickPos = ModelMemory.PMIXCurveSwitchStickPos(i)
 

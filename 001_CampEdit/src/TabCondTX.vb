@@ -66,7 +66,7 @@ Public Class TabCondTX
             If ModelMemory.ChannelCount > 8 Then
 
                 gbAuxChannel9.Enabled = True
-                switchCh9.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.AuxChannelSwitch(8), clsMemoryBase.SwitchTypes.TSDR)
+                switchCh9.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.AuxChannelSwitch(8), clsMemoryBase.SwitchTypes.Normal)
                 switchCh9.SwitchPos = ModelMemory.GetSwitchPositionTextForValue( _
             ModelMemory.AuxChannelSwitch(8))
 
@@ -78,7 +78,7 @@ Public Class TabCondTX
             End If
 
             Timer1.chkTimerCountDown.Checked = ModelMemory.TimerCountDown1
-            Timer1.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.TimerSwitch1, clsMemoryBase.SwitchTypes.TSDR)
+            Timer1.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.TimerSwitch1, clsMemoryBase.SwitchTypes.Normal)
             Timer1.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(ModelMemory.TimerSwitch1)
             Timer1.Switch.StickPos = CDec(ModelMemory.TimerStickPosition1)
             Timer1.nudTimerMinutes.Value = MemHelper.GetMinutes(ModelMemory.TimerSetting1)
@@ -88,7 +88,7 @@ Public Class TabCondTX
             If ModelMemory.CountOfTimers >= 2 Then
                 Timer2.Enabled = True
                 Timer2.chkTimerCountDown.Checked = ModelMemory.TimerCountDown2
-                Timer2.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.TimerSwitch2, clsMemoryBase.SwitchTypes.TSDR)
+                Timer2.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.TimerSwitch2, clsMemoryBase.SwitchTypes.Normal)
                 Timer2.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(ModelMemory.TimerSwitch2)
                 Timer2.Switch.StickPos = CDec(ModelMemory.TimerStickPosition2)
                 Timer2.nudTimerMinutes.Value = MemHelper.GetMinutes(ModelMemory.TimerSetting2)
@@ -162,12 +162,12 @@ Public Class TabCondTX
 
             If ModelMemory.ChannelCount > 8 Then
 
-                ModelMemory.AuxChannelSwitch(8) = ModelMemory.GetSwitchValue(switchCh9.Switch, switchCh9.SwitchPos, clsMemoryBase.SwitchTypes.TSDR, False)
+                ModelMemory.AuxChannelSwitch(8) = ModelMemory.GetSwitchValue(switchCh9.Switch, switchCh9.SwitchPos, clsMemoryBase.SwitchTypes.Normal, False)
                 ModelMemory.AuxChannel9Reverse = rbChannel9Reverse.Checked
             End If
 
             ModelMemory.TimerCountDown1 = Timer1.chkTimerCountDown.Checked
-            ModelMemory.TimerSwitch1 = ModelMemory.GetSwitchValue(Timer1.Switch.Switch, Timer1.Switch.SwitchPos, clsMemoryBase.SwitchTypes.TSDR, False)
+            ModelMemory.TimerSwitch1 = ModelMemory.GetSwitchValue(Timer1.Switch.Switch, Timer1.Switch.SwitchPos, clsMemoryBase.SwitchTypes.Normal, False)
             ' Convert.ToByte rounds StickPos and throws if it falls outside 0 to 255.
             ModelMemory.TimerStickPosition1 = Convert.ToByte(Timer1.Switch.StickPos)
             ' Store the timer as total seconds. Example: 5 min 30 s gives 330. A total above 32767
@@ -175,7 +175,7 @@ Public Class TabCondTX
             ModelMemory.TimerSetting1 = CShort(Timer1.nudTimerMinutes.Value * 60D + Timer1.nudTimerSeconds.Value)
             If ModelMemory.CountOfTimers >= 2 Then
                 ModelMemory.TimerCountDown2 = Timer2.chkTimerCountDown.Checked
-                ModelMemory.TimerSwitch2 = ModelMemory.GetSwitchValue(Timer2.Switch.Switch, Timer2.Switch.SwitchPos, clsMemoryBase.SwitchTypes.TSDR, False)
+                ModelMemory.TimerSwitch2 = ModelMemory.GetSwitchValue(Timer2.Switch.Switch, Timer2.Switch.SwitchPos, clsMemoryBase.SwitchTypes.Normal, False)
                 ModelMemory.TimerStickPosition2 = Convert.ToByte(Timer2.Switch.StickPos)
                 ModelMemory.TimerSetting2 = CShort(Timer2.nudTimerMinutes.Value * 60D + Timer2.nudTimerSeconds.Value)
             End If

@@ -362,15 +362,15 @@ Partial Public Class frmMain
                     Select Case CType(_mmSelected.ModelTypeValue, clsMemoryBase.ModelType)
                         Case clsMemoryBase.ModelType.Acro
                             ctlTabInfo = New tabACRO
-                        ' Every enum value from HeliDrag to HeliBanks gets the heli tab, so
+                        ' Every enum value from HELI_SWH1 to HELI_SR__3s gets the heli tab, so
                         ' reordering the enum changes which types land here.
-                        Case clsMemoryBase.ModelType.HeliDrag To clsMemoryBase.ModelType.HeliBanks
+                        Case clsMemoryBase.ModelType.HELI_SWH1 To clsMemoryBase.ModelType.HELI_SR__3s
                             ctlTabInfo = New tabHELI
-                        Case clsMemoryBase.ModelType.Thermal
+                        Case clsMemoryBase.ModelType.GLID_1FLAP
                             ctlTabInfo = New tabGliderType1
-                        Case clsMemoryBase.ModelType.Launch
+                        Case clsMemoryBase.ModelType.GLID_2FLAP
                             ctlTabInfo = New tabGliderType2
-                        Case clsMemoryBase.ModelType.Speed
+                        Case clsMemoryBase.ModelType.GLID_2FLAP__C
                             ctlTabInfo = New tabGliderType3
                         Case Else
                             Me.Cursor = Cursors.Default

@@ -35,45 +35,45 @@ Public Class tabGliderType1
                 G1Flaperon.Filling = True
                 ' The enable state is set before the inner Try, so it is shown even when a value
                 ' below it fails.
-                G1Flaperon.chkFlaperon.Checked = .G1_MixEnable(MixingTypes.Flaperon)
+                G1Flaperon.chkFlaperon.Checked = .G1_MixEnable(clsMemoryBase.MixerType.Flaperon)
                 ' A NumericUpDown throws when given a value outside its Minimum and Maximum. This
                 ' Try then skips the rest of the panel's values: earlier ones are kept and later
                 ' ones keep their old contents. Filling is still reset afterwards.
                 Try
-                    G1Flaperon.nudFlaperonL1.Value = CDec(.G1_MixValue(MixingTypes.Flaperon, 0, 1))
-                    G1Flaperon.nudFlaperonR1.Value = CDec(.G1_MixValue(MixingTypes.Flaperon, 0, 0))
-                    G1Flaperon.nudFlaperonL2.Value = CDec(.G1_MixValue(MixingTypes.Flaperon, 8, 1))
-                    G1Flaperon.nudFlaperonR2.Value = CDec(.G1_MixValue(MixingTypes.Flaperon, 8, 0))
-                    G1Flaperon.nudFlaperonFlap1.Value = CDec(.G1_MixValue(MixingTypes.Flaperon, 5, 0))
-                    G1Flaperon.nudFlaperonFlap2.Value = CDec(.G1_MixValue(MixingTypes.Flaperon, 13, 0))
+                    G1Flaperon.nudFlaperonL1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 0, 1))
+                    G1Flaperon.nudFlaperonR1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 0, 0))
+                    G1Flaperon.nudFlaperonL2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 8, 1))
+                    G1Flaperon.nudFlaperonR2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 8, 0))
+                    G1Flaperon.nudFlaperonFlap1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 5, 0))
+                    G1Flaperon.nudFlaperonFlap2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 13, 0))
                 Catch
                 End Try
                 G1Flaperon.Filling = False
                 'Fill the flap trim
                 G1FlapTrim.Filling = True
-                G1FlapTrim.chkFlapTrim.Checked = .G1_MixEnable(MixingTypes.FlapTrim)
+                G1FlapTrim.chkFlapTrim.Checked = .G1_MixEnable(clsMemoryBase.MixerType.FlapTrim)
                 Try
-                    G1FlapTrim.nudFlapTrim.Value = CDec(.G1_MixValue(MixingTypes.FlapTrim, 5, 0))
+                    G1FlapTrim.nudFlapTrim.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.FlapTrim, 5, 0))
                 Catch
                 End Try
                 G1FlapTrim.Filling = False
                 'Fill the aildiff
                 G1AilDif.Filling = True
-                G1AilDif.chkAilDiff.Checked = .G1_MixEnable(MixingTypes.AilDiff)
+                G1AilDif.chkAilDiff.Checked = .G1_MixEnable(clsMemoryBase.MixerType.AileronDiff)
                 Try
-                    G1AilDif.nudAilDiffL1.Value = CDec(.G1_MixValue(MixingTypes.AilDiff, 0, 1))
-                    G1AilDif.nudAilDiffR1.Value = CDec(.G1_MixValue(MixingTypes.AilDiff, 0, 0))
-                    G1AilDif.nudAilDiffL2.Value = CDec(.G1_MixValue(MixingTypes.AilDiff, 8, 1))
-                    G1AilDif.nudAilDiffR2.Value = CDec(.G1_MixValue(MixingTypes.AilDiff, 8, 0))
+                    G1AilDif.nudAilDiffL1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 0, 1))
+                    G1AilDif.nudAilDiffR1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 0, 0))
+                    G1AilDif.nudAilDiffL2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 8, 1))
+                    G1AilDif.nudAilDiffR2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 8, 0))
                 Catch
                 End Try
                 G1AilDif.Filling = False
                 'Fill the elevator to flap
                 G1EleToFlap.Filling = True
-                G1EleToFlap.chkEle2Flap.Checked = .G1_MixEnable(MixingTypes.EleToFlap)
+                G1EleToFlap.chkEle2Flap.Checked = .G1_MixEnable(clsMemoryBase.MixerType.EleToFlp)
                 Try
-                    G1EleToFlap.nudEle2FlapUp.Value = CDec(.G1_MixValue(MixingTypes.EleToFlap, 1, 1))
-                    G1EleToFlap.nudEle2FlapDown.Value = CDec(.G1_MixValue(MixingTypes.EleToFlap, 1, 0))
+                    G1EleToFlap.nudEle2FlapUp.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.EleToFlp, 1, 1))
+                    G1EleToFlap.nudEle2FlapDown.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.EleToFlp, 1, 0))
                     G1EleToFlap.nudRange.Value = CDec(.G1_EleToFlpRange)
                 Catch
                 End Try
@@ -81,7 +81,7 @@ Public Class tabGliderType1
                 If (.btG1_EleToFlpSwitch > -1) Then
                     ' Only runs when the memory has an elevator-to-flap switch. A negative field
                     ' disables the switch control instead.
-                    G1EleToFlap.stkEle2Flap.Switch = .GetTextForSwitchValue(.G1_EleToFlpSwitch, clsMemoryBase.SwitchTypes.Switch)
+                    G1EleToFlap.stkEle2Flap.Switch = .GetTextForSwitchValue(.G1_EleToFlpSwitch, clsMemoryBase.SwitchTypes.Normal)
                     G1EleToFlap.stkEle2Flap.SwitchPos = .GetSwitchPositionTextForValue(.G1_EleToFlpSwitch)
                     G1EleToFlap.stkEle2Flap.Enabled = True
                 Else
@@ -90,25 +90,25 @@ Public Class tabGliderType1
                 G1EleToFlap.Filling = False
                 'Fill the vtail
                 G1VTail.Filling = True
-                G1VTail.chkVTail.Checked = .G1_MixEnable(MixingTypes.VTail)
+                G1VTail.chkVTail.Checked = .G1_MixEnable(clsMemoryBase.MixerType.VTail)
                 Try
-                    G1VTail.nudVTailEle1.Value = CDec(.G1_MixValue(MixingTypes.VTail, 1, 0))
-                    G1VTail.nudVTailEle2.Value = CDec(.G1_MixValue(MixingTypes.VTail, 9, 0))
-                    G1VTail.nudVTailRud1.Value = CDec(.G1_MixValue(MixingTypes.VTail, 3, 0))
-                    G1VTail.nudVTailRud2.Value = CDec(.G1_MixValue(MixingTypes.VTail, 10, 0))
+                    G1VTail.nudVTailEle1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.VTail, 1, 0))
+                    G1VTail.nudVTailEle2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.VTail, 9, 0))
+                    G1VTail.nudVTailRud1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.VTail, 3, 0))
+                    G1VTail.nudVTailRud2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.VTail, 10, 0))
                 Catch
                 End Try
                 G1VTail.Filling = False
                 'Fill the elevons
                 G1Elevon.Filling = True
-                G1Elevon.chkElevon.Checked = .G1_MixEnable(MixingTypes.Elevon)
+                G1Elevon.chkElevon.Checked = .G1_MixEnable(clsMemoryBase.MixerType.Elevon)
                 Try
-                    G1Elevon.nudElevonL1.Value = CDec(.G1_MixValue(MixingTypes.Elevon, 0, 1))
-                    G1Elevon.nudElevonR1.Value = CDec(.G1_MixValue(MixingTypes.Elevon, 0, 0))
-                    G1Elevon.nudElevonL2.Value = CDec(.G1_MixValue(MixingTypes.Elevon, 8, 1))
-                    G1Elevon.nudElevonR2.Value = CDec(.G1_MixValue(MixingTypes.Elevon, 8, 0))
-                    G1Elevon.nudElevonEle1.Value = CDec(.G1_MixValue(MixingTypes.Elevon, 1, 0))
-                    G1Elevon.nudElevonEle2.Value = CDec(.G1_MixValue(MixingTypes.Elevon, 9, 0))
+                    G1Elevon.nudElevonL1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Elevon, 0, 1))
+                    G1Elevon.nudElevonR1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Elevon, 0, 0))
+                    G1Elevon.nudElevonL2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Elevon, 8, 1))
+                    G1Elevon.nudElevonR2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Elevon, 8, 0))
+                    G1Elevon.nudElevonEle1.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Elevon, 1, 0))
+                    G1Elevon.nudElevonEle2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Elevon, 9, 0))
                 Catch
                 End Try
                 G1Elevon.Filling = False
@@ -118,12 +118,12 @@ Public Class tabGliderType1
                 ' disabled and the butterfly values are not loaded.
                 If (.btG1_ButterflyEnable > -1) Then
                     G1Butterfly.chkGliderBFEn.Enabled = True
-                    G1Butterfly.chkGliderBFEn.Checked = .G1_MixEnable(MixingTypes.Butterfly)
+                    G1Butterfly.chkGliderBFEn.Checked = .G1_MixEnable(clsMemoryBase.MixerType.Butterfly)
                     Try
-                        G1Butterfly.nudGliderBFAileron.Value = CDec(.G1_MixValue(MixingTypes.Butterfly, 0, 0))
-                        G1Butterfly.nudGliderBFElevator.Value = CDec(.G1_MixValue(MixingTypes.Butterfly, 1, 0))
-                        G1Butterfly.nudGliderBFFlap.Value = CDec(.G1_MixValue(MixingTypes.Butterfly, 5, 0))
-                        G1Butterfly.nudGliderBFAileron2.Value = CDec(.G1_MixValue(MixingTypes.Butterfly, 8, 0))
+                        G1Butterfly.nudGliderBFAileron.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 0, 0))
+                        G1Butterfly.nudGliderBFElevator.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 1, 0))
+                        G1Butterfly.nudGliderBFFlap.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 5, 0))
+                        G1Butterfly.nudGliderBFAileron2.Value = CDec(.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 8, 0))
                         G1Butterfly.nudGliderBFEleDelay.Value = CDec(.G1_ButterflyElevatorDelay)
                         G1Butterfly.nudGliderBFPreset.Value = CDec(.G1_ButterflyPreset)
                     Catch
@@ -152,7 +152,7 @@ Public Class tabGliderType1
                             G1StartOffset.nudFlap1.Enabled = False
                             G1StartOffset.NudAileron2.Enabled = False
                         End If
-                        G1StartOffset.cboVR.SelectedItem = .GetTextForSwitchValue(.G1_StartOffsetControl, clsMemoryBase.SwitchTypes.VRHold)
+                        G1StartOffset.cboVR.SelectedItem = .GetTextForSwitchValue(.G1_StartOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                     Catch
                     End Try
                 Else
@@ -180,7 +180,7 @@ Public Class tabGliderType1
                     End Try
                     ' Unlike the start offset, this line sits outside the inner Try. An exception
                     ' here reaches the outer handler, shows a message, and FillData returns False.
-                    G1SpeedOffset.cboVR.SelectedItem = .GetTextForSwitchValue(.G1_SpeedOffsetControl, clsMemoryBase.SwitchTypes.VRHold)
+                    G1SpeedOffset.cboVR.SelectedItem = .GetTextForSwitchValue(.G1_SpeedOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                 Else
                     G1SpeedOffset.Enabled = False
                 End If
@@ -205,73 +205,73 @@ Public Class tabGliderType1
             ModelMemory = MyBase.GetChanges(ModelMemory)
 
             'Save the flaparon
-            ModelMemory.G1_MixEnable(MixingTypes.Flaperon) = G1Flaperon.chkFlaperon.Checked
+            ModelMemory.G1_MixEnable(clsMemoryBase.MixerType.Flaperon) = G1Flaperon.chkFlaperon.Checked
             ' A mix's values are written only while its box is checked. An unchecked mix keeps the
             ' values already stored in the memory.
             If G1Flaperon.chkFlaperon.Checked Then
                 ' CShort rounds a Decimal to the nearest even value on a tie, so 2.5 becomes 2 and
                 ' 3.5 becomes 4. A value outside the Short range throws OverflowException, which
                 ' ends at the outer handler.
-                ModelMemory.G1_MixValue(MixingTypes.Flaperon, 0, 1) = CShort(G1Flaperon.nudFlaperonL1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Flaperon, 0, 0) = CShort(G1Flaperon.nudFlaperonR1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Flaperon, 8, 1) = CShort(G1Flaperon.nudFlaperonL2.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Flaperon, 8, 0) = CShort(G1Flaperon.nudFlaperonR2.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Flaperon, 5, 0) = CShort(G1Flaperon.nudFlaperonFlap1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Flaperon, 13, 0) = CShort(G1Flaperon.nudFlaperonFlap2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 0, 1) = CShort(G1Flaperon.nudFlaperonL1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 0, 0) = CShort(G1Flaperon.nudFlaperonR1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 8, 1) = CShort(G1Flaperon.nudFlaperonL2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 8, 0) = CShort(G1Flaperon.nudFlaperonR2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 5, 0) = CShort(G1Flaperon.nudFlaperonFlap1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Flaperon, 13, 0) = CShort(G1Flaperon.nudFlaperonFlap2.Value)
             End If
             'Save the flap trim
-            ModelMemory.G1_MixEnable(MixingTypes.FlapTrim) = G1FlapTrim.chkFlapTrim.Checked
+            ModelMemory.G1_MixEnable(clsMemoryBase.MixerType.FlapTrim) = G1FlapTrim.chkFlapTrim.Checked
             If G1FlapTrim.chkFlapTrim.Checked Then
-                ModelMemory.G1_MixValue(MixingTypes.FlapTrim, 5, 0) = CShort(G1FlapTrim.nudFlapTrim.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.FlapTrim, 5, 0) = CShort(G1FlapTrim.nudFlapTrim.Value)
             End If
             'Save the aildiff
-            ModelMemory.G1_MixEnable(MixingTypes.AilDiff) = G1AilDif.chkAilDiff.Checked
+            ModelMemory.G1_MixEnable(clsMemoryBase.MixerType.AileronDiff) = G1AilDif.chkAilDiff.Checked
             If G1AilDif.chkAilDiff.Checked Then
-                ModelMemory.G1_MixValue(MixingTypes.AilDiff, 0, 1) = CShort(G1AilDif.nudAilDiffL1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.AilDiff, 0, 0) = CShort(G1AilDif.nudAilDiffR1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.AilDiff, 8, 1) = CShort(G1AilDif.nudAilDiffL2.Value)
-                ModelMemory.G1_MixValue(MixingTypes.AilDiff, 8, 0) = CShort(G1AilDif.nudAilDiffR2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 0, 1) = CShort(G1AilDif.nudAilDiffL1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 0, 0) = CShort(G1AilDif.nudAilDiffR1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 8, 1) = CShort(G1AilDif.nudAilDiffL2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.AileronDiff, 8, 0) = CShort(G1AilDif.nudAilDiffR2.Value)
             End If
             'Save the elevator to flap
-            ModelMemory.G1_MixEnable(MixingTypes.EleToFlap) = G1EleToFlap.chkEle2Flap.Checked
+            ModelMemory.G1_MixEnable(clsMemoryBase.MixerType.EleToFlp) = G1EleToFlap.chkEle2Flap.Checked
             If G1EleToFlap.chkEle2Flap.Checked Then
-                ModelMemory.G1_MixValue(MixingTypes.EleToFlap, 1, 1) = CShort(G1EleToFlap.nudEle2FlapUp.Value)
-                ModelMemory.G1_MixValue(MixingTypes.EleToFlap, 1, 0) = CShort(G1EleToFlap.nudEle2FlapDown.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.EleToFlp, 1, 1) = CShort(G1EleToFlap.nudEle2FlapUp.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.EleToFlp, 1, 0) = CShort(G1EleToFlap.nudEle2FlapDown.Value)
                 ' CByte throws for values outside 0 to 255, so the range control must stay within
                 ' that span.
                 ModelMemory.G1_EleToFlpRange = CByte(G1EleToFlap.nudRange.Value)
                 ' The switch is written only when the memory has a place for it, matching the
                 ' check used when filling.
                 If (ModelMemory.btG1_EleToFlpSwitch > -1) Then
-                    ModelMemory.G1_EleToFlpSwitch = ModelMemory.GetSwitchValue(G1EleToFlap.stkEle2Flap.Switch, G1EleToFlap.stkEle2Flap.SwitchPos, clsMemoryBase.SwitchTypes.Switch, False)
+                    ModelMemory.G1_EleToFlpSwitch = ModelMemory.GetSwitchValue(G1EleToFlap.stkEle2Flap.Switch, G1EleToFlap.stkEle2Flap.SwitchPos, clsMemoryBase.SwitchTypes.Normal, False)
                 End If
             End If
             'Save the v tail
-            ModelMemory.G1_MixEnable(MixingTypes.VTail) = G1VTail.chkVTail.Checked
+            ModelMemory.G1_MixEnable(clsMemoryBase.MixerType.VTail) = G1VTail.chkVTail.Checked
             If G1VTail.chkVTail.Checked Then
-                ModelMemory.G1_MixValue(MixingTypes.VTail, 1, 0) = CShort(G1VTail.nudVTailEle1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.VTail, 9, 0) = CShort(G1VTail.nudVTailEle2.Value)
-                ModelMemory.G1_MixValue(MixingTypes.VTail, 3, 0) = CShort(G1VTail.nudVTailRud1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.VTail, 10, 0) = CShort(G1VTail.nudVTailRud2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.VTail, 1, 0) = CShort(G1VTail.nudVTailEle1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.VTail, 9, 0) = CShort(G1VTail.nudVTailEle2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.VTail, 3, 0) = CShort(G1VTail.nudVTailRud1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.VTail, 10, 0) = CShort(G1VTail.nudVTailRud2.Value)
             End If
             'Save the elevons
-            ModelMemory.G1_MixEnable(MixingTypes.Elevon) = G1Elevon.chkElevon.Checked
+            ModelMemory.G1_MixEnable(clsMemoryBase.MixerType.Elevon) = G1Elevon.chkElevon.Checked
             If G1Elevon.chkElevon.Checked Then
-                ModelMemory.G1_MixValue(MixingTypes.Elevon, 0, 1) = CShort(G1Elevon.nudElevonL1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Elevon, 0, 0) = CShort(G1Elevon.nudElevonR1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Elevon, 8, 1) = CShort(G1Elevon.nudElevonL2.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Elevon, 8, 0) = CShort(G1Elevon.nudElevonR2.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Elevon, 1, 0) = CShort(G1Elevon.nudElevonEle1.Value)
-                ModelMemory.G1_MixValue(MixingTypes.Elevon, 9, 0) = CShort(G1Elevon.nudElevonEle2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Elevon, 0, 1) = CShort(G1Elevon.nudElevonL1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Elevon, 0, 0) = CShort(G1Elevon.nudElevonR1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Elevon, 8, 1) = CShort(G1Elevon.nudElevonL2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Elevon, 8, 0) = CShort(G1Elevon.nudElevonR2.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Elevon, 1, 0) = CShort(G1Elevon.nudElevonEle1.Value)
+                ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Elevon, 9, 0) = CShort(G1Elevon.nudElevonEle2.Value)
             End If
             'Save the butterfly
-            ModelMemory.G1_MixEnable(MixingTypes.Butterfly) = G1Butterfly.chkGliderBFEn.Checked
+            ModelMemory.G1_MixEnable(clsMemoryBase.MixerType.Butterfly) = G1Butterfly.chkGliderBFEn.Checked
             ' Butterfly values are written whether or not the box is checked, and even when the
             ' memory has no butterfly enable field and the checkbox was disabled.
-            ModelMemory.G1_MixValue(MixingTypes.Butterfly, 0, 0) = CShort(G1Butterfly.nudGliderBFAileron.Value)
-            ModelMemory.G1_MixValue(MixingTypes.Butterfly, 1, 0) = CShort(G1Butterfly.nudGliderBFElevator.Value)
-            ModelMemory.G1_MixValue(MixingTypes.Butterfly, 5, 0) = CShort(G1Butterfly.nudGliderBFFlap.Value)
-            ModelMemory.G1_MixValue(MixingTypes.Butterfly, 8, 0) = CShort(G1Butterfly.nudGliderBFAileron2.Value)
+            ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 0, 0) = CShort(G1Butterfly.nudGliderBFAileron.Value)
+            ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 1, 0) = CShort(G1Butterfly.nudGliderBFElevator.Value)
+            ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 5, 0) = CShort(G1Butterfly.nudGliderBFFlap.Value)
+            ModelMemory.G1_MixValue(clsMemoryBase.MixerType.Butterfly, 8, 0) = CShort(G1Butterfly.nudGliderBFAileron2.Value)
             ' Delay and preset go through CByte and must stay within 0 to 255.
             ModelMemory.G1_ButterflyElevatorDelay = CByte(G1Butterfly.nudGliderBFEleDelay.Value)
             ModelMemory.G1_ButterflyPreset = CByte(G1Butterfly.nudGliderBFPreset.Value)
@@ -290,7 +290,7 @@ Public Class tabGliderType1
             End If
             ' SelectedItem is passed as it stands and is Nothing when no entry is selected. No
             ' switch position is passed for this control.
-            ModelMemory.G1_StartOffsetControl = ModelMemory.GetSwitchValue(G1StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.VRHold, False)
+            ModelMemory.G1_StartOffsetControl = ModelMemory.GetSwitchValue(G1StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
             'Save speed offset
             ModelMemory.G1_SpeedOffsetEnable = G1SpeedOffset.chkEnable.Checked
             ModelMemory.G1_SpeedOffsetAileron1 = CShort(G1SpeedOffset.NudAileron1.Value)
@@ -300,7 +300,7 @@ Public Class tabGliderType1
                 ModelMemory.G1_SpeedOffsetFlap1 = CShort(G1SpeedOffset.nudFlap1.Value)
                 ModelMemory.G1_SpeedOffsetAileron2 = CShort(G1SpeedOffset.NudAileron2.Value)
             End If
-            ModelMemory.G1_SpeedOffsetControl = ModelMemory.GetSwitchValue(G1SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.VRHold, False)
+            ModelMemory.G1_SpeedOffsetControl = ModelMemory.GetSwitchValue(G1SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
 
             Return ModelMemory
         Catch ex As Exception

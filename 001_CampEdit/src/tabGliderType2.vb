@@ -39,50 +39,50 @@ Public Class tabGliderType2
 
                 'Flap Trim
                 G2FlapTrim.Filling = True
-                G2FlapTrim.chkFlapTrim.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.FlapTrim)
+                G2FlapTrim.chkFlapTrim.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.FlapTrim)
                 ' NumericUpDown.Value throws when the number lies outside the control's Minimum to
                 ' Maximum, and this empty Catch swallows that. Every later assignment in the same
                 ' Try is then skipped, and those controls keep what they already showed. Each
                 ' inner Try below works the same way.
                 Try
-                    G2FlapTrim.nudFlapTrim.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.FlapTrim, _
-                                                                 clsMemoryBase.clsTXMixRows.Flap, 0), Int32)
+                    G2FlapTrim.nudFlapTrim.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.FlapTrim, _
+                                                                 clsMemoryBase.MixerChannel.Flap__Pitch, 0), Int32)
                 Catch
                 End Try
                 G2FlapTrim.Filling = False
 
                 'Aileron Differential
                 G2AilDif.Filling = True
-                G2AilDif.chkAilDiff.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Aileron_Differential)
+                G2AilDif.chkAilDiff.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.AileronDiff)
                 Try
                     ' Column 1 holds the left side and column 0 the right. GetChanges writes the
                     ' same rows and columns, so change both methods together.
-                    G2AilDif.nudAilDiffL1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                                                clsMemoryBase.clsTXMixRows.Aileron, 1), Int32)
-                    G2AilDif.nudAilDiffR1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                                                clsMemoryBase.clsTXMixRows.Aileron, 0), Int32)
-                    G2AilDif.nudAilDiffL2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                                                clsMemoryBase.clsTXMixRows.Aileron2, 1), Int32)
-                    G2AilDif.nudAilDiffR2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                                                clsMemoryBase.clsTXMixRows.Aileron2, 0), Int32)
+                    G2AilDif.nudAilDiffL1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                                                clsMemoryBase.MixerChannel.Aileron, 1), Int32)
+                    G2AilDif.nudAilDiffR1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                                                clsMemoryBase.MixerChannel.Aileron, 0), Int32)
+                    G2AilDif.nudAilDiffL2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                                                clsMemoryBase.MixerChannel.Aileron2, 1), Int32)
+                    G2AilDif.nudAilDiffR2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                                                clsMemoryBase.MixerChannel.Aileron2, 0), Int32)
                 Catch
                 End Try
                 G2AilDif.Filling = False
 
                 'Elevator to Flap
                 G2EleToFlap.Filling = True
-                G2EleToFlap.chkEle2Flap.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap)
+                G2EleToFlap.chkEle2Flap.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.EleToFlp)
                 Try
                     ' Here column 1 is the up throw and column 0 the down throw, for both the flap
                     ' and aileron rows.
-                    G2EleToFlap.nudEle2FlapUp.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                                                    clsMemoryBase.clsTXMixRows.Flap, 1), Int32)
-                    G2EleToFlap.nudEle2FlapDown.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                                                      clsMemoryBase.clsTXMixRows.Flap, 0), Int32)
-                    G2EleToFlap.nudAilUp.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                                               clsMemoryBase.clsTXMixRows.Aileron, 1), Int32)
-                    G2EleToFlap.nudAilDown.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                                                 clsMemoryBase.clsTXMixRows.Aileron, 0), Int32)
+                    G2EleToFlap.nudEle2FlapUp.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                                                    clsMemoryBase.MixerChannel.Flap__Pitch, 1), Int32)
+                    G2EleToFlap.nudEle2FlapDown.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                                                      clsMemoryBase.MixerChannel.Flap__Pitch, 0), Int32)
+                    G2EleToFlap.nudAilUp.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                                               clsMemoryBase.MixerChannel.Aileron, 1), Int32)
+                    G2EleToFlap.nudAilDown.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                                                 clsMemoryBase.MixerChannel.Aileron, 0), Int32)
                     G2EleToFlap.nudRange.Value = CType(ModelMemory.G2_EleToFlpRange, Int32)
                 Catch
                 End Try
@@ -100,16 +100,16 @@ Public Class tabGliderType2
 
                 'V-Tail
                 G2VTail.Filling = True
-                G2VTail.chkVTail.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.V_Tail)
+                G2VTail.chkVTail.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.VTail)
                 Try
-                    G2VTail.nudVTailEle1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                                               clsMemoryBase.clsTXMixRows.Elevator, 0), Int32)
-                    G2VTail.nudVTailEle2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                                               clsMemoryBase.clsTXMixRows.Elevator2, 0), Int32)
-                    G2VTail.nudVTailRud1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                                               clsMemoryBase.clsTXMixRows.Rudder, 0), Int32)
-                    G2VTail.nudVTailRud2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                                               clsMemoryBase.clsTXMixRows.Rudder2, 0), Int32)
+                    G2VTail.nudVTailEle1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                                               clsMemoryBase.MixerChannel.Elevator, 0), Int32)
+                    G2VTail.nudVTailEle2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                                               clsMemoryBase.MixerChannel.Elevator2, 0), Int32)
+                    G2VTail.nudVTailRud1.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                                               clsMemoryBase.MixerChannel.Rudder, 0), Int32)
+                    G2VTail.nudVTailRud2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                                               clsMemoryBase.MixerChannel.Rudder2, 0), Int32)
                 Catch
                 End Try
                 G2VTail.Filling = False
@@ -120,17 +120,17 @@ Public Class tabGliderType2
                 ' not touched, yet GetChanges still writes them back.
                 If ModelMemory.btG2_ButterflyEnable > -1 Then 'Glider Butterflies
                     G2Butterfly.chkGliderBFEn.Enabled = True
-                    G2Butterfly.chkGliderBFEn.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Butterfly)
+                    G2Butterfly.chkGliderBFEn.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.Butterfly)
                     Try
 
-                        G2Butterfly.nudGliderBFAileron.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                                                                                   clsMemoryBase.clsTXMixRows.Aileron, 0), Int32)
-                        G2Butterfly.nudGliderBFElevator.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                                                                                    clsMemoryBase.clsTXMixRows.Elevator, 0), Int32)
-                        G2Butterfly.nudGliderBFFlap.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                                                                                    clsMemoryBase.clsTXMixRows.Flap, 0), Int32)
-                        G2Butterfly.nudGliderBFAileron2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                                                                                    clsMemoryBase.clsTXMixRows.Aileron2, 0), Int32)
+                        G2Butterfly.nudGliderBFAileron.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                                                                                   clsMemoryBase.MixerChannel.Aileron, 0), Int32)
+                        G2Butterfly.nudGliderBFElevator.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                                                                                    clsMemoryBase.MixerChannel.Elevator, 0), Int32)
+                        G2Butterfly.nudGliderBFFlap.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                                                                                    clsMemoryBase.MixerChannel.Flap__Pitch, 0), Int32)
+                        G2Butterfly.nudGliderBFAileron2.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                                                                                    clsMemoryBase.MixerChannel.Aileron2, 0), Int32)
                         G2Butterfly.nudGliderBFEleDelay.Value = CType(ModelMemory.G2_ButterflyElevatorDelay, Int32)
                         G2Butterfly.nudGliderBFPreset.Value = CType(ModelMemory.G2_ButterflyPreset, Int32)
 
@@ -169,7 +169,7 @@ Public Class tabGliderType2
                     ' This sits outside the inner Try, so a failure here goes to the outer Catch
                     ' and ends the fill. The control is looked up as a proportional source, the
                     ' same type GetChanges uses when saving it.
-                    G2StartOffset.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.G2_StartOffsetControl, clsMemoryBase.SwitchTypes.Proportional)
+                    G2StartOffset.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.G2_StartOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                 Else
                     G2StartOffset.Enabled = False
                 End If
@@ -194,7 +194,7 @@ Public Class tabGliderType2
                         End If
                     Catch
                     End Try
-                    G2SpeedOffset.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.G2_SpeedOffsetControl, clsMemoryBase.SwitchTypes.Proportional)
+                    G2SpeedOffset.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.G2_SpeedOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                 Else
                     G2SpeedOffset.Enabled = False
                 End If
@@ -203,16 +203,16 @@ Public Class tabGliderType2
                 'Aileron to Flap
                 If ModelMemory.btG2_AilToFlapEnable > -1 Then
                     G2AilToFlap.Filling = True
-                    G2AilToFlap.chkEnable.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap)
+                    G2AilToFlap.chkEnable.Checked = ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.AilToFlap)
                     Try
-                        G2AilToFlap.nudFlap1L.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                                                    clsMemoryBase.clsTXMixRows.Flap, 1), Int32)
-                        G2AilToFlap.nudFlap1R.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                                                    clsMemoryBase.clsTXMixRows.Flap, 0), Int32)
-                        G2AilToFlap.nudFlap2L.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                                                    clsMemoryBase.clsTXMixRows.Flap2, 1), Int32)
-                        G2AilToFlap.nudFlap2R.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                                                    clsMemoryBase.clsTXMixRows.Flap2, 0), Int32)
+                        G2AilToFlap.nudFlap1L.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                                                    clsMemoryBase.MixerChannel.Flap__Pitch, 1), Int32)
+                        G2AilToFlap.nudFlap1R.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                                                    clsMemoryBase.MixerChannel.Flap__Pitch, 0), Int32)
+                        G2AilToFlap.nudFlap2L.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                                                    clsMemoryBase.MixerChannel.Flap2, 1), Int32)
+                        G2AilToFlap.nudFlap2R.Value = CType(ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                                                    clsMemoryBase.MixerChannel.Flap2, 0), Int32)
                     Catch
                     End Try
                     G2AilToFlap.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.G2_AilToFlapSwitch)
@@ -266,7 +266,7 @@ Public Class tabGliderType2
             ModelMemory = MyBase.GetChanges(ModelMemory)
 
             'Flap Trim
-            ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.FlapTrim) = G2FlapTrim.chkFlapTrim.Checked
+            ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.FlapTrim) = G2FlapTrim.chkFlapTrim.Checked
             ' With the box cleared only the enable flag is stored, and the mix values keep
             ' whatever the memory already held. Differential, elevator-to-flap and V-tail follow
             ' the same rule.
@@ -274,71 +274,71 @@ Public Class tabGliderType2
                 ' CType from Decimal to Int16 rounds half to even, so 2.5 becomes 2 and 3.5
                 ' becomes 4. It throws OverflowException outside -32768 to 32767, for example at
                 ' 40000, and that lands in the outer Catch.
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.FlapTrim, _
-                                        clsMemoryBase.clsTXMixRows.Flap, 0) = CType(G2FlapTrim.nudFlapTrim.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.FlapTrim, _
+                                        clsMemoryBase.MixerChannel.Flap__Pitch, 0) = CType(G2FlapTrim.nudFlapTrim.Value, Int16)
             End If
 
             'Ailerons
-            ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Aileron_Differential) = G2AilDif.chkAilDiff.Checked
+            ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.AileronDiff) = G2AilDif.chkAilDiff.Checked
             If G2AilDif.chkAilDiff.Checked Then
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                        clsMemoryBase.clsTXMixRows.Aileron, 1) = CType(G2AilDif.nudAilDiffL1.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                        clsMemoryBase.clsTXMixRows.Aileron, 0) = CType(G2AilDif.nudAilDiffR1.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                        clsMemoryBase.clsTXMixRows.Aileron2, 1) = CType(G2AilDif.nudAilDiffL2.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_Differential, _
-                                        clsMemoryBase.clsTXMixRows.Aileron2, 0) = CType(G2AilDif.nudAilDiffR2.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                        clsMemoryBase.MixerChannel.Aileron, 1) = CType(G2AilDif.nudAilDiffL1.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                        clsMemoryBase.MixerChannel.Aileron, 0) = CType(G2AilDif.nudAilDiffR1.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                        clsMemoryBase.MixerChannel.Aileron2, 1) = CType(G2AilDif.nudAilDiffL2.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AileronDiff, _
+                                        clsMemoryBase.MixerChannel.Aileron2, 0) = CType(G2AilDif.nudAilDiffR2.Value, Int16)
             End If
 
             'Elevator to Flap
-            ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap) = G2EleToFlap.chkEle2Flap.Checked
+            ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.EleToFlp) = G2EleToFlap.chkEle2Flap.Checked
             If G2EleToFlap.chkEle2Flap.Checked Then
 
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Flap, 1) = CType(G2EleToFlap.nudEle2FlapUp.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Flap, 0) = CType(G2EleToFlap.nudEle2FlapDown.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Aileron, 1) = CType(G2EleToFlap.nudAilUp.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Elevator_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Aileron, 0) = CType(G2EleToFlap.nudAilDown.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                        clsMemoryBase.MixerChannel.Flap__Pitch, 1) = CType(G2EleToFlap.nudEle2FlapUp.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                        clsMemoryBase.MixerChannel.Flap__Pitch, 0) = CType(G2EleToFlap.nudEle2FlapDown.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                        clsMemoryBase.MixerChannel.Aileron, 1) = CType(G2EleToFlap.nudAilUp.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.EleToFlp, _
+                                        clsMemoryBase.MixerChannel.Aileron, 0) = CType(G2EleToFlap.nudAilDown.Value, Int16)
                 ' The Byte conversions here and for the butterfly delay and preset throw outside 0
                 ' to 255. For example, 256 ends the save in the outer Catch.
                 ModelMemory.G2_EleToFlpRange = CType(G2EleToFlap.nudRange.Value, Byte)
                 If ModelMemory.btG2_EleToFlpSwitch > -1 Then
                     ' The Toggle switch type is passed here. The aileron-to-flap and
                     ' flap-to-aileron switches below use the call without a type.
-                    ModelMemory.G2_EleToFlpSwitch = ModelMemory.GetSwitchValue(G2EleToFlap.stkEle2Flap.Switch, G2EleToFlap.stkEle2Flap.SwitchPos, clsMemoryBase.SwitchTypes.Toggle)
+                    ModelMemory.G2_EleToFlpSwitch = ModelMemory.GetSwitchValue(G2EleToFlap.stkEle2Flap.Switch, G2EleToFlap.stkEle2Flap.SwitchPos, clsMemoryBase.SwitchTypes.Normal)
                 End If
 
             End If
 
             'V-Tail
-            ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.V_Tail) = G2VTail.chkVTail.Checked
+            ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.VTail) = G2VTail.chkVTail.Checked
             If G2VTail.chkVTail.Checked Then
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                        clsMemoryBase.clsTXMixRows.Elevator, 0) = CType(G2VTail.nudVTailEle1.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                        clsMemoryBase.clsTXMixRows.Elevator2, 0) = CType(G2VTail.nudVTailEle2.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                        clsMemoryBase.clsTXMixRows.Rudder, 0) = CType(G2VTail.nudVTailRud1.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.V_Tail, _
-                                        clsMemoryBase.clsTXMixRows.Rudder2, 0) = CType(G2VTail.nudVTailRud2.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                        clsMemoryBase.MixerChannel.Elevator, 0) = CType(G2VTail.nudVTailEle1.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                        clsMemoryBase.MixerChannel.Elevator2, 0) = CType(G2VTail.nudVTailEle2.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                        clsMemoryBase.MixerChannel.Rudder, 0) = CType(G2VTail.nudVTailRud1.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.VTail, _
+                                        clsMemoryBase.MixerChannel.Rudder2, 0) = CType(G2VTail.nudVTailRud2.Value, Int16)
             End If
 
             'Butterflies
-            ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Butterfly) = G2Butterfly.chkGliderBFEn.Checked
+            ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.Butterfly) = G2Butterfly.chkGliderBFEn.Checked
             ' Unlike the mixes above, the butterfly values are written whether or not the box is
             ' checked.
-            ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                                    clsMemoryBase.clsTXMixRows.Aileron, 0) = CType(G2Butterfly.nudGliderBFAileron.Value, Int16)
-            ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                                    clsMemoryBase.clsTXMixRows.Elevator, 0) = CType(G2Butterfly.nudGliderBFElevator.Value, Int16)
-            ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                                    clsMemoryBase.clsTXMixRows.Flap, 0) = CType(G2Butterfly.nudGliderBFFlap.Value, Int16)
-            ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Butterfly, _
-                            clsMemoryBase.clsTXMixRows.Aileron2, 0) = CType(G2Butterfly.nudGliderBFAileron2.Value, Int16)
+            ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                                    clsMemoryBase.MixerChannel.Aileron, 0) = CType(G2Butterfly.nudGliderBFAileron.Value, Int16)
+            ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                                    clsMemoryBase.MixerChannel.Elevator, 0) = CType(G2Butterfly.nudGliderBFElevator.Value, Int16)
+            ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                                    clsMemoryBase.MixerChannel.Flap__Pitch, 0) = CType(G2Butterfly.nudGliderBFFlap.Value, Int16)
+            ModelMemory.G2_MixValue(clsMemoryBase.MixerType.Butterfly, _
+                            clsMemoryBase.MixerChannel.Aileron2, 0) = CType(G2Butterfly.nudGliderBFAileron2.Value, Int16)
             ModelMemory.G2_ButterflyElevatorDelay = CType(G2Butterfly.nudGliderBFEleDelay.Value, Byte)
             ModelMemory.G2_ButterflyPreset = CType(G2Butterfly.nudGliderBFPreset.Value, Byte)
 
@@ -357,7 +357,7 @@ Public Class tabGliderType2
 
             ' A proportional control has no position, so Nothing is passed for it. SelectedItem is
             ' Nothing when the combo has no selection.
-            ModelMemory.G2_StartOffsetControl = ModelMemory.GetSwitchValue(G2StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Proportional)
+            ModelMemory.G2_StartOffsetControl = ModelMemory.GetSwitchValue(G2StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr)
 
 
             'Speed Offset
@@ -369,22 +369,22 @@ Public Class tabGliderType2
                 ModelMemory.G2_SpeedOffsetFlap1 = CType(G2SpeedOffset.nudFlap1.Value, Int16)
                 ModelMemory.G2_SpeedOffsetAileron2 = CType(G2SpeedOffset.NudAileron2.Value, Int16)
             End If
-            ModelMemory.G2_SpeedOffsetControl = ModelMemory.GetSwitchValue(G2SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Proportional)
+            ModelMemory.G2_SpeedOffsetControl = ModelMemory.GetSwitchValue(G2SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr)
 
             'Aileron to Flap
             If ModelMemory.btG2_AilToFlapEnable > -1 Then
                 ' This write is guarded by the same flag FillData tests. A memory without this mix
                 ' therefore keeps its stored values and switch, and the flap-to-aileron block
                 ' below does the same.
-                ModelMemory.G2_MixEnable(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap) = G2AilToFlap.chkEnable.Checked
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Flap, 1) = CType(G2AilToFlap.nudFlap1L.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Flap, 0) = CType(G2AilToFlap.nudFlap1R.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Flap2, 1) = CType(G2AilToFlap.nudFlap2L.Value, Int16)
-                ModelMemory.G2_MixValue(clsMemoryBase.clsTXMixTypes.Aileron_To_Flap, _
-                                        clsMemoryBase.clsTXMixRows.Flap2, 0) = CType(G2AilToFlap.nudFlap2R.Value, Int16)
+                ModelMemory.G2_MixEnable(clsMemoryBase.MixerType.AilToFlap) = G2AilToFlap.chkEnable.Checked
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                        clsMemoryBase.MixerChannel.Flap__Pitch, 1) = CType(G2AilToFlap.nudFlap1L.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                        clsMemoryBase.MixerChannel.Flap__Pitch, 0) = CType(G2AilToFlap.nudFlap1R.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                        clsMemoryBase.MixerChannel.Flap2, 1) = CType(G2AilToFlap.nudFlap2L.Value, Int16)
+                ModelMemory.G2_MixValue(clsMemoryBase.MixerType.AilToFlap, _
+                                        clsMemoryBase.MixerChannel.Flap2, 0) = CType(G2AilToFlap.nudFlap2R.Value, Int16)
                 ModelMemory.G2_AilToFlapSwitch = ModelMemory.GetSwitchValue(G2AilToFlap.Switch.Switch, G2AilToFlap.Switch.SwitchPos)
             End If
 

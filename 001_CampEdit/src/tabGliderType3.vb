@@ -46,7 +46,7 @@ Public Class tabGliderType3
         ' A value of -1 means this memory has no switch for the mix, so the switch control is
         ' disabled.
         If ModelMemory.btG3_AilToFlapSwitch > -1 Then
-          G3AilToFlap.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.G3_AilToFlpSwitch, TX.clsMemoryBase.SwitchTypes.FctSwitch)
+          G3AilToFlap.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.G3_AilToFlpSwitch, TX.clsMemoryBase.SwitchTypes.Normal)
           G3AilToFlap.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(ModelMemory.G3_AilToFlpSwitch)
           G3AilToFlap.Switch.Enabled = True
         Else
@@ -66,7 +66,7 @@ Public Class tabGliderType3
         Catch
         End Try
         If ModelMemory.btG3_EleToFlpSwitch > -1 Then
-          G3EleToFlap.stkEle2Flap.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.G3_EleToFlpSwitch, TX.clsMemoryBase.SwitchTypes.FctSwitch)
+          G3EleToFlap.stkEle2Flap.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.G3_EleToFlpSwitch, TX.clsMemoryBase.SwitchTypes.Normal)
           G3EleToFlap.stkEle2Flap.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(ModelMemory.G3_EleToFlpSwitch)
           G3EleToFlap.stkEle2Flap.Enabled = True
         Else
@@ -157,7 +157,7 @@ Public Class tabGliderType3
         ModelMemory.G3_MixValue(512, 5, 0) = G3AilToFlap.nudFlap1R.Value
         ModelMemory.G3_MixValue(512, 13, 1) = G3AilToFlap.nudFlap2L.Value
         ModelMemory.G3_MixValue(512, 13, 0) = G3AilToFlap.nudFlap2R.Value
-        If ModelMemory.btG3_AilToFlapSwitch > -1 Then ModelMemory.G3_AilToFlpSwitch = ModelMemory.GetSwitchValue(G3AilToFlap.Switch.Switch, G3AilToFlap.Switch.SwitchPos, TX.clsMemoryBase.SwitchTypes.FctSwitch, False)
+        If ModelMemory.btG3_AilToFlapSwitch > -1 Then ModelMemory.G3_AilToFlpSwitch = ModelMemory.GetSwitchValue(G3AilToFlap.Switch.Switch, G3AilToFlap.Switch.SwitchPos, TX.clsMemoryBase.SwitchTypes.Normal, False)
       End If
       ModelMemory.G3_MixEnable(64) = G3EleToFlap.chkEle2Flap.Checked
       If G3EleToFlap.chkEle2Flap.Checked Then
@@ -166,7 +166,7 @@ Public Class tabGliderType3
         ModelMemory.G3_MixValue(64, 0, 1) = G3EleToFlap.nudAilUp.Value
         ModelMemory.G3_MixValue(64, 0, 0) = G3EleToFlap.nudAilDown.Value
         ModelMemory.G3_ElevToFlapRange = G3EleToFlap.nudRange.Value
-        If ModelMemory.btG3_EleToFlpSwitch > -1 Then ModelMemory.G3_EleToFlpSwitch = ModelMemory.GetSwitchValue(G3EleToFlap.stkEle2Flap.Switch, G3EleToFlap.stkEle2Flap.SwitchPos, TX.clsMemoryBase.SwitchTypes.FctSwitch, False)
+        If ModelMemory.btG3_EleToFlpSwitch > -1 Then ModelMemory.G3_EleToFlpSwitch = ModelMemory.GetSwitchValue(G3EleToFlap.stkEle2Flap.Switch, G3EleToFlap.stkEle2Flap.SwitchPos, TX.clsMemoryBase.SwitchTypes.Normal, False)
       End If
       ModelMemory.G3_MixEnable(8) = G3VTail.chkVTail.Checked
       If G3VTail.chkVTail.Checked Then

@@ -29,7 +29,7 @@ Public Class tabHELI
             'Throttle Cut
 
             Me.H_ThrottleCut.chkEnable.Checked = ModelMemory.ThrottleCutEnable
-            Me.H_ThrottleCut.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.ThrottleCutSwitch, TX.clsMemoryBase.SwitchTypes.twoPos)
+            Me.H_ThrottleCut.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.ThrottleCutSwitch, TX.clsMemoryBase.SwitchTypes.Normal)
             Me.H_ThrottleCut.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(ModelMemory.ThrottleCutSwitch)
             Me.H_ThrottleCut.Switch.StickPos = ModelMemory.ThrottleCutStickPosition
             Me.H_ThrottleCut.nudValue.Value = ModelMemory.ThrottleCutOffset
@@ -37,7 +37,7 @@ Public Class tabHELI
             'Throttle Hold
 
             Me.H_ThrottleHold.chkEnable.Checked = ModelMemory.H_IdleUpEnable(5)
-            Me.H_ThrottleHold.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.H_ThrottleHoldSwitch, TX.clsMemoryBase.SwitchTypes.twoPos)
+            Me.H_ThrottleHold.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.H_ThrottleHoldSwitch, TX.clsMemoryBase.SwitchTypes.Normal)
             Me.H_ThrottleHold.Switch.SwitchPos = ModelMemory.GetSwitchPositionTextForValue(ModelMemory.H_ThrottleHoldSwitch)
 
             Me.H_ThrottleHold.nudValue.Value = ModelMemory.H_ThrottleHoldPosition
@@ -53,7 +53,7 @@ Public Class tabHELI
 
                 If ModelMemory.btH_HoverThrottleControl > -1 Then
                     Me.HoverThrottle.pnlVR.Enabled = True
-                    Me.HoverThrottle.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_HoverThrottleControl, TX.clsMemoryBase.SwitchTypes.slideVR)
+                    Me.HoverThrottle.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_HoverThrottleControl, TX.clsMemoryBase.SwitchTypes.Vr)
                     Me.HoverThrottle.chkIdle.Checked = ModelMemory.H_HoverThrottleMode
                 End If
                 Me.HoverThrottle.Filling = False
@@ -67,7 +67,7 @@ Public Class tabHELI
 
                 If ModelMemory.btH_HoverPitchControl > -1 Then
                     Me.HoverPitch.pnlVR.Enabled = True
-                    Me.HoverPitch.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_HoverPitchControl, TX.clsMemoryBase.SwitchTypes.slideVR)
+                    Me.HoverPitch.cboVR.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_HoverPitchControl, TX.clsMemoryBase.SwitchTypes.Vr)
                     Me.HoverPitch.chkIdle.Checked = ModelMemory.H_HoverPitchMode
                 End If
                 Me.HoverPitch.Filling = False
@@ -90,8 +90,8 @@ Public Class tabHELI
             If Me.PitchLimit.Enabled Then
                 ' False selects the L controls and True the H ones, in both FillData and
                 ' GetChanges.
-                Me.PitchLimit.cbSWL.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_PitchLimitControl(False), TX.clsMemoryBase.SwitchTypes.slideVR)
-                Me.PitchLimit.cbSWH.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_PitchLimitControl(True), TX.clsMemoryBase.SwitchTypes.slideVR)
+                Me.PitchLimit.cbSWL.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_PitchLimitControl(False), TX.clsMemoryBase.SwitchTypes.Vr)
+                Me.PitchLimit.cbSWH.SelectedItem = ModelMemory.GetTextForSwitchValue(ModelMemory.H_PitchLimitControl(True), TX.clsMemoryBase.SwitchTypes.Vr)
             End If
             Me.PitchLimit.Filling = False
 
@@ -350,8 +350,8 @@ Public Class tabHELI
                 ' H_GovChannel8 is True. GetChanges must use the same mapping.
                 If ModelMemory.H_GovLimit Then Me.Governor.dudLimit.SelectedIndex = 1 Else Me.Governor.dudLimit.SelectedIndex = 0
                 If ModelMemory.H_GovChannel8 Then Me.Governor.dudChannel.SelectedIndex = 0 Else Me.Governor.dudChannel.SelectedIndex = 1
-                Me.Governor.scSwitch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.H_GovSwitch, TX.clsMemoryBase.SwitchTypes.twoPos)
-                Me.Governor.scCutSwitch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.H_GovCutSwitch, TX.clsMemoryBase.SwitchTypes.twoPos)
+                Me.Governor.scSwitch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.H_GovSwitch, TX.clsMemoryBase.SwitchTypes.Normal)
+                Me.Governor.scCutSwitch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.H_GovCutSwitch, TX.clsMemoryBase.SwitchTypes.Normal)
 
                 For i As Integer = 0 To 4
                     Me.Governor(i) = ModelMemory.H_GovValue(i)
@@ -418,7 +418,7 @@ Public Class tabHELI
                 Me.ctlGyro.rbGyro.Checked = ModelMemory.GyroGYMode
                 Me.ctlGyro.rbStandard.Checked = Not ModelMemory.GyroGYMode
                 Me.ctlGyro.Channel = ModelMemory.GyroChannel
-                Me.ctlGyro.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.GyroSwitch, TX.clsMemoryBase.SwitchTypes.twoPos)
+                Me.ctlGyro.Switch.Switch = ModelMemory.GetTextForSwitchValue(ModelMemory.GyroSwitch, TX.clsMemoryBase.SwitchTypes.Normal)
                 For x As Integer = 0 To ModelMemory.GyroValuesCount - 1
                     Me.ctlGyro.GyroValue(x) = ModelMemory.GyroValue(x)
                 Next
@@ -446,7 +446,7 @@ Public Class tabHELI
             ' Throttle hold enable lives in idle-up enable slot 5. The throttle-curve loop below
             ' cannot overwrite it, because that graph never holds slot 5.
             ModelMemory.H_IdleUpEnable(5) = Me.H_ThrottleHold.chkEnable.Checked
-            ModelMemory.H_ThrottleHoldSwitch = ModelMemory.GetSwitchValue(Me.H_ThrottleHold.Switch.Switch, Me.H_ThrottleHold.Switch.SwitchPos, TX.clsMemoryBase.SwitchTypes.twoPos, False)
+            ModelMemory.H_ThrottleHoldSwitch = ModelMemory.GetSwitchValue(Me.H_ThrottleHold.Switch.Switch, Me.H_ThrottleHold.Switch.SwitchPos, TX.clsMemoryBase.SwitchTypes.Normal, False)
             ModelMemory.H_ThrottleHoldPosition = Convert.ToByte(Me.H_ThrottleHold.nudValue.Value)
 
             'Hover Throttle
@@ -456,7 +456,7 @@ Public Class tabHELI
             ' pattern.
             If ModelMemory.H_HoverThrottleEnable Then
                 ModelMemory.H_HoverThrottleRate = Convert.ToInt16(Me.HoverThrottle.nudRate.Value)
-                ModelMemory.H_HoverThrottleControl = ModelMemory.GetSwitchValue(Me.HoverThrottle.cboVR.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.slideVR, False)
+                ModelMemory.H_HoverThrottleControl = ModelMemory.GetSwitchValue(Me.HoverThrottle.cboVR.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.Vr, False)
                 ModelMemory.H_HoverThrottleMode = Me.HoverThrottle.chkIdle.Checked
             End If
 
@@ -464,7 +464,7 @@ Public Class tabHELI
             ModelMemory.H_HoverPitchEnable = Me.HoverPitch.chkEnable.Checked
             If ModelMemory.H_HoverPitchEnable Then
                 ModelMemory.H_HoverPitchRate = Convert.ToInt16(Me.HoverPitch.nudRate.Value)
-                ModelMemory.H_HoverPitchControl = ModelMemory.GetSwitchValue(Me.HoverPitch.cboVR.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.slideVR, False)
+                ModelMemory.H_HoverPitchControl = ModelMemory.GetSwitchValue(Me.HoverPitch.cboVR.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.Vr, False)
                 ModelMemory.H_HoverPitchMode = Me.HoverPitch.chkIdle.Checked
             End If
 
@@ -556,13 +556,13 @@ Public Class tabHELI
             Next
 
             If Me.PitchLimit.Enabled Then
-                ModelMemory.H_PitchLimitControl(False) = ModelMemory.GetSwitchValue(Me.PitchLimit.cbSWL.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.slideVR, False)
-                ModelMemory.H_PitchLimitControl(True) = ModelMemory.GetSwitchValue(Me.PitchLimit.cbSWH.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.slideVR, False)
+                ModelMemory.H_PitchLimitControl(False) = ModelMemory.GetSwitchValue(Me.PitchLimit.cbSWL.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.Vr, False)
+                ModelMemory.H_PitchLimitControl(True) = ModelMemory.GetSwitchValue(Me.PitchLimit.cbSWH.SelectedItem, Nothing, TX.clsMemoryBase.SwitchTypes.Vr, False)
             End If
 
             ModelMemory.ThrottleCutEnable = Me.H_ThrottleCut.chkEnable.Checked
             If ModelMemory.ThrottleCutEnable Then
-                ModelMemory.ThrottleCutSwitch = ModelMemory.GetSwitchValue(Me.H_ThrottleCut.Switch.Switch, Me.H_ThrottleCut.Switch.SwitchPos, TX.clsMemoryBase.SwitchTypes.twoPos, False)
+                ModelMemory.ThrottleCutSwitch = ModelMemory.GetSwitchValue(Me.H_ThrottleCut.Switch.Switch, Me.H_ThrottleCut.Switch.SwitchPos, TX.clsMemoryBase.SwitchTypes.Normal, False)
                 ' The stick position is written only when it differs from the stored one.
                 If Me.H_ThrottleCut.Switch.StickPos <> ModelMemory.ThrottleCutStickPosition Then ModelMemory.ThrottleCutStickPosition = Convert.ToByte(Me.H_ThrottleCut.Switch.StickPos)
                 ModelMemory.ThrottleCutOffset = Convert.ToInt16(Me.H_ThrottleCut.nudValue.Value)
@@ -590,8 +590,8 @@ Public Class tabHELI
                 If ModelMemory.H_GovEnable Then
                     ModelMemory.H_GovLimit = Me.Governor.dudLimit.SelectedIndex = 1
                     ModelMemory.H_GovChannel8 = Me.Governor.dudChannel.SelectedIndex = 0
-                    ModelMemory.H_GovSwitch = ModelMemory.GetSwitchValue(Me.Governor.scSwitch.Switch, Nothing, TX.clsMemoryBase.SwitchTypes.twoPos, True)
-                    ModelMemory.H_GovCutSwitch = ModelMemory.GetSwitchValue(Me.Governor.scCutSwitch.Switch, Nothing, TX.clsMemoryBase.SwitchTypes.twoPos, True)
+                    ModelMemory.H_GovSwitch = ModelMemory.GetSwitchValue(Me.Governor.scSwitch.Switch, Nothing, TX.clsMemoryBase.SwitchTypes.Normal, True)
+                    ModelMemory.H_GovCutSwitch = ModelMemory.GetSwitchValue(Me.Governor.scCutSwitch.Switch, Nothing, TX.clsMemoryBase.SwitchTypes.Normal, True)
                     For i As Integer = 0 To 4
                         ModelMemory.H_GovValue(i) = Convert.ToByte(Me.Governor(i))
                     Next
@@ -627,7 +627,7 @@ Public Class tabHELI
                 If Me.ctlGyro.chkEnable.Checked Then
                     ModelMemory.GyroGYMode = Me.ctlGyro.rbGyro.Checked
                     ModelMemory.GyroChannel = Convert.ToByte(Me.ctlGyro.Channel)
-                    ModelMemory.GyroSwitch = ModelMemory.GetSwitchValue(Me.ctlGyro.Switch.Switch, Nothing, TX.clsMemoryBase.SwitchTypes.twoPos, False)
+                    ModelMemory.GyroSwitch = ModelMemory.GetSwitchValue(Me.ctlGyro.Switch.Switch, Nothing, TX.clsMemoryBase.SwitchTypes.Normal, False)
                     For x As Integer = 0 To ModelMemory.GyroValuesCount - 1
                         ModelMemory.GyroValue(x) = Convert.ToByte(Me.ctlGyro.GyroValue(x))
                     Next

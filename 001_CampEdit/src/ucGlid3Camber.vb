@@ -37,7 +37,7 @@ Partial Public Class ucGlid3Camber
       ' block, so the panel is disabled and UpdateMemory writes nothing.
       If _MM.btG3_Camber0AilDown > -1 Then
         Values = New Glid3Camber
-        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber0VRControl), clsMemoryBase.SwitchTypes.VirtualSwitch)
+        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber0VRControl), clsMemoryBase.SwitchTypes.Vr)
         Values.AileronUp = _MM.ShortValue(_MM.btG3_Camber0AilUp)
         Values.AileronDown = _MM.ShortValue(_MM.btG3_Camber0AilDown)
         Values.FlapUp = _MM.ShortValue(_MM.btG3_Camber0FlapUp)
@@ -47,7 +47,7 @@ Partial Public Class ucGlid3Camber
         _Values.Add(Values)
 
         Values = New Glid3Camber
-        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber1VRControl), clsMemoryBase.SwitchTypes.VirtualSwitch)
+        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber1VRControl), clsMemoryBase.SwitchTypes.Vr)
         ' Offset positions are read with ByteValue, while Normal above is read with ShortValue.
         Values.AileronUp = _MM.ByteValue(_MM.btG3_Camber1AilUp)
         Values.AileronDown = _MM.ByteValue(_MM.btG3_Camber1AilDown)
@@ -56,7 +56,7 @@ Partial Public Class ucGlid3Camber
         _Values.Add(Values)
 
         Values = New Glid3Camber
-        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber2VRControl), clsMemoryBase.SwitchTypes.VirtualSwitch)
+        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber2VRControl), clsMemoryBase.SwitchTypes.Vr)
         Values.AileronUp = _MM.ByteValue(_MM.btG3_Camber2AilUp)
         Values.AileronDown = _MM.ByteValue(_MM.btG3_Camber2AilDown)
         Values.FlapUp = _MM.ByteValue(_MM.btG3_Camber2FlapUp)
@@ -64,7 +64,7 @@ Partial Public Class ucGlid3Camber
         _Values.Add(Values)
 
         Values = New Glid3Camber
-        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber3VRControl), clsMemoryBase.SwitchTypes.VirtualSwitch)
+        Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber3VRControl), clsMemoryBase.SwitchTypes.Vr)
         Values.AileronUp = _MM.ByteValue(_MM.btG3_Camber3AilUp)
         Values.AileronDown = _MM.ByteValue(_MM.btG3_Camber3AilDown)
         Values.FlapUp = _MM.ByteValue(_MM.btG3_Camber3FlapUp)
@@ -145,28 +145,28 @@ Partial Public Class ucGlid3Camber
 
     Values = CType(_Values(0), Glid3Camber)
     ' The switch text chosen in cboSwitch is converted back to its stored switch value.
-    _MM.ByteValue(_MM.btG3_Camber0VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.VirtualSwitch, False)
+    _MM.ByteValue(_MM.btG3_Camber0VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
     _MM.ShortValue(_MM.btG3_Camber0AilUp) = Values.AileronUp
     _MM.ShortValue(_MM.btG3_Camber0AilDown) = Values.AileronDown
     _MM.ShortValue(_MM.btG3_Camber0FlapUp) = Values.FlapUp
     _MM.ShortValue(_MM.btG3_Camber0FlapDown) = Values.FlapDown
 
     Values = CType(_Values(1), Glid3Camber)
-    _MM.ByteValue(_MM.btG3_Camber1VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.VirtualSwitch, False)
+    _MM.ByteValue(_MM.btG3_Camber1VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
     _MM.ShortValue(_MM.btG3_Camber1AilUp) = Values.AileronUp
     _MM.ShortValue(_MM.btG3_Camber1AilDown) = Values.AileronDown
     _MM.ShortValue(_MM.btG3_Camber1FlapUp) = Values.FlapUp
     _MM.ShortValue(_MM.btG3_Camber1FlapDown) = Values.FlapDown
 
     Values = CType(_Values(2), Glid3Camber)
-    _MM.ByteValue(_MM.btG3_Camber2VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.VirtualSwitch, False)
+    _MM.ByteValue(_MM.btG3_Camber2VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
     _MM.ShortValue(_MM.btG3_Camber2AilUp) = Values.AileronUp
     _MM.ShortValue(_MM.btG3_Camber2AilDown) = Values.AileronDown
     _MM.ShortValue(_MM.btG3_Camber2FlapUp) = Values.FlapUp
     _MM.ShortValue(_MM.btG3_Camber2FlapDown) = Values.FlapDown
 
     Values = CType(_Values(3), Glid3Camber)
-    _MM.ByteValue(_MM.btG3_Camber3VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.VirtualSwitch, False)
+    _MM.ByteValue(_MM.btG3_Camber3VRControl) = _MM.GetSwitchValue(Values.VRControl, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
     _MM.ShortValue(_MM.btG3_Camber3AilUp) = Values.AileronUp
     _MM.ShortValue(_MM.btG3_Camber3AilDown) = Values.AileronDown
     _MM.ShortValue(_MM.btG3_Camber3FlapUp) = Values.FlapUp

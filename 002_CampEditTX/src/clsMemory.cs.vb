@@ -286,7 +286,7 @@ Partial Public MustInherit Class clsMemoryBase
     ''' Builds the encoded byte as control value plus position value, the reverse of the lookups
     ''' above. Control 3 with position &amp;H20 gives &amp;H23. An unknown control gives 0.
     ''' </summary>
-    Public Function GetSwitchValue(ByVal Switch As Object, ByVal Position As Object, ByVal eSwitchType As SwitchTypes, Optional ByVal IgnorePosition As Boolean = False) As Byte
+    Public Function GetSwitchValue(ByVal Switch As Object, ByVal Position As Object, Optional ByVal eSwitchType As SwitchTypes = SwitchTypes.Normal, Optional ByVal IgnorePosition As Boolean = False) As Byte
         Dim PosValue As Byte = 0
         Dim SwitchValue As Byte
         Dim Ctrl As clsControl = Nothing

@@ -258,7 +258,7 @@ Protected bt__ParamAil2Bit As Integer = 1
             Return Not ((Me.Memory(bt__ParamModulationPPM) And 1) = 1)
         End Get
         Set(ByVal value As Boolean)
-            Me.Memory(bt__ParamModulationPPM) = Helper.SetBit(Me.Memory(bt__ParamModulationPPM), MixerType.Standart, value)
+            Me.Memory(bt__ParamModulationPPM) = Helper.SetBit(Me.Memory(bt__ParamModulationPPM), 0, value)
         End Set
     End Property
 #End Region

@@ -48,7 +48,6 @@ Partial Public MustInherit Class clsMemoryBase
         Butterfly = &H100
         AilToFlap = &H200
         ButterflyToEle = &H400
-        Standart = &H1
     End Enum
     Enum SwitchTypes
         Normal = &H0
@@ -79,6 +78,11 @@ Partial Public MustInherit Class clsMemoryBase
         IdleUp3 = 3
         Inverted = 4
         Hold = 5
+    End Enum
+    Enum SnapRollSafetyOptions
+        Off = 0
+        [On] = 1
+        Free = 2
     End Enum
     Enum RateValue
         Normal = 0
