@@ -1,7 +1,7 @@
 Imports System.Drawing.Printing
 Imports System.Threading
 Imports System.Environment
-Imports CampEdit.TX.Base
+Imports CampEdit.TX
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 Imports System.IO
 Imports CampEdit.TX
-Imports CampEdit.TX.Structures
+Imports CampEdit.TX.Helper
 Imports CampEdit.TX.clsMemoryBase.ModelType
 Imports System.Drawing.Printing
 Imports System.Reflection

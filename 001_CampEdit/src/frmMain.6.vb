@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports System.Drawing
 Imports System.Management
-Imports CampEdit.TX.Base
+Imports CampEdit.TX
 Imports System.Threading
 Imports System.Reflection
 

@@ -1,6 +1,6 @@
 Option Explicit On 
 
-Imports TX.TxStatic
+Imports TX.Helper
 
 Public Class ucFlaperon
 
