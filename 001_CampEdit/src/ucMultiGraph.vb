@@ -4,6 +4,10 @@ Imports System.ComponentModel
 Public Class ucMultiGraph
     Inherits CampEdit.ucBase
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Public Event EnableChanged(ByVal index As Integer, ByVal enabled As Boolean)
     Public Event SelectedIndexChanged(ByVal sender As Object, ByVal e As Integer)
 
