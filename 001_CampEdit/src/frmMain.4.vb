@@ -376,7 +376,6 @@ Partial Public Class frmMain
             AddressOf mnuConvertHandler, "/"c)
         End If
 
-        Show = True
         mnuSave.Enabled = Show
         mnuSaveAs.Enabled = Show
         mnuPrint.Enabled = Show

@@ -227,7 +227,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuHelpContents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpContents.Click
-        Help.ShowHelp(Me, HelpProvider1.HelpNamespace)
+        ' The help file lies beside the program. Mono hands a relative name to its viewer as it
+        ' stands, which finds it only when the program was started from its own folder.
+        Help.ShowHelp(Me, IO.Path.Combine(Application.StartupPath, HelpProvider1.HelpNamespace))
     End Sub
 
     Private Sub mnuHelpIndex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpIndex.Click

@@ -177,8 +177,11 @@ Public Class frmMemView
         ' A file's text is not a dump.
         If Memory Is Nothing Then Exit Sub
 
-        Dim Line As Integer = Box.GetLineFromCharIndex(Box.SelectionStart)
-        Dim Column As Integer = Box.SelectionStart - Box.GetFirstCharIndexFromLine(Line)
+        ' Every row ShowMemory writes has the same length, so the caret's row and column follow
+        ' from its position (Mono's GetLineFromCharIndex counts lines from 1, not 0).
+        Dim RowLength As Integer = 5 + 16 * 4 + vbCrLf.Length
+        Dim Line As Integer = Box.SelectionStart \ RowLength
+        Dim Column As Integer = Box.SelectionStart Mod RowLength
         ' A row is 5 characters of address and 4 for each byte: a caret on a byte or just after
         ' it picks that byte.
         Dim Address As Integer = Line * 16 + Math.Min(Math.Max((Column - 6) \ 4, 0), 15)
