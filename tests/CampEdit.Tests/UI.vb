@@ -15,6 +15,8 @@ Public Module UI
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Buttons to press in the next message boxes; when empty, the first button.</summary>
     Public ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>When True, the About splash that frmMain_Load shows is closed at once.</summary>
+    Public CloseSplash As Boolean = True
     ''' <summary>Names to give the next file dialogs; when empty, the dialog is cancelled.</summary>
     Public ReadOnly FileAnswers As New Queue(Of String)
 
@@ -71,6 +73,8 @@ Public Module UI
                 Else
                     CType(Field(f, "buttons"), Button()).First(Function(b) b IsNot Nothing).PerformClick()
                 End If
+            ElseIf t.Name = "frmAbout" AndAlso CloseSplash AndAlso CType(f, frmAbout).Timer1.Enabled Then
+                f.Close()
             ElseIf t.Name = "DialogForm" AndAlso TypeOf Field(f, "owner") Is FileDialog Then
                 Dim fd As FileDialog = CType(Field(f, "owner"), FileDialog)
                 If FileAnswers.Count > 0 Then
