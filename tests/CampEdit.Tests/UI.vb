@@ -19,6 +19,13 @@ Public Module UI
     Public CloseSplash As Boolean = True
     ''' <summary>Names to give the next file dialogs; when empty, the dialog is cancelled.</summary>
     Public ReadOnly FileAnswers As New Queue(Of String)
+    ''' <summary>
+    ''' What to do in the next modal forms of the program's own (frmOptions, frmNotes, ...): each
+    ''' action is run once, on the next one shown, and ends by closing it. When empty, such a form
+    ''' waits.
+    ''' </summary>
+    Public ReadOnly FormAnswers As New Queue(Of Action(Of Form))
+    Private ReadOnly Answered As New HashSet(Of Form)
 
     ''' <summary>Runs the action on the UI thread and waits for it; its exception is thrown here.</summary>
     Public Sub Run(ByVal action As Action)
@@ -83,6 +90,10 @@ Public Module UI
                 Else
                     CType(Field(fd, "cancelButton"), Button).PerformClick()
                 End If
+            ElseIf f.Modal AndAlso FormAnswers.Count > 0 AndAlso Answered.Add(f) Then
+                ' Run from the message loop, not in this tick, so that the message boxes the
+                ' action brings up are answered by the next ticks.
+                f.BeginInvoke(FormAnswers.Dequeue, f)
             End If
         Next
     End Sub

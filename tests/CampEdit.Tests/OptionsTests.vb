@@ -1,0 +1,191 @@
+Imports Microsoft.Win32
+
+''' <summary>
+''' View &gt; Options, the notes of a layout, Help &gt; About and Contents, and the file associations,
+''' from the main window as the program starts it. The settings key is the test host's,
+''' HKCU\Software\SYSALIX\CampEdit.Tests; each test takes out again what it wrote there.
+''' </summary>
+Public Class OptionsTests
+    Private Const T9CAP As String = "T9CAP/T9CHP, ID=0701, DLL=CampEdit.TX.Base"
+    Private Shared ReadOnly Settings() As String = {"AutoUpdate", "OpenLastFile", "DisplayImages", "TestModule", "PrintGraphs", "PrintMarginL", "PrintMarginR", "PrintMarginT", "PrintMarginB", "Landscape"}
+
+    <Fact>
+    Public Sub OptionsRoundTripThroughTheRegistryAndAnUntickedLayoutOpensNoFile()
+        Dim name As String = Campac(&H701, {"CUB"}, {0})
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Dim key As RegistryKey = UI.Field(f, "_RegKey")
+                   Try
+                       UI.FormAnswers.Enqueue(Sub(d As frmOptions)
+                                                  d.chkImages.Checked = False
+                                                  d.nudMarginL.Value = 40
+                                                  d.rbPortrait.Checked = True
+                                                  d.clbTXs.SetItemChecked(d.clbTXs.Items.IndexOf(T9CAP), False)
+                                                  d.cmdCheckUpdate.PerformClick()
+                                                  d.cmdDownload.PerformClick()
+                                                  d.btnOkay.PerformClick()
+                                              End Sub)
+                       UI.Invoke(f, "mnuOptions_Click", f, EventArgs.Empty)
+                       Assert.Contains(UI.Messages, Function(m) m.EndsWith(": " & Info.LatestVersion))
+                       Assert.Contains(Errors._Error & ": " & Errors.DownloadFailed, UI.Messages)
+                       Assert.False(Constants.ShowImages)
+
+                       Dim shown As String = Nothing
+                       UI.FormAnswers.Enqueue(Sub(d As frmOptions)
+                                                  shown = d.chkImages.Checked & " " & d.nudMarginL.Value & " " & d.rbLandscape.Checked & " " & d.clbTXs.GetItemChecked(d.clbTXs.Items.IndexOf(T9CAP))
+                                                  d.chkAutoUpdate.Checked = False
+                                                  d.btnCancel.PerformClick()
+                                              End Sub)
+                       UI.Invoke(f, "mnuOptions_Click", f, EventArgs.Empty)
+                       Assert.Equal("False 40 False False", shown)
+                       Assert.True(CBool(key.GetValue("AutoUpdate", True)), "Cancel writes nothing")
+
+                       OpenFile(f, name)
+                       Assert.Contains(Info.TXType & " 0701 " & Warnings.NotSupportedOrDisabled, UI.Messages.Last)
+                       Assert.Equal(0, f.cbMemories.Items.Count)
+                   Finally
+                       f.Close()
+                       For Each value As String In Settings.Concat({T9CAP})
+                           key.DeleteValue(value, False)
+                       Next
+                       Loader.LoadTXTypes(Application.StartupPath, key)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpenLastFileOffOpensNothingAtStart()
+        Dim name As String = Campac(&H701, {"CUB"}, {0})
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Dim key As RegistryKey = UI.Field(f, "_RegKey")
+                   Try
+                       OpenFile(f, name)
+                       f.Close()
+                       f = StartMain()
+                       Assert.Equal(name, f.sbpFilename.Text)
+                       UI.FormAnswers.Enqueue(Sub(d As frmOptions)
+                                                  d.chkOpenLast.Checked = False
+                                                  d.btnOkay.PerformClick()
+                                              End Sub)
+                       UI.Invoke(f, "mnuOptions_Click", f, EventArgs.Empty)
+                       f.Close()
+                       f = StartMain()
+                       Assert.Equal("", f.sbpFilename.Text)
+                       Assert.Null(UI.Field(f, "_Memory"))
+                   Finally
+                       f.Close()
+                       For Each value As String In Settings
+                           key.DeleteValue(value, False)
+                       Next
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The T8UAP and T8UAFS layouts carry notes, the T9CAP none. Told not to show them again, the
+    ''' notes of one layout no longer come up when its file is opened; another's still do.
+    ''' </summary>
+    <Fact>
+    Public Sub NotesOfALayoutShowUntilToldNotTo()
+        Dim t8uap As String = Campac(&H400, {"CUB"}, {0})
+        Dim t8uafs As String = Campac(&H402, {"CUB"}, {0})
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Dim key As RegistryKey = UI.Field(f, "_RegKey")
+                   Try
+                       Dim notes As New List(Of String)
+                       UI.FormAnswers.Enqueue(Sub(d As frmOptions)
+                                                  d.clbTXs.SelectedIndex = d.clbTXs.Items.IndexOf(T9CAP)
+                                                  notes.Add("T9CAP " & d.btnNotes.Enabled)
+                                                  d.clbTXs.SelectedIndex = d.clbTXs.Items.IndexOf("T8UAP, ID=0400, DLL=CampEdit.TX.Base")
+                                                  d.btnNotes.PerformClick()
+                                                  d.btnCancel.PerformClick()
+                                              End Sub)
+                       UI.FormAnswers.Enqueue(Sub(d As frmNotes)
+                                                  notes.Add(d.lblInfoLbl.Text & ": " & d.Note)
+                                                  d.chkDontShow.Checked = True
+                                                  d.btnOk.PerformClick()
+                                              End Sub)
+                       UI.Invoke(f, "mnuOptions_Click", f, EventArgs.Empty)
+
+                       Dim opened As New List(Of String)
+                       UI.FormAnswers.Enqueue(Sub(d As frmNotes)
+                                                  opened.Add(d.Note)
+                                                  d.btnOk.PerformClick()
+                                              End Sub)
+                       OpenFile(f, t8uap)
+                       Assert.Empty(opened)
+                       OpenFile(f, t8uafs)
+                       Assert.Equal({"T9CAP False", Words.Notes4TX & " T8UAP, ID=0400, DLL=CampEdit.TX.Base: Glider routines incomplete"}, notes)
+                       Assert.Equal({"Dual rates and expo values may be incorrect, glider routines incomplete"}, opened)
+                   Finally
+                       UI.FormAnswers.Clear()
+                       f.Close()
+                       ' The recent files go too: the next start would open the last one and bring
+                       ' up its notes.
+                       For Each value As String In key.GetValueNames.Where(Function(v) v.StartsWith("Warn") OrElse v.StartsWith("File"))
+                           key.DeleteValue(value)
+                       Next
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutFromTheHelpMenuStaysUntilOK()
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Try
+                       Dim timer As Boolean = True
+                       UI.FormAnswers.Enqueue(Sub(d As frmAbout)
+                                                  timer = d.Timer1.Enabled
+                                                  d.btnOk.PerformClick()
+                                              End Sub)
+                       UI.Invoke(f, "mnuAbout_Click", f, EventArgs.Empty)
+                       Assert.False(timer)
+                   Finally
+                       f.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Mono starts the viewer MONO_HELP_VIEWER names with the help file as its argument; here the
+    ''' viewer writes down what it was given. The test runs in another folder than the program's.
+    ''' </summary>
+    <Fact>
+    Public Sub HelpContentsOpensTheHelpFileBesideTheProgram()
+        Dim viewer As String = Path.Combine(Path.GetTempPath, "campedit-help-viewer")
+        Dim given As String = viewer & ".out"
+        File.Delete(given)
+        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > " & given & vbLf)
+        Process.Start("chmod", "+x " & viewer).WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   UI.Invoke(f, "mnuHelpContents_Click", f, EventArgs.Empty)
+                   f.Close()
+               End Sub)
+        Dim until As Date = Date.Now.AddSeconds(10)
+        Do Until File.Exists(given) AndAlso File.ReadAllText(given).EndsWith(vbLf) OrElse Date.Now > until
+            Threading.Thread.Sleep(100)
+        Loop
+        Dim help As String = File.ReadAllText(given).Trim
+        Assert.Equal(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CampEdit.htm"), help)
+        Assert.Contains("<title>CampEdit Help</title>", File.ReadAllText(help))
+    End Sub
+
+    <Fact>
+    Public Sub StartWritesTheFileAssociations()
+        For Each k As String In {".cmp", ".cml", "CAMpEditFilecmp", "CAMpEditFilecml"}
+            Registry.ClassesRoot.DeleteSubKeyTree(k, False)
+        Next
+        UI.Run(Sub() StartMain().Close())
+        Dim exe As String = """" & Application.ExecutablePath & """"
+        Dim hkcr As Func(Of String, Object) = Function(k) Registry.ClassesRoot.OpenSubKey(k)?.GetValue("")
+        Assert.Equal(New Object() {"CAMpEditFilecmp", "CAMPac Editor File", "Open", exe & " ""%1""", exe & ",0"},
+                     New Object() {hkcr(".cmp"), hkcr("CAMpEditFilecmp"), hkcr("CAMpEditFilecmp\Shell"), hkcr("CAMpEditFilecmp\Shell\Open\Command"), hkcr("CAMpEditFilecmp\DefaultIcon")})
+        Assert.Equal(New Object() {"CAMpEditFilecml", "CAMPac Model File", Nothing, exe & ",0"},
+                     New Object() {hkcr(".cml"), hkcr("CAMpEditFilecml"), hkcr("CAMpEditFilecml\Shell"), hkcr("CAMpEditFilecml\DefaultIcon")})
+    End Sub
+End Class

@@ -1,0 +1,129 @@
+''' <summary>
+''' View &gt; Memory Map, View &gt; File and Compare, opened from the toolbar of the main window on a
+''' made T9CAP file: models "CUB" (Acro) and "ASW28" (glider) of 330 bytes each from address 10, in
+''' 672 bytes.
+''' </summary>
+Public Class ViewsTests
+    Private Shared ReadOnly Models() As String = {"CUB", "ASW28"}
+    Private Shared ReadOnly Types() As Byte = {0, 1}
+
+    <Fact>
+    Public Sub MemoryMapShowsTheBytesAndNamesTheModelAndSetting()
+        Dim name As String = Campac(&H701, Models, Types)
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Try
+                       OpenFile(f, name)
+                       ClickTool(f, f.tbbViewMemoryMap)
+                       Dim v As frmMemView = LastView()
+                       Assert.Equal("0000:  00  00  07  01  00  00  00  00  00  00  00  00  00  00  43  55", v.txtMainMemory.Lines(0))
+                       Assert.Equal(42, v.txtMainMemory.Lines.Length)
+                       ' The second model starts at 10 + 330 = &H154; its name 4 bytes on.
+                       Assert.Equal("0x0158 = 0x41   Model 2 - ASW28 (ModelName)", StatusAt(v, v.txtMainMemory, &H158))
+                       v.Close()
+                   Finally
+                       f.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BytesOutsideTheModelsOrOfNoSettingOrOfNoKnownLayoutAreSaidSo()
+        Dim name As String = Campac(&H701, Models, Types)
+        Dim unknown As String = Campac(&H701, Models, Types, Sub(m) m(2) = &H9)
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Try
+                       OpenFile(f, name)
+                       ClickTool(f, f.tbbViewMemoryMap)
+                       Dim v As frmMemView = LastView()
+                       Assert.EndsWith(Warnings.NotWithinModel & " (TXType)", StatusAt(v, v.txtMainMemory, 2))
+                       ' The models end at 10 + 2 * 330 = &H29E.
+                       Assert.EndsWith(Warnings.NotWithinModel, StatusAt(v, v.txtMainMemory, &H29F))
+                       Assert.EndsWith("Model 2 - ASW28: " & Warnings.UnknownSetting, StatusAt(v, v.txtMainMemory, &H29D))
+                       v.Close()
+
+                       OpenFile(f, unknown)
+                       ClickTool(f, f.tbbViewMemoryMap)
+                       v = LastView()
+                       Assert.EndsWith(Warnings.UnknownMemoryFormat, StatusAt(v, v.txtMainMemory, &H20))
+                       v.Close()
+                   Finally
+                       f.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ViewFileShowsTheFileAsOnDiskOrNothingWithoutOne()
+        Dim name As String = Campac(&H701, Models, Types)
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Try
+                       OpenFile(f, name)
+                       ClickTool(f, f.tbbViewFile)
+                       Dim v As frmMemView = LastView()
+                       Assert.Equal("File: " & Path.GetFileName(name), v.Text)
+                       Assert.Equal(File.ReadAllText(name), v.txtMainMemory.Text)
+                       v.Close()
+
+                       ' Memory read from a module has no file yet.
+                       f.sbpFilename.Text = ""
+                       ClickTool(f, f.tbbViewFile)
+                       v = LastView()
+                       Assert.Equal(Warnings.NothingToDisplay, v.txtMainMemory.Text)
+                       v.Close()
+                   Finally
+                       f.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CompareShowsBothMemoriesWithTheDifferingBytesMarked()
+        Dim name As String = Campac(&H701, Models, Types)
+        Dim other As String = Campac(&H701, Models, Types, Sub(m)
+                                                               m(&H21) = &HFF
+                                                               m(&H100) = &H55
+                                                           End Sub)
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Try
+                       OpenFile(f, name)
+                       UI.FileAnswers.Enqueue(other)
+                       ClickTool(f, f.tbbCompare)
+                       Dim v As frmMemView = LastView()
+                       Assert.True(v.txtCompareMemory.Visible)
+                       For Each box As TextBox In {v.txtMainMemory, v.txtCompareMemory}
+                           Assert.Equal(New String() {"0020:  00 *" & If(box Is v.txtMainMemory, "00", "FF"), "0100: *" & If(box Is v.txtMainMemory, "00  00", "55  00")},
+                                        box.Lines.Where(Function(l) l.Contains("*")).Select(Function(l) l.Substring(0, 13)).ToArray)
+                       Next
+                       ' The file compared with is not the one open.
+                       Assert.Equal(name, f.sbpFilename.Text)
+                       v.Close()
+                   Finally
+                       f.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Once the file is closed there is no memory to map or compare: the views were left on and
+    ''' Memory Map ended the program (a NullReferenceException in the menu handler).
+    ''' </summary>
+    <Fact>
+    Public Sub ClosingTheFileTurnsTheMemoryViewsOff()
+        Dim name As String = Campac(&H701, Models, Types)
+        UI.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   Try
+                       OpenFile(f, name)
+                       Assert.True(f.tbbViewMemoryMap.Enabled)
+                       UI.Invoke(f, "mnuClose_Click", f, EventArgs.Empty)
+                       Assert.False(f.mnuViewMemoryMap.Enabled Or f.tbbViewMemoryMap.Enabled Or f.mnuCompare.Enabled Or f.tbbCompare.Enabled)
+                   Finally
+                       f.Close()
+                   End Try
+               End Sub)
+    End Sub
+End Class
