@@ -1,5 +1,6 @@
 ' Stand-in for the USB library calls (libusb) that release and close the CAMPac interface when
-' the program ends. There is no USB device here: see hhInterface.vb for the interface itself.
+' the program ends. There is no USB device here: see hhInterface.vb for the interface itself;
+' closing its handle makes it answer no more until it is opened again.
 
 Friend Class USBRoutines
 
@@ -8,6 +9,7 @@ Friend Class USBRoutines
     End Function
 
     Friend Shared Function usb_close(ByVal dev As IntPtr) As Integer
+        hhInterface.Close()
         Return 0
     End Function
 

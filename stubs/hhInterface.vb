@@ -3,7 +3,8 @@
 ' what the program writes can be read back. No variable or no such file: no interface. An empty
 ' file: an interface with no module. The file's length gives the module's size: a 32 KiB file is
 ' a 256k module holding four banks of 8 KiB. The bank, the module's power and the LED are kept
-' here. A write the file refuses fails as a write to the module would.
+' here. A write the file refuses fails as a write to the module would. A handle closed with
+' USBRoutines.usb_close no longer answers until GetUSBDevice opens the interface again.
 Imports System.IO
 
 ''' <summary>
@@ -19,6 +20,8 @@ Friend Class hhInterface
 
     Private Const BankSize As Integer = 8192
 
+    ' Set by GetUSBDevice, cleared by Close
+    Private Shared _Open As Boolean
     Private Shared _Bank As Integer = 1
     Private Shared _Power As Boolean = True
     ' 0 off; 1 and 2 are the LED's two colours
@@ -29,7 +32,7 @@ Friend Class hhInterface
     End Function
 
     Private Shared Function Attached() As Boolean
-        Return hhUSB <> IntPtr.Zero AndAlso File.Exists(FileName)
+        Return _Open AndAlso hhUSB <> IntPtr.Zero AndAlso File.Exists(FileName)
     End Function
 
     ''' <summary>
@@ -55,8 +58,16 @@ Friend Class hhInterface
     Friend Shared Function GetUSBDevice() As IntPtr
         If Not File.Exists(FileName) Then Return IntPtr.Zero
         _Power = True
+        _Open = True
         Return New IntPtr(1)
     End Function
+
+    ''' <summary>
+    ''' Closes the interface's handle (USBRoutines.usb_close).
+    ''' </summary>
+    Friend Shared Sub Close()
+        _Open = False
+    End Sub
 
     ''' <summary>
     ''' The module's size in kbits (bytes / 128: 2 KiB is 16k, 4 KiB 32k, 8 KiB 64k, 32 KiB 256k),

@@ -186,6 +186,7 @@ Partial Public Class frmMain
             End If
             If x IsNot Nothing Then
                 _Memory = x
+                b256kModule = (hhInterface.GetSize = 256)
             Else
                 hhInterface.UserLED(0)
                 bAbortTimer = False
@@ -205,7 +206,10 @@ Partial Public Class frmMain
             mnuCompare.Enabled = True
             tbbCompare.Enabled = True
         Else
-            If _Memory Is Nothing Then Exit Sub
+            If _Memory Is Nothing Then
+                bAbortTimer = False
+                Exit Sub
+            End If
             ' Writing to the module needs confirmation. Declining restores the LED and resumes
             ' polling.
             If MsgBox(Warnings.ModuleWrite & vbCr & Warnings.Continue, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, Warnings.Warning) = MsgBoxResult.No Then
@@ -292,7 +296,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub Arrived(ByVal sender As Object, ByVal e As EventArrivedEventArgs) Handles m_MediaConnectWatcher.EventArrived
-        Timer1_Tick(sender, Nothing)
+        BeginInvoke(New EventHandler(AddressOf Timer1_Tick), sender, Nothing)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick

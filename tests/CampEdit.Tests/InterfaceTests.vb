@@ -1,0 +1,254 @@
+Imports System.Reflection
+
+''' <summary>
+''' The USB interface and its CAMPac module, through frmMain's handlers, on the stand-in's module
+''' file (ModuleFiles.Plug): status bar and Interface menu, read, write, init, test, banks, close.
+''' </summary>
+Public Class InterfaceTests
+    Private Shared ReadOnly Passed As String = "Testing complete - Module Passed!"
+
+    Private Shared Sub Tick(ByVal f As frmMain)
+        UI.Invoke(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>A 256k module: four banks of 8 KiB, each filled after the models with its number.</summary>
+    Private Shared Function Banks() As Byte()
+        Return Enumerable.Range(1, 4).SelectMany(Function(b) Image(8192, CByte(b))).ToArray
+    End Function
+
+    <Fact>
+    Public Sub Timer1KeepsTheStatusBarAndInterfaceMenuRight()
+        Dim name As String = Plug(New Byte() {})
+        Dim found As String = " " & Words.ModuleWord & " " & Words.Found & "!"
+        UI.Run(Sub()
+                   Dim f As frmMain = Main(TestModule:=False)
+                   hhInterface.hhUSB = IntPtr.Zero
+                   Dim State = Function() As String
+                                   Tick(f)
+                                   Return f.sbpModule.Text & " " & f.mnuInterface.Enabled & " " & f.btn256kBank.Enabled
+                               End Function
+                   Assert.Equal(Words.IFace & " " & Words.Found & "! False False", State())
+                   Assert.Equal(Words.No & found & " False False", State())
+                   File.WriteAllBytes(name, New Byte(4095) {})
+                   Assert.Equal("32k" & found & " True False", State())
+                   File.WriteAllBytes(name, New Byte(32767) {})
+                   Assert.Equal("256k" & found & " True True", State())
+                   File.Delete(name)
+                   Assert.Equal(Words.IFace & " " & Words.NotFound & "! False False", State())
+                   ' TestModule off: the module that appeared was not tested.
+                   Assert.Empty(Steps(f))
+                   Done(f)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The watcher raises EventArrived on a worker thread; the module it finds is tested (TestModule
+    ''' on) in a window of the UI thread.
+    ''' </summary>
+    <Fact>
+    Public Sub ModuleArrivalIsTestedOnTheUIThread()
+        Dim name As String = Plug(Image(4096))
+        Dim f As frmMain = Nothing
+        UI.Run(Sub()
+                   f = Main()
+                   Dim handle As IntPtr = f.Handle
+                   hhInterface.hhUSB = IntPtr.Zero
+                   Tick(f)
+                   File.Move(name, name & ".away")
+                   Dim watcher As New System.Management.ManagementEventWatcher("")
+                   f.GetType.GetProperty("m_MediaConnectWatcher", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, watcher)
+                   watcher.Start()
+                   File.Move(name & ".away", name)
+               End Sub)
+        Threading.Thread.Sleep(1500)
+        UI.Run(Sub()
+                   UI.Pump(500)
+                   Assert.Equal(Passed, Steps(f).Last)
+                   Assert.False(CType(UI.Field(f, "_fmTest"), frmTest).InvokeRequired)
+                   Done(f)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReadMakesTheModulesBankTheOpenMemory()
+        Plug(Banks)
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   hhInterface.SetBank(2)
+                   f.mnuReadInterface.PerformClick()
+                   Assert.Equal(Image(8192, 2), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Equal(New String() {"SOARER", "CUB"}, f.cbMemories.Items.Cast(Of String).Take(2))
+                   Assert.Equal("", f.sbpFilename.Text)
+                   Assert.Same(UI.Field(f, "_Icon_Red"), f.sbpFilename.Icon)
+                   Assert.EndsWith("(256k " & Words.ModuleWord & ")", f.sbpSize.Text)
+                   Done(f)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WriteSendsTheOpenMemoryToTheModuleAfterTheWarning()
+        Dim name As String = Plug(New Byte(4095) {})
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   SetField(f, "_Memory", Image(4096))
+                   UI.Invoke(f, "tbTop_ButtonClick", f.tbTop, New ToolBarButtonClickEventArgs(f.tbbIntWrite))
+                   Assert.Equal(Image(4096), File.ReadAllBytes(name))
+                   Done(f)
+               End Sub)
+        Assert.Equal(New String() {Warnings.Warning & ": " & Warnings.ModuleWrite & vbCr & Warnings.Continue, Info.a & ": " & Info.WriteComplete}, UI.Messages)
+    End Sub
+
+    ''' <summary>
+    ''' A smaller module: the memory is cut to the module's size and marked (byte 1 = 3); a larger
+    ''' one is read back whole.
+    ''' </summary>
+    <Fact>
+    Public Sub WriteToASmallerOrLargerModuleTakesTheModulesSize()
+        Dim name As String = Plug(New Byte(4095) {})
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   SetField(f, "_Memory", Image(8192))
+                   f.mnuWriteInterface.PerformClick()
+                   Assert.Equal(Image(4096), File.ReadAllBytes(name))
+                   Dim cut() As Byte = Image(4096)
+                   cut(1) = 3
+                   Assert.Equal(cut, CType(UI.Field(f, "_Memory"), Byte()))
+
+                   File.WriteAllBytes(name, New Byte(8191) {})
+                   SetField(f, "_Memory", Image(4096))
+                   f.mnuWriteInterface.PerformClick()
+                   Assert.Equal(Image(8192), CType(UI.Field(f, "_Memory"), Byte()))
+                   Done(f)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Declined, refused by the module, no interface: the module is left as it was. With no open
+    ''' memory nothing is written and Timer1 goes on watching the module.
+    ''' </summary>
+    <Fact>
+    Public Sub WriteThatIsDeclinedOrFailsLeavesTheModule()
+        Dim name As String = Plug(New Byte(4095) {})
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   SetField(f, "_Memory", Image(4096))
+                   UI.Answers.Enqueue(DialogResult.No)
+                   f.mnuWriteInterface.PerformClick()
+                   Using held As New FileStream(name, FileMode.Open, FileAccess.Read, FileShare.Read)
+                       f.mnuWriteInterface.PerformClick()
+                   End Using
+                   hhInterface.hhUSB = IntPtr.Zero
+                   f.mnuWriteInterface.PerformClick()
+                   Assert.Equal(New Byte(4095) {}, File.ReadAllBytes(name))
+
+                   hhInterface.hhUSB = hhInterface.GetUSBDevice
+                   SetField(f, "_Memory", Nothing)
+                   f.mnuWriteInterface.PerformClick()
+                   File.WriteAllBytes(name, New Byte() {})
+                   Tick(f)
+                   Assert.Equal(Words.No & " " & Words.ModuleWord & " " & Words.Found & "!", f.sbpModule.Text)
+                   Done(f)
+               End Sub)
+        Assert.DoesNotContain(Info.a & ": " & Info.WriteComplete, UI.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub InitZerosFillsTheModuleWithZerosAfterTheWarning()
+        Dim name As String = Plug(Image(4096, &H55))
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   f.mnuInitZeros.PerformClick()
+                   Assert.Equal(New Byte(4095) {}, File.ReadAllBytes(name))
+                   Done(f)
+               End Sub)
+        Assert.Single(UI.Messages, Function(m) m.EndsWith(Warnings.Continue))
+    End Sub
+
+    ''' <summary>
+    ''' Each bank of a 256k module is switched to, power-cycled and read, written, verified and
+    ''' restored; the bank in use before and the memory are as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub TestModuleChecksEachBankAndRetestRunsItAgain()
+        Dim name As String = Plug(Banks)
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   hhInterface.SetBank(2)
+                   f.mnuTestModule.PerformClick()
+                   For i As Integer = 1 To 4
+                       Assert.Contains("Bank change to " & i & " - Verified and Passed", Steps(f))
+                   Next
+                   Assert.Equal(Passed, Steps(f).Last)
+                   Assert.Equal(2, hhInterface.GetBank)
+                   Assert.Equal(Banks, File.ReadAllBytes(name))
+                   CType(UI.Field(f, "_fmTest"), frmTest).btnRetest.PerformClick()
+                   Assert.Equal(2, Steps(f).Count(Function(s) s = Passed))
+                   Done(f)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The test fails on a module that refuses a write, and on no module; reading no module or no
+    ''' interface leaves the memory as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub TestAndReadWithAFailingModuleOrNone()
+        Dim name As String = Plug(Image(4096))
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   Using held As New FileStream(name, FileMode.Open, FileAccess.Read, FileShare.Read)
+                       f.mnuTestModule.PerformClick()
+                   End Using
+                   Assert.Contains(Steps(f), Function(s) s.StartsWith("Writing 0x") AndAlso s.EndsWith("- FAILED!"))
+                   Assert.Equal("Testing complete - MODULE FAILED!", Steps(f).Last)
+
+                   File.WriteAllBytes(name, New Byte() {})
+                   Dim before As Integer = Steps(f).Length
+                   f.mnuTestModule.PerformClick()
+                   Assert.Equal(New String() {"", "Getting module size FAILED!", "Testing complete - MODULE FAILED!"}, Steps(f).Skip(before))
+
+                   f.mnuReadInterface.PerformClick()
+                   hhInterface.hhUSB = IntPtr.Zero
+                   f.mnuReadInterface.PerformClick()
+                   Assert.Null(UI.Field(f, "_Memory"))
+                   Done(f)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BankSwitchPowerCyclesTheModuleToTheChosenBank()
+        Dim name As String = Plug(Banks)
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   hhInterface.SetBank(1)
+                   f.nud256kBank.Value = 3
+                   UI.Invoke(f, "btn256kBank_Click", f.btn256kBank, EventArgs.Empty)
+                   Assert.Equal(3, hhInterface.GetBank)
+                   f.mnuReadInterface.PerformClick()
+                   Assert.Equal(Image(8192, 3), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Empty(UI.Messages)
+
+                   File.WriteAllBytes(name, New Byte(4095) {})
+                   UI.Invoke(f, "btn256kBank_Click", f.btn256kBank, EventArgs.Empty)
+                   Done(f)
+               End Sub)
+        Assert.Equal(New String() {Errors._Error & ": " & Errors.BankChange}, UI.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheProgramReleasesTheInterface()
+        Plug(Image(4096))
+        UI.Run(Sub()
+                   Dim f As frmMain = Main()
+                   Dim handle As IntPtr = f.Handle
+                   Assert.True(hhInterface.UserLED(0))
+                   f.Close()
+                   Assert.False(hhInterface.UserLED(0))
+                   Done(f)
+               End Sub)
+    End Sub
+End Class
