@@ -6,6 +6,8 @@ Imports Microsoft.Win32
 ''' CAMPEDIT_MODULE names), and a frmMain to run the interface jobs on.
 ''' </summary>
 Public Module ModuleFiles
+    Private ReadOnly Settings As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
+
     ''' <summary>
     ''' Size bytes of a T9CAP memory holding the models SOARER and CUB; the bytes after the models
     ''' are Fill.
@@ -19,44 +21,47 @@ Public Module ModuleFiles
 
     ''' <summary>
     ''' Plugs in the interface with a module holding Memory (an empty one for a zero-length array):
-    ''' writes a new module file and names it in CAMPEDIT_MODULE. With Nothing the named file is
-    ''' not there, so there is no interface. Returns the file's name.
+    ''' writes a new module file and names it in CAMPEDIT_MODULE. Returns the file's name.
     ''' </summary>
     Public Function Plug(ByVal Memory() As Byte) As String
         Dim name As String = Path.Combine(Path.GetTempPath, "campedit-module-" & Guid.NewGuid.ToString("N") & ".bin")
-        If Memory IsNot Nothing Then File.WriteAllBytes(name, Memory)
+        File.WriteAllBytes(name, Memory)
         Environment.SetEnvironmentVariable("CAMPEDIT_MODULE", name)
         Return name
     End Function
 
     ''' <summary>
-    ''' A frmMain as its Load leaves it for the interface jobs (a settings key, the file name's
-    ''' icons, the layouts loaded), with the interface opened as Timer1 opens it. Load itself is not
-    ''' run: it reads the icons from the running exe, which in tests is the test runner. Call on
-    ''' the UI thread, after Plug.
+    ''' A frmMain started as the program starts it (its Load starts Timer1 and the device watcher),
+    ''' with the TestModule option as given, Timer1 stopped so that the test ticks it itself, and
+    ''' the interface opened as a tick opens it. Call on the UI thread, after Plug.
     ''' </summary>
-    Public Function Main(Optional ByVal TestModule As Boolean = True) As frmMain
-        Loader.LoadTXTypes(AppDomain.CurrentDomain.BaseDirectory, Nothing)
+    Public Function Started(Optional ByVal TestModule As Boolean = True) As frmMain
+        Settings.SetValue("TestModule", TestModule.ToString)
         Dim f As New frmMain
-        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
-        key.SetValue("TestModule", TestModule.ToString)
-        SetField(f, "_RegKey", key)
-        SetField(f, "_Icon_Green", Drawing.SystemIcons.Information)
-        SetField(f, "_Icon_Red", Drawing.SystemIcons.Error)
+        f.Show()
+        f.Timer1.Enabled = False
         hhInterface.hhUSB = hhInterface.GetUSBDevice
         Return f
     End Function
+
+    ''' <summary>Timer1's tick.</summary>
+    Public Sub Tick(ByVal f As frmMain)
+        UI.Invoke(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
+    End Sub
 
     ''' <summary>The lines of f's module test window.</summary>
     Public Function Steps(ByVal f As frmMain) As String()
         Return CType(UI.Field(f, "_fmTest"), frmTest).lstSteps.Items.Cast(Of String).ToArray
     End Function
 
-    ''' <summary>Closes f and its module test window, and removes the module file.</summary>
+    ''' <summary>
+    ''' Ends f and its module test window; removes the module file and the TestModule setting.
+    ''' </summary>
     Public Sub Done(ByVal f As frmMain)
         CType(UI.Field(f, "_fmTest"), frmTest).Dispose()
         f.Dispose()
         File.Delete(Environment.GetEnvironmentVariable("CAMPEDIT_MODULE"))
+        Settings.DeleteValue("TestModule", False)
     End Sub
 
     Public Sub SetField(ByVal o As Object, ByVal name As String, ByVal value As Object)
