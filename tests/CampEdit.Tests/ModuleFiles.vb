@@ -9,13 +9,22 @@ Public Module ModuleFiles
     Private ReadOnly Settings As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
 
     ''' <summary>
-    ''' Size bytes of a T9CAP memory holding the models SOARER and CUB; the bytes after the models
-    ''' are Fill.
+    ''' Size bytes of a T9CAP memory (layout ID &amp;H701) holding the glider SOARER and the acro CUB;
+    ''' the bytes after the models are Fill.
     ''' </summary>
     Public Function Image(ByVal Size As Integer, Optional ByVal Fill As Byte = 0) As Byte()
-        Dim models() As Byte = TestFiles.Memory(&H701, New String() {"SOARER", "CUB"}, New Byte() {1, 0})
         Dim result() As Byte = Enumerable.Repeat(Fill, Size).ToArray
-        Array.Copy(models, result, models.Length)
+        Dim start As Integer = New clsTXHeaderNormal(330).txModelStart
+        Array.Clear(result, 0, start)
+        result(2) = &H7
+        result(3) = &H1
+        Dim names() As String = {"SOARER", "CUB"}
+        For i As Integer = 0 To 1
+            Dim m As New clsMemoryT9CAP With {.Memory = New Byte(329) {}}
+            m.ModelTypeValue = CByte(1 - i)
+            m.ModelName = names(i)
+            Array.Copy(m.Memory, 0, result, start + i * 330, 330)
+        Next
         Return result
     End Function
 
