@@ -84,6 +84,10 @@ Public Module UI
                 f.Close()
             ElseIf t.Name = "DialogForm" AndAlso TypeOf Field(f, "owner") Is FileDialog Then
                 Dim fd As FileDialog = CType(Field(f, "owner"), FileDialog)
+                ' Mono lists the folder on a thread that then posts to the dialog: a dialog closed
+                ' before that ends the whole process (InvalidOperationException on that thread).
+                Dim lister As Thread = CType(Field(Field(Field(fd, "mwfFileView"), "vfs"), "worker"), Thread)
+                If lister IsNot Nothing AndAlso lister.IsAlive Then Continue For
                 If FileAnswers.Count > 0 Then
                     CType(Field(fd, "fileNameComboBox"), ComboBox).Text = FileAnswers.Dequeue
                     CType(Field(fd, "openSaveButton"), Button).PerformClick()

@@ -38,6 +38,17 @@ Public Module ViewsHelpers
     End Function
 
     ''' <summary>
+    ''' The folder of the made files, emptied once a run. The open dialog lists the folder of the
+    ''' file chosen last, and Mono's dialog fails to paint a folder of some thousands of files
+    ''' (GDI+ GenericError), as the temp folder can hold.
+    ''' </summary>
+    Private ReadOnly Folder As New Lazy(Of String)(Function()
+                                                       Dim f As String = Path.Combine(Path.GetTempPath, "campedit-views")
+                                                       If Directory.Exists(f) Then Directory.Delete(f, True)
+                                                       Return Directory.CreateDirectory(f).FullName
+                                                   End Function)
+
+    ''' <summary>
     ''' A CAMPac file of the layout with this ID holding one model per name, of the model type at
     ''' the same index, in the program's Save format; the memory ends on a whole row after the
     ''' last model. Change() may alter the memory before it is written.
@@ -61,7 +72,7 @@ Public Module ViewsHelpers
             Array.Copy(m.Memory, 0, image, start + i * m.MemSize, m.MemSize)
         Next
         If Change IsNot Nothing Then Change(image)
-        Dim name As String = Path.Combine(Path.GetTempPath, "campedit-" & Guid.NewGuid.ToString("N") & ".cmp")
+        Dim name As String = Path.Combine(Folder.Value, Guid.NewGuid.ToString("N") & ".cmp")
         Using w As New StreamWriter(name)
             w.WriteLine("CAMPac Editor File - CampEdit.Tests")
             w.WriteLine("*BEGIN* CLONE/CAMPAC DATA")
