@@ -1010,11 +1010,7 @@ NEXT_ONE:
                 ' A non-indexed property has a single value, which arrives as a string from
                 ' GetValue.
                 args(0) = p.GetValue(0)
-                ' DeclaredOnly limits the lookup to members declared on the target's own class. A
-                ' property declared only on a base class is not found and goes to the error
-                ' handler.
-                t.InvokeMember(p.Name, System.Reflection.BindingFlags.DeclaredOnly Or _
-                    System.Reflection.BindingFlags.Public Or _
+                t.InvokeMember(p.Name, System.Reflection.BindingFlags.Public Or _
                     System.Reflection.BindingFlags.NonPublic Or _
                     System.Reflection.BindingFlags.Instance Or _
                     System.Reflection.BindingFlags.SetProperty, _
@@ -1027,8 +1023,7 @@ NEXT_ONE:
                     Dim args(pLength) As Object
                     CType(p.params(ValueIndex), Array).CopyTo(args, 0)
                     args(pLength) = p.GetValue(ValueIndex)
-                    t.InvokeMember(p.Name, System.Reflection.BindingFlags.DeclaredOnly Or _
-                        System.Reflection.BindingFlags.Public Or _
+                    t.InvokeMember(p.Name, System.Reflection.BindingFlags.Public Or _
                         System.Reflection.BindingFlags.NonPublic Or _
                         System.Reflection.BindingFlags.Instance Or _
                         System.Reflection.BindingFlags.SetProperty, _

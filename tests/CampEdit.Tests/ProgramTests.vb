@@ -1,0 +1,63 @@
+Imports System.Reflection
+Imports Microsoft.Win32
+
+''' <summary>
+''' The program joined to the layouts: a CAMPac file opened through frmMain becomes the right
+''' models, each model type opens its tab, and a tab writes the byte the layout names.
+''' </summary>
+Public Class ProgramTests
+    ''' <summary>
+    ''' A frmMain that has opened a T9CAP file with these models through File/Open, the file
+    ''' dialog answered. Call inside UI.Run.
+    ''' </summary>
+    Private Shared Function Opened(ByVal Names() As String, ByVal Types() As Byte) As frmMain
+        Loader.LoadTXTypes(AppDomain.CurrentDomain.BaseDirectory, Nothing)
+        Dim f As New frmMain
+        ' frmMain_Load opens the key; Load also shows the About box and starts the device watcher.
+        GetType(frmMain).GetField("_RegKey", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, Registry.CurrentUser.CreateSubKey("Software\CampEditTests\Program"))
+        UI.FileAnswers.Enqueue(TestFiles.Campac(&H701, Names, Types))
+        UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub OpenedFileGivesItsModelsAndEachTypeItsTab()
+        Dim tabs As New List(Of String)
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As frmMain = Opened({"ACRO", "GLID1", "GLID2", "GLID3C", "HELI"}, {0, 1, 2, 3, &H81})
+                   Assert.Equal("T9CAP/T9CHP", f.sbpTXType.Text)
+                   Assert.Equal({"ACRO", "GLID1", "GLID2", "GLID3C", "HELI"}, f.cbMemories.Items.Cast(Of String))
+                   For i As Integer = 0 To 4
+                       f.cbMemories.SelectedIndex = i
+                       tabs.Add(f.ctlTabInfo.GetType.Name)
+                   Next
+                   f.Dispose()
+               End Sub)
+        Assert.Empty(UI.Messages)
+        Assert.Equal({"tabACRO", "tabGliderType1", "tabGliderType2", "tabGliderType3", "tabHELI"}, tabs)
+    End Sub
+
+    <Fact>
+    Public Sub GliderTabWritesTheBytesTheLayoutNames()
+        Dim model(329) As Byte
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As frmMain = Opened({"GLID1"}, {1})
+                   f.cbMemories.SelectedIndex = 0
+                   Dim tab As tabGliderType1 = CType(f.ctlTabInfo, tabGliderType1)
+                   tab.G1AilDif.chkAilDiff.Checked = True
+                   tab.G1AilDif.nudAilDiffL1.Value = 30
+                   tab.G1StartOffset.cboVR.SelectedItem = "-VrC"
+                   UI.Invoke(f, "mnuStore_Click", f, EventArgs.Empty)
+                   Array.Copy(CType(UI.Field(f, "_Memory"), Byte()), &HA, model, 0, 330)
+                   f.Dispose()
+               End Sub)
+        Assert.Empty(UI.Messages)
+        ' T9CAP: aileron differential enable is bit 6 of &H4F, its left aileron 1 value &HB5 + 1,
+        ' the start offset's VR &HCD (-VrC is &H12 among the VR controls).
+        Assert.Equal(&H40, model(&H4F) And &H40)
+        Assert.Equal(30, model(&HB6))
+        Assert.Equal(&H12, model(&HCD))
+    End Sub
+End Class
