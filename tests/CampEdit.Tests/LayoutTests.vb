@@ -72,6 +72,7 @@ Public Class LayoutTests
         Assert.Contains("bt__ModelName - Class1 Value: &h02, Class2 Value: &h04", found.Cast(Of String))
         Assert.DoesNotContain(found.Cast(Of String), Function(s) s.StartsWith("bt__ParamModulationPPM "))
         Assert.Equal(New String() {"T8UAP against T9CAP", ""}.Concat(found.Cast(Of String)), File.ReadAllLines(name))
+        File.Delete(name)
     End Sub
 
     <Fact>

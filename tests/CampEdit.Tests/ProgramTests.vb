@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Microsoft.Win32
 
 ''' <summary>
@@ -14,9 +13,11 @@ Public Class ProgramTests
         Loader.LoadTXTypes(AppDomain.CurrentDomain.BaseDirectory, Nothing)
         Dim f As New frmMain
         ' frmMain_Load opens the key; Load also shows the About box and starts the device watcher.
-        GetType(frmMain).GetField("_RegKey", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, Registry.CurrentUser.CreateSubKey("Software\CampEditTests\Program"))
-        UI.FileAnswers.Enqueue(TestFiles.Campac(&H701, Names, Types))
+        ModuleFiles.SetField(f, "_RegKey", Registry.CurrentUser.CreateSubKey("Software\CampEditTests\Program"))
+        Dim name As String = TestFiles.Campac(&H701, Names, Types)
+        UI.FileAnswers.Enqueue(name)
         UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
+        File.Delete(name)
         Return f
     End Function
 
