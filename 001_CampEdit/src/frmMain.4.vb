@@ -80,6 +80,7 @@ Partial Public Class frmMain
                 stream.Close()
                 UpdateDisplay()
                 _RecentFiles.Add(_FileName)
+                _RecentFiles.BuildMenu(mnuRecentFiles, AddressOf mnuRFHandler)
             Catch exc As Exception
                 MsgBox(exc.Message, vbCritical, Errors.Critical)
             End Try
@@ -376,7 +377,6 @@ Partial Public Class frmMain
             AddressOf mnuConvertHandler, "/"c)
         End If
 
-        Show = True
         mnuSave.Enabled = Show
         mnuSaveAs.Enabled = Show
         mnuPrint.Enabled = Show

@@ -19,6 +19,7 @@ Partial Public Class frmMain
                 sbpFilename.Icon = _Icon_Green
                 sbpFilename.Text = _FileName
                 _RecentFiles.Add(_FileName)
+                _RecentFiles.BuildMenu(mnuRecentFiles, AddressOf mnuRFHandler)
             End If
         End If
     End Sub

@@ -19,6 +19,8 @@ Public Module UI
     Public CloseSplash As Boolean = True
     ''' <summary>Names to give the next file dialogs; when empty, the dialog is cancelled.</summary>
     Public ReadOnly FileAnswers As New Queue(Of String)
+    ''' <summary>Filters (1 the first) to pick in the next file dialogs that get a name; when empty, the dialog's own.</summary>
+    Public ReadOnly FilterAnswers As New Queue(Of Integer)
 
     ''' <summary>Runs the action on the UI thread and waits for it; its exception is thrown here.</summary>
     Public Sub Run(ByVal action As Action)
@@ -78,6 +80,7 @@ Public Module UI
             ElseIf t.Name = "DialogForm" AndAlso TypeOf Field(f, "owner") Is FileDialog Then
                 Dim fd As FileDialog = CType(Field(f, "owner"), FileDialog)
                 If FileAnswers.Count > 0 Then
+                    If FilterAnswers.Count > 0 Then CType(Field(fd, "fileTypeComboBox"), ComboBox).SelectedIndex = FilterAnswers.Dequeue - 1
                     CType(Field(fd, "fileNameComboBox"), ComboBox).Text = FileAnswers.Dequeue
                     CType(Field(fd, "openSaveButton"), Button).PerformClick()
                 Else
