@@ -25,7 +25,7 @@ Public Module FilesHelper
     End Function
 
     ''' <summary>Closes the window and forgets the recent files it kept, so no later start opens them.</summary>
-    Public Sub Done(ByVal f As frmMain)
+    Public Sub CloseMain(ByVal f As frmMain)
         f.Close()
         Key.DeleteValue("FileCount", False)
         Key.DeleteValue("OpenLastFile", False)
@@ -83,7 +83,7 @@ Public Module FilesHelper
     End Function
 
     ''' <summary>A memory image of layout ID with one model per name, of the type at the same index.</summary>
-    Public Function Image(ByVal ID As Short, ByVal Names() As String, ByVal Types() As Byte) As Byte()
+    Public Function MemoryOf(ByVal ID As Short, ByVal Names() As String, ByVal Types() As Byte) As Byte()
         Dim tx As Loader.TXInfo = Loader.GetTXInfoWithID(ID)
         Dim m As clsMemoryBase = Loader.InvokeTX(tx.Type, New Byte(tx.MemSize) {})
         Dim start As Integer = tx.TXHeader.txModelStart

@@ -14,15 +14,15 @@ Public Class FilesTests
     Public Sub OpenFillsModelListAndStatusBar()
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
-                   Dim romFile As String = Rom(Image(&H701S, {"ROM"}, {0}))
+                   Dim romFile As String = Rom(MemoryOf(&H701S, {"ROM"}, {0}))
                    Try
                        For Each id As Short In {&H400S, &H402S, &H701S, &H702S}
                            Key.SetValue("Warn" & Loader.GetTXInfoWithID(id).NameWithDLL, True)
-                           Dim name As String = Campac(Image(id, Names, Types))
+                           Dim name As String = Campac(MemoryOf(id, Names, Types))
                            OpenFile(f, name)
                            Assert.Equal(Names, Models(f))
                            Assert.Equal(name, f.sbpFilename.Text)
-                           Assert.Equal(Image(id, Names, Types).Length & " " & Words.Bytes, f.sbpSize.Text)
+                           Assert.Equal(MemoryOf(id, Names, Types).Length & " " & Words.Bytes, f.sbpSize.Text)
                            Assert.Equal("3 " & Words.Memories, f.sbpMemories.Text)
                            Assert.Equal(Loader.GetTXInfoWithID(id).Name, f.sbpTXType.Text)
                            ' the icon drawn beside each model: Acro, Glider, Heli
@@ -34,14 +34,14 @@ Public Class FilesTests
                        Assert.Equal({"ROM"}, Models(f))
                        Assert.Equal(romFile, f.sbpFilename.Text)
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                    f = NewMain()
                    Try
                        OpenFile(f, romFile)
                        Assert.Equal(4, f.OpenFileDialog1.FilterIndex)
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -57,7 +57,7 @@ Public Class FilesTests
                    Try
                        Dim warn As String = "Warn" & Loader.GetTXInfoWithID(&H400S).NameWithDLL
                        Key.DeleteValue(warn, False)
-                       Dim name As String = Campac(Image(&H400S, Names, Types))
+                       Dim name As String = Campac(MemoryOf(&H400S, Names, Types))
                        Dim note As String = Nothing
                        Using WhenShown(Of frmNotes)(Sub(n)
                                                         note = n.Note & " " & Models(f).Length
@@ -78,7 +78,7 @@ Public Class FilesTests
                        End Using
                        Assert.Null(note)
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -91,7 +91,7 @@ Public Class FilesTests
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
                    Try
-                       Dim first As String = Campac(Image(&H701S, {"FIRST"}, {0}))
+                       Dim first As String = Campac(MemoryOf(&H701S, {"FIRST"}, {0}))
                        Dim saved As String = Path.Combine(Path.GetDirectoryName(first), "saved.cmp")
                        OpenFile(f, first)
                        UI.FileAnswers.Enqueue(saved)
@@ -102,7 +102,7 @@ Public Class FilesTests
                        Assert.Equal({"FIRST"}, Models(f))
                        Assert.Equal("1. " & first, f.mnuRecentFiles.MenuItems(0).Text)
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -114,7 +114,7 @@ Public Class FilesTests
     <Fact>
     Public Sub RecentFilesAndLastFileKeptAcrossStarts()
         UI.Run(Sub()
-                   Dim name As String = Campac(Image(&H701S, Names, Types))
+                   Dim name As String = Campac(MemoryOf(&H701S, Names, Types))
                    Dim f As frmMain = NewMain()
                    OpenFile(f, name)
                    f.Close()
@@ -125,7 +125,7 @@ Public Class FilesTests
                        Assert.Equal(name, f.sbpFilename.Text)
                        Assert.Equal(Names, Models(f))
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -136,7 +136,7 @@ Public Class FilesTests
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
                    Try
-                       Dim name As String = Campac(Image(&H702S, Names, Types))
+                       Dim name As String = Campac(MemoryOf(&H702S, Names, Types))
                        Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {name}), 0, 10, 10, DragDropEffects.All, DragDropEffects.None)
                        UI.Invoke(f, "frmMain_DragEnter", f, drop)
                        Assert.Equal(DragDropEffects.Copy, drop.Effect)
@@ -144,7 +144,7 @@ Public Class FilesTests
                        Assert.Equal(name, f.sbpFilename.Text)
                        Assert.Equal(Names, Models(f))
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -158,7 +158,7 @@ Public Class FilesTests
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
                    Try
-                       Dim original As String = Rom(Image(&H701S, Names, Types))
+                       Dim original As String = Rom(MemoryOf(&H701S, Names, Types))
                        Dim saved As String = Path.Combine(Path.GetDirectoryName(original), "saved.cmp")
                        OpenFile(f, original)
                        UI.FileAnswers.Enqueue(saved)
@@ -177,7 +177,7 @@ Public Class FilesTests
                        f.mnuSave.PerformClick()
                        Assert.Equal(bytes, MemHelper.LoadMemoryFile(File.OpenRead(saved), saved))
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -185,28 +185,23 @@ Public Class FilesTests
     ''' <summary>Memory read from a module has no file name: Save goes through Save As.</summary>
     <Fact>
     Public Sub ModuleMemorySavesThroughSaveAs()
-        Dim moduleFile As String = Path.Combine(Path.GetTempPath, "campedit-module-" & Guid.NewGuid.ToString("N"))
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
-                   Dim memory(2047) As Byte
-                   Image(&H701S, Names, Types).CopyTo(memory, 0)
-                   File.WriteAllBytes(moduleFile, memory)
-                   Environment.SetEnvironmentVariable("CAMPEDIT_MODULE", moduleFile)
+                   Dim saved As String = Plug(Image(2048)) & ".cmp"
                    Try
                        hhInterface.hhUSB = hhInterface.GetUSBDevice
                        f.mnuReadInterface.PerformClick()
                        Assert.Equal("", f.sbpFilename.Text)
-                       Assert.Equal(Names, Models(f).Take(3).ToArray)
+                       Assert.Equal({"SOARER", "CUB"}, Models(f).Take(2).ToArray)
                        Assert.True(f.mnuSave.Enabled)
-                       Dim saved As String = moduleFile & ".cmp"
                        UI.FileAnswers.Enqueue(saved)
                        f.mnuSave.PerformClick()
                        Assert.Equal(saved, f.sbpFilename.Text)
-                       Assert.Equal(memory, MemHelper.LoadMemoryFile(File.OpenRead(saved), saved))
+                       Assert.Equal(Image(2048), MemHelper.LoadMemoryFile(File.OpenRead(saved), saved))
                    Finally
                        Environment.SetEnvironmentVariable("CAMPEDIT_MODULE", Nothing)
                        hhInterface.hhUSB = IntPtr.Zero
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -219,7 +214,7 @@ Public Class FilesTests
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
                    Try
-                       Dim name As String = Campac(Image(&H701S, Names, Types))
+                       Dim name As String = Campac(MemoryOf(&H701S, Names, Types))
                        Dim before As String = File.ReadAllText(name)
                        OpenFile(f, name)
                        f.cbMemories.SelectedIndex = 0
@@ -234,7 +229,7 @@ Public Class FilesTests
                        Assert.False(f.mnuClose.Enabled Or f.mnuSave.Enabled)
                        Assert.Equal(before, File.ReadAllText(name))
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -248,7 +243,7 @@ Public Class FilesTests
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
                    Try
-                       OpenFile(f, Campac(Image(&H701S, Names, Types), "demo.cmp"))
+                       OpenFile(f, Campac(MemoryOf(&H701S, Names, Types), "demo.cmp"))
                        Assert.True(f.tbbDemo.Visible)
                        Assert.True(f.Timer2.Enabled)
                        ' ticks every 50 ms instead of 3 s, to keep the test short
@@ -264,7 +259,7 @@ Public Class FilesTests
                        Assert.True(f.Timer2.Enabled)
                    Finally
                        f.Timer2.Enabled = False
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -274,7 +269,7 @@ Public Class FilesTests
     Public Sub ExitAsksToSaveThenEnds()
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
-                   Dim name As String = Campac(Image(&H701S, Names, Types))
+                   Dim name As String = Campac(MemoryOf(&H701S, Names, Types))
                    OpenFile(f, name)
                    f.cbMemories.SelectedIndex = 0
                    UI.Invoke(f, "tcCommon_Edited")
@@ -285,7 +280,7 @@ Public Class FilesTests
                    Assert.Equal({"CampEdit: " & Warnings.AskFileSave}, UI.Messages)
                    Assert.StartsWith("CAMPac Editor File - CampEdit.Tests", File.ReadAllLines(name)(0))
                    Assert.True(f.IsDisposed)
-                   Done(f)
+                   CloseMain(f)
                End Sub)
     End Sub
 
@@ -300,7 +295,7 @@ Public Class FilesTests
                    Dim f As frmMain = NewMain()
                    Try
                        UI.Messages.Clear()
-                       Dim unknown() As Byte = Image(&H701S, Names, Types)
+                       Dim unknown() As Byte = MemoryOf(&H701S, Names, Types)
                        unknown(2) = &H12
                        unknown(3) = &H34
                        OpenFile(f, Campac(unknown))
@@ -315,10 +310,10 @@ Public Class FilesTests
                        Assert.Empty(Models(f))
                        Assert.Equal({Errors._Error & ": " & Errors.WrongFile & vbCr & Errors.NoModelInfo}, UI.Messages)
 
-                       Dim good As String = Campac(Image(&H701S, Names, Types))
+                       Dim good As String = Campac(MemoryOf(&H701S, Names, Types))
                        OpenFile(f, good)
                        UI.Messages.Clear()
-                       Dim lines() As String = File.ReadAllLines(Rom(Image(&H701S, Names, Types)))
+                       Dim lines() As String = File.ReadAllLines(Rom(MemoryOf(&H701S, Names, Types)))
                        lines(9) = "256"
                        OpenFile(f, TempFile(".rom", lines))
                        Dim overflow As String = Assert.Throws(Of OverflowException)(Function() Byte.Parse("256")).Message
@@ -326,7 +321,7 @@ Public Class FilesTests
                        Assert.Equal(good, f.sbpFilename.Text)
                        Assert.Equal(Names, Models(f))
                    Finally
-                       Done(f)
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
