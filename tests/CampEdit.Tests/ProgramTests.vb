@@ -1,23 +1,15 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' The program joined to the layouts: a CAMPac file opened through frmMain becomes the right
 ''' models, each model type opens its tab, and a tab writes the byte the layout names.
 ''' </summary>
 Public Class ProgramTests
     ''' <summary>
-    ''' A frmMain that has opened a T9CAP file with these models through File/Open, the file
-    ''' dialog answered. Call inside UI.Run.
+    ''' A started frmMain that has opened a T9CAP file with these models through File > Open.
+    ''' Call inside UI.Run.
     ''' </summary>
     Private Shared Function Opened(ByVal Names() As String, ByVal Types() As Byte) As frmMain
-        Loader.LoadTXTypes(AppDomain.CurrentDomain.BaseDirectory, Nothing)
-        Dim f As New frmMain
-        ' frmMain_Load opens the key; Load also shows the About box and starts the device watcher.
-        ModuleFiles.SetField(f, "_RegKey", Registry.CurrentUser.CreateSubKey("Software\CampEditTests\Program"))
-        Dim name As String = TestFiles.Campac(&H701, Names, Types)
-        UI.FileAnswers.Enqueue(name)
-        UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
-        File.Delete(name)
+        Dim f As frmMain = FilesHelper.NewMain
+        FilesHelper.OpenFile(f, FilesHelper.Campac(FilesHelper.MemoryOf(&H701, Names, Types)))
         Return f
     End Function
 
@@ -28,12 +20,12 @@ Public Class ProgramTests
         UI.Run(Sub()
                    Dim f As frmMain = Opened({"ACRO", "GLID1", "GLID2", "GLID3C", "HELI"}, {0, 1, 2, 3, &H81})
                    Assert.Equal("T9CAP/T9CHP", f.sbpTXType.Text)
-                   Assert.Equal({"ACRO", "GLID1", "GLID2", "GLID3C", "HELI"}, f.cbMemories.Items.Cast(Of String))
+                   Assert.Equal({"ACRO", "GLID1", "GLID2", "GLID3C", "HELI"}, FilesHelper.Models(f))
                    For i As Integer = 0 To 4
                        f.cbMemories.SelectedIndex = i
                        tabs.Add(f.ctlTabInfo.GetType.Name)
                    Next
-                   f.Dispose()
+                   FilesHelper.CloseMain(f)
                End Sub)
         Assert.Empty(UI.Messages)
         Assert.Equal({"tabACRO", "tabGliderType1", "tabGliderType2", "tabGliderType3", "tabHELI"}, tabs)
@@ -50,15 +42,16 @@ Public Class ProgramTests
                    tab.G1AilDif.chkAilDiff.Checked = True
                    tab.G1AilDif.nudAilDiffL1.Value = 30
                    tab.G1StartOffset.cboVR.SelectedItem = "-VrC"
-                   UI.Invoke(f, "mnuStore_Click", f, EventArgs.Empty)
+                   f.mnuStore.PerformClick()
                    Array.Copy(CType(UI.Field(f, "_Memory"), Byte()), &HA, model, 0, 330)
-                   f.Dispose()
+                   Assert.Empty(UI.Messages)
+                   UI.Answers.Enqueue(DialogResult.No) ' save the changed file?
+                   FilesHelper.CloseMain(f)
                End Sub)
-        Assert.Empty(UI.Messages)
         ' T9CAP: aileron differential enable is bit 6 of &H4F, its left aileron 1 value &HB5 + 1,
         ' the start offset's VR &HCD (-VrC is &H12 among the VR controls).
         Assert.Equal(&H40, model(&H4F) And &H40)
-        Assert.Equal(30, model(&HB6))
-        Assert.Equal(&H12, model(&HCD))
+        Assert.Equal(30, CInt(model(&HB6)))
+        Assert.Equal(&H12, CInt(model(&HCD)))
     End Sub
 End Class
