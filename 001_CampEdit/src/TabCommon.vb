@@ -22,7 +22,9 @@ Partial Public Class TabCommon
         Else
             v = s
         End If
-        For Each tp As TabPage In tcCommon.TabPages
+        ' A copy is walked, since Remove changes the collection (under Mono the page after a
+        ' removed one would be skipped).
+        For Each tp As TabPage In New ArrayList(tcCommon.TabPages)
             Dim ss As String = tp.Tag
             If ss Is Nothing Then ss = ""
             ' A tag holding a space lists several model types and is matched against the short

@@ -233,7 +233,10 @@ Public Class TabCondTX
         Me.switchCh9.FillCombos("SWH", Nothing, -1)
     End Sub
 
-    Private Sub Control_Edited() Handles Timer2.Edited, Timer1.Edited, FNCs.Edited
+    Private Sub Control_Edited() Handles Timer2.Edited, Timer1.Edited, FNCs.Edited, switchCh9.Edited
+        Me.SetIsDirty = True
+    End Sub
+    Private Sub nudFS_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudFS0.ValueChanged, nudFS1.ValueChanged, nudFS2.ValueChanged, nudFS3.ValueChanged, nudFS4.ValueChanged, nudFS5.ValueChanged, nudFS6.ValueChanged, nudFS7.ValueChanged
         Me.SetIsDirty = True
     End Sub
     Private Sub rbPCM_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbPCM.CheckedChanged

@@ -307,8 +307,9 @@ Public Class tabGliderType2
                 ' to 255. For example, 256 ends the save in the outer Catch.
                 ModelMemory.G2_EleToFlpRange = CType(G2EleToFlap.nudRange.Value, Byte)
                 If ModelMemory.btG2_EleToFlpSwitch > -1 Then
-                    ' The Toggle switch type is passed here. The aileron-to-flap and
-                    ' flap-to-aileron switches below use the call without a type.
+                    ' The Normal switch type is passed here. The aileron-to-flap and
+                    ' flap-to-aileron switches below use the call without a type, which means
+                    ' Normal too.
                     ModelMemory.G2_EleToFlpSwitch = ModelMemory.GetSwitchValue(G2EleToFlap.stkEle2Flap.Switch, G2EleToFlap.stkEle2Flap.SwitchPos, clsMemoryBase.SwitchTypes.Normal)
                 End If
 

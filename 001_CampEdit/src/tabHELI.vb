@@ -96,6 +96,7 @@ Public Class tabHELI
             Me.PitchLimit.Filling = False
 
             Me.gbInvertedCross.Enabled = ModelMemory.H_SupportsInverted
+            Me.nudInvertedCross.Value = ModelMemory.H_InvertedCross
 
             'Pitch/throttle curves
             Dim Colours(5) As Color
@@ -573,6 +574,8 @@ Public Class tabHELI
             If ModelMemory.H_RudderOFSTEnable Then
                 ModelMemory.H_RudderOFSTValue = Convert.ToByte(Me.nudRudderOffset.Value)
             End If
+
+            ModelMemory.H_InvertedCross = Convert.ToByte(Me.nudInvertedCross.Value)
 
             'Swash AFR 
             If ModelMemory.btH_SwashAFR > -1 AndAlso ModelMemory.ModelTypeValue > 129 Then

@@ -156,7 +156,7 @@ Public Class ucGlid3AilDiff
 #End Region
 
     Private Sub chkAilDiff_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAilDiff.CheckedChanged
-
+        SetIsDirty = True
     End Sub
 End Class
 

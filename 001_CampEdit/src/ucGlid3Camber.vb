@@ -48,27 +48,26 @@ Partial Public Class ucGlid3Camber
 
         Values = New Glid3Camber
         Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber1VRControl), clsMemoryBase.SwitchTypes.Vr)
-        ' Offset positions are read with ByteValue, while Normal above is read with ShortValue.
-        Values.AileronUp = _MM.ByteValue(_MM.btG3_Camber1AilUp)
-        Values.AileronDown = _MM.ByteValue(_MM.btG3_Camber1AilDown)
-        Values.FlapUp = _MM.ByteValue(_MM.btG3_Camber1FlapUp)
-        Values.FlapDown = _MM.ByteValue(_MM.btG3_Camber1FlapDown)
+        Values.AileronUp = _MM.ShortValue(_MM.btG3_Camber1AilUp)
+        Values.AileronDown = _MM.ShortValue(_MM.btG3_Camber1AilDown)
+        Values.FlapUp = _MM.ShortValue(_MM.btG3_Camber1FlapUp)
+        Values.FlapDown = _MM.ShortValue(_MM.btG3_Camber1FlapDown)
         _Values.Add(Values)
 
         Values = New Glid3Camber
         Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber2VRControl), clsMemoryBase.SwitchTypes.Vr)
-        Values.AileronUp = _MM.ByteValue(_MM.btG3_Camber2AilUp)
-        Values.AileronDown = _MM.ByteValue(_MM.btG3_Camber2AilDown)
-        Values.FlapUp = _MM.ByteValue(_MM.btG3_Camber2FlapUp)
-        Values.FlapDown = _MM.ByteValue(_MM.btG3_Camber2FlapDown)
+        Values.AileronUp = _MM.ShortValue(_MM.btG3_Camber2AilUp)
+        Values.AileronDown = _MM.ShortValue(_MM.btG3_Camber2AilDown)
+        Values.FlapUp = _MM.ShortValue(_MM.btG3_Camber2FlapUp)
+        Values.FlapDown = _MM.ShortValue(_MM.btG3_Camber2FlapDown)
         _Values.Add(Values)
 
         Values = New Glid3Camber
         Values.VRControl = _MM.GetTextForSwitchValue(_MM.ByteValue(_MM.btG3_Camber3VRControl), clsMemoryBase.SwitchTypes.Vr)
-        Values.AileronUp = _MM.ByteValue(_MM.btG3_Camber3AilUp)
-        Values.AileronDown = _MM.ByteValue(_MM.btG3_Camber3AilDown)
-        Values.FlapUp = _MM.ByteValue(_MM.btG3_Camber3FlapUp)
-        Values.FlapDown = _MM.ByteValue(_MM.btG3_Camber3FlapDown)
+        Values.AileronUp = _MM.ShortValue(_MM.btG3_Camber3AilUp)
+        Values.AileronDown = _MM.ShortValue(_MM.btG3_Camber3AilDown)
+        Values.FlapUp = _MM.ShortValue(_MM.btG3_Camber3FlapUp)
+        Values.FlapDown = _MM.ShortValue(_MM.btG3_Camber3FlapDown)
         _Values.Add(Values)
 
         dudOffset_ValueChanged(Me, Nothing)

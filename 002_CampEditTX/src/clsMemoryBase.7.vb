@@ -95,30 +95,19 @@ Partial Public MustInherit Class clsMemoryBase
     Public Overridable Property H_PitchPoint(ByVal IdleUp As Integer, ByVal bPoint As Integer) As Decimal
         Get
             If btH_PitchPoint >= 0 Then
-                ' For example, with H_IdleUpCount 3 and inverted supported, index 5 becomes 4
-                ' and reads the fifth row. Without inverted support, index 4 becomes 3 and
-                ' reads the last idle-up row.
+                ' The rows after the idle-ups hold inverted (where supported) and then hold.
+                ' With H_IdleUpCount 2 and inverted, index 4 reads row 3 and index 5 row 4;
+                ' with H_IdleUpCount 3 and no inverted, index 5 reads row 4. The setter uses
+                ' the same rows.
                 Dim idx As Integer = IdleUp
-                If idx > H_IdleUpCount Then ' IdleUp ist AutoRotation
-                    If idx = 4 AndAlso Not H_SupportsInverted Then
-                        idx -= 1 ' es gibt keine NICHT Autorotationspreset
-                    End If
-                End If
-                If idx > H_IdleUpCount AndAlso idx <> 4 Then
-                    idx -= 1 ' Autorotation hat nur einen Preset, Invertiert hat 2
-                End If
+                If idx > H_IdleUpCount Then idx = H_IdleUpCount + If(idx = 5 AndAlso H_SupportsInverted, 2, 1)
                 Return CDec(Memory(btH_PitchPoint + idx * brIdleUpPointOffset + bPoint) / brPointFactor)
             End If
         End Get
         Set(ByVal Value As Decimal)
             If btH_PitchPoint >= 0 Then
                 Dim idx As Integer = IdleUp
-                If idx > H_IdleUpCount Then ' IdleUp ist AutoRotation
-                    idx -= 1 ' es gibt keine NICHT Autorotationspreset
-                End If
-                If idx > H_IdleUpCount AndAlso idx = 4 AndAlso Not H_SupportsInverted Then
-                    idx -= 1 ' es gibt keine NICHT Autorotationspreset
-                End If
+                If idx > H_IdleUpCount Then idx = H_IdleUpCount + If(idx = 5 AndAlso H_SupportsInverted, 2, 1)
                 Memory(btH_PitchPoint + idx * brIdleUpPointOffset + bPoint) = _
                     CByte(Value * brPointFactor)
             End If
@@ -555,20 +544,20 @@ Partial Public MustInherit Class clsMemoryBase
 
     ''' <summary>
     ''' Each limit byte holds the value in bits 0 to 6 and the adjust-mode flag in bit 7.
-    ''' HighEnd adds one to the address, so IdleUp 2 high end uses base + 3. An absent field
-    ''' reads as 100.
+    ''' Each IdleUp has a low and a high byte, and HighEnd adds one to the address, so IdleUp 2
+    ''' high end uses base + 5. An absent field reads as 100.
     ''' </summary>
     Public Overridable Property H_PitchLimitValue(ByVal IdleUp As Integer, ByVal HighEnd As Boolean) As Byte
         Get
             If btH_PitchLimitValue >= 0 Then
-                Return Memory(btH_PitchLimitValue + IdleUp + CByte(IIf(HighEnd, 1, 0))) And &H7F
+                Return Memory(btH_PitchLimitValue + IdleUp * 2 + CByte(IIf(HighEnd, 1, 0))) And &H7F
             Else
                 Return 100
             End If
         End Get
         Set(ByVal Value As Byte)
             If btH_PitchLimitValue >= 0 Then
-                Dim iAddress As Integer = btH_PitchLimitAdjustMode + IdleUp + CByte(IIf(HighEnd, 1, 0))
+                Dim iAddress As Integer = btH_PitchLimitAdjustMode + IdleUp * 2 + CByte(IIf(HighEnd, 1, 0))
                 ' Masking keeps the adjust-mode flag in bit 7, so writing a value does not
                 ' change the mode. Only the low seven bits of Value are stored.
                 Memory(iAddress) = (Memory(iAddress) And &H80) + (Value And &H7F)
@@ -583,12 +572,12 @@ Partial Public MustInherit Class clsMemoryBase
     Public Overridable Property H_PitchLimitAdjustMode(ByVal IdleUp As Integer, ByVal HighEnd As Boolean) As Boolean
         Get
             If btH_PitchLimitAdjustMode >= 0 Then
-                Return ((Memory(btH_PitchLimitAdjustMode + IdleUp + CByte(IIf(HighEnd, 1, 0))) And &H80) = &H80)
+                Return ((Memory(btH_PitchLimitAdjustMode + IdleUp * 2 + CByte(IIf(HighEnd, 1, 0))) And &H80) = &H80)
             End If
         End Get
         Set(ByVal Value As Boolean)
             If btH_PitchLimitAdjustMode >= 0 Then
-                Dim iAddress As Integer = btH_PitchLimitAdjustMode + IdleUp + CByte(IIf(HighEnd, 1, 0))
+                Dim iAddress As Integer = btH_PitchLimitAdjustMode + IdleUp * 2 + CByte(IIf(HighEnd, 1, 0))
                 Memory(iAddress) = SetBit(Memory(iAddress), 7, Value)
             End If
         End Set
