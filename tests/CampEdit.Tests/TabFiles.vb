@@ -1,0 +1,101 @@
+''' <summary>
+''' Test data for the model tabs: one model of a layout with chosen values, written as a CAMPac
+''' file in the program's Save format, and the main window that opens it as the user does.
+''' </summary>
+Public Module TabFiles
+    ''' <summary>A model of the layout with this ID and model type, its memory otherwise empty.</summary>
+    Public Function Model(ByVal ID As Short, ByVal Type As Byte) As clsMemoryBase
+        Dim t As Type = GetType(clsMemoryBase).Assembly.GetTypes.First(Function(x) x.IsSubclassOf(GetType(clsMemoryBase)) AndAlso Not x.IsAbstract AndAlso CType(Activator.CreateInstance(x), clsMemoryBase).IDInfo = ID)
+        Return Typed(CType(Activator.CreateInstance(t), clsMemoryBase), Type)
+    End Function
+
+    ''' <summary>Gives the model an empty memory of its layout's size (as the layouts hold it), the type and a name.</summary>
+    Public Function Typed(ByVal m As clsMemoryBase, ByVal Type As Byte) As clsMemoryBase
+        m.Memory = New Byte(m.MemSize) {}
+        m.ModelTypeValue = Type
+        m.ModelName = "TAB"
+        Return m
+    End Function
+
+    ''' <summary>Where the first model starts in the file's memory, after the layout's header.</summary>
+    Public Function Start(ByVal m As clsMemoryBase) As Integer
+        Return CType(Activator.CreateInstance(m.TXHeaderType, m.MemSize), clsTXHeaderBase).txModelStart
+    End Function
+
+    ''' <summary>
+    ''' Writes the models one after the other from the header's end, the layout's ID in bytes 2 and
+    ''' 3 (and for a header with conditions, model 1 enabled in byte 11), as a .cmp file.
+    ''' </summary>
+    Public Function Campac(ByVal ParamArray Models() As clsMemoryBase) As String
+        Dim m As clsMemoryBase = Models(0)
+        Dim image(((Start(m) + Models.Length * m.MemSize) \ 16) * 16 + 15) As Byte
+        image(2) = CByte((m.IDInfo >> 8) And &HFF)
+        image(3) = CByte(m.IDInfo And &HFF)
+        If m.ConditionTX Then image(11) = 1
+        For i As Integer = 0 To Models.Length - 1
+            Array.Copy(Models(i).Memory, 0, image, Start(m) + i * m.MemSize, m.MemSize)
+        Next
+        Dim name As String = Path.Combine(Path.GetTempPath, "tabs-" & Guid.NewGuid.ToString("N") & ".cmp")
+        Using w As New StreamWriter(name)
+            w.WriteLine("*BEGIN* CLONE/CAMPAC DATA")
+            For i As Integer = 0 To image.Length - 1 Step 16
+                w.WriteLine(" " & i.ToString("X4") & ":  " & String.Join("  ", image.Skip(i).Take(16).Select(Function(b) b.ToString("X2"))))
+            Next
+            w.WriteLine("*END* CLONE/CAMPAC DATA")
+        End Using
+        Return name
+    End Function
+
+    ''' <summary>Shows the main window; layout notes are marked as read so no notes dialog waits.</summary>
+    Public Function Main() As frmMain
+        Dim f As New frmMain
+        f.Show()
+        For Each ti As Loader.TXInfo In Loader.arTXs
+            UI.Field(f, "_RegKey").SetValue("Warn" & ti.NameWithDLL, True)
+        Next
+        Return f
+    End Function
+
+    ''' <summary>Opens the file through File &gt; Open and chooses the model in the model list.</summary>
+    Public Sub Open(ByVal f As frmMain, ByVal FileName As String, Optional ByVal Index As Integer = 0)
+        UI.FileAnswers.Enqueue(FileName)
+        f.mnuOpen.PerformClick()
+        f.cbMemories.SelectedIndex = Index
+    End Sub
+
+    ''' <summary>
+    ''' A layout with flight conditions: T9CAP's model layout behind a header with conditions, its
+    ''' condition, channel function and trim bytes in the space T9CAP leaves unused.
+    ''' </summary>
+    <Serializable>
+    Public Class CondLayout
+        Inherits clsMemoryT9CAP
+
+        Public Overrides ReadOnly Property IDInfo As Short
+            Get
+                Return &H7F1
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property TXHeaderType As Type
+            Get
+                Return GetType(clsTXHeaderCond)
+            End Get
+        End Property
+
+        Public Overrides Sub InitVariables()
+            MyBase.InitVariables()
+            bt__ChannelCtl = &H130
+            bt__TrimMapToChannel = &H138
+            bt__CondPos = &H13C
+            br__CondOffset = 1
+            br__CondCount = 1
+            bt__CondName = &H140
+        End Sub
+
+        ''' <summary>The layout as the loader lists it, so the program finds it by its ID.</summary>
+        Public Shared Function Info() As Loader.TXInfo
+            Return New Loader.TXInfo With {.Type = GetType(CondLayout), .ID = &H7F1, .MemSize = 330, .Name = "Cond", .FileName = "CampEdit.Tests", .TXHeader = New clsTXHeaderCond(330), .Enabled = True}
+        End Function
+    End Class
+End Module
