@@ -23,10 +23,10 @@ Public Module TabFiles
     End Function
 
     ''' <summary>
-    ''' Writes the models one after the other from the header's end, the layout's ID in bytes 2 and
-    ''' 3 (and for a header with conditions, model 1 enabled in byte 11), as a .cmp file.
+    ''' The models one after the other from the header's end, the layout's ID in bytes 2 and 3 (and
+    ''' for a header with conditions, model 1 enabled in byte 11), as a .cmp file.
     ''' </summary>
-    Public Function Campac(ByVal ParamArray Models() As clsMemoryBase) As String
+    Public Function ModelsFile(ByVal ParamArray Models() As clsMemoryBase) As String
         Dim m As clsMemoryBase = Models(0)
         Dim image(((Start(m) + Models.Length * m.MemSize) \ 16) * 16 + 15) As Byte
         image(2) = CByte((m.IDInfo >> 8) And &HFF)
@@ -35,15 +35,7 @@ Public Module TabFiles
         For i As Integer = 0 To Models.Length - 1
             Array.Copy(Models(i).Memory, 0, image, Start(m) + i * m.MemSize, m.MemSize)
         Next
-        Dim name As String = Path.Combine(Path.GetTempPath, "tabs-" & Guid.NewGuid.ToString("N") & ".cmp")
-        Using w As New StreamWriter(name)
-            w.WriteLine("*BEGIN* CLONE/CAMPAC DATA")
-            For i As Integer = 0 To image.Length - 1 Step 16
-                w.WriteLine(" " & i.ToString("X4") & ":  " & String.Join("  ", image.Skip(i).Take(16).Select(Function(b) b.ToString("X2"))))
-            Next
-            w.WriteLine("*END* CLONE/CAMPAC DATA")
-        End Using
-        Return name
+        Return FilesHelper.Campac(image)
     End Function
 
     ''' <summary>Shows the main window; layout notes are marked as read so no notes dialog waits.</summary>

@@ -11,7 +11,7 @@ Public Class TabTests
     ''' changes in the model must then be in the file's memory.
     ''' </summary>
     Private Sub EditAndStore(ByVal Model As clsMemoryBase, ByVal Edit As Action(Of frmMain), ByVal Expect As Action(Of clsMemoryBase), Optional ByVal Layout As Loader.TXInfo? = Nothing)
-        Dim name As String = TabFiles.Campac(Model)
+        Dim name As String = TabFiles.ModelsFile(Model)
         UI.Run(Sub()
                    Dim f As frmMain = TabFiles.Main()
                    Try
@@ -131,7 +131,7 @@ Public Class TabTests
     <Fact>
     Public Sub EveryGliderAndHeliControlMarksTheModelChanged()
         Dim types As Byte() = {1, 2, 3, &H83}
-        Dim name As String = TabFiles.Campac(types.Select(Function(t) TabFiles.Model(T9CAP, t)).ToArray)
+        Dim name As String = TabFiles.ModelsFile(types.Select(Function(t) TabFiles.Model(T9CAP, t)).ToArray)
         Dim common As String() = {"General", "Servo", "FailSafe", "Rates", "Prog Mixes"}
         UI.Run(Sub()
                    Dim f As frmMain = TabFiles.Main()
