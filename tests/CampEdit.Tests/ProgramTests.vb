@@ -1,6 +1,6 @@
 ''' <summary>
-''' The program joined to the layouts: a CAMPac file opened through frmMain becomes the right
-''' models, each model type opens its tab, and a tab writes the byte the layout names.
+''' The program's names joined to the layouts' enums: each model type value opens its tab, and a
+''' tab writes the byte the layout names. (FilesTests checks that a file becomes its models.)
 ''' </summary>
 Public Class ProgramTests
     ''' <summary>
@@ -14,13 +14,11 @@ Public Class ProgramTests
     End Function
 
     <Fact>
-    Public Sub OpenedFileGivesItsModelsAndEachTypeItsTab()
+    Public Sub EachModelTypeOpensItsTab()
         Dim tabs As New List(Of String)
         UI.Messages.Clear()
         UI.Run(Sub()
                    Dim f As frmMain = Opened({"ACRO", "GLID1", "GLID2", "GLID3C", "HELI"}, {0, 1, 2, 3, &H81})
-                   Assert.Equal("T9CAP/T9CHP", f.sbpTXType.Text)
-                   Assert.Equal({"ACRO", "GLID1", "GLID2", "GLID3C", "HELI"}, FilesHelper.Models(f))
                    For i As Integer = 0 To 4
                        f.cbMemories.SelectedIndex = i
                        tabs.Add(f.ctlTabInfo.GetType.Name)
