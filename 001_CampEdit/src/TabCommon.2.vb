@@ -14,14 +14,13 @@ Partial Public Class TabCommon
         Try
             'basic model info
             ModelMemory.ModelName = txtModelName.Text
-            ' ParamATL holds the inverse of the checkbox: a ticked chkATL stores False.
-            ModelMemory.ParamATL = Not chkATL.Checked
+            ModelMemory.ParamATL = chkATL.Checked
             ModelMemory.ParamModulationPPM = rbPPM.Checked
             ' Skipped when bt__ParamAil2 is -1 or the model is a helicopter, so the stored value
             ' stays as loaded.
             If ModelMemory.bt__ParamAil2 > -1 AndAlso Not ModelMemory.IsHeli Then ModelMemory.ParamAil2 = rbParamAil2Ch5.Checked
 
-            ModelMemory.TrimDisp = rbTrimReversed.Checked
+            ModelMemory.TrimDisp = rbTrimNormal.Checked
 
             'reverse/failsafe
             For chanCurr As Integer = 0 To 7

@@ -223,14 +223,14 @@ Protected bt__ParamModulationPPMBit As Integer = 7
 Public Overridable Property ParamATL() As Boolean
     Get
         If bt__ParamModulationATL > -1 Then
-            ' This getter is inverted: a clear bit reads as True and a set bit as False. The
-            ' setter stores value into the bit as given.
+            ' Inverted: a clear bit reads as True and a set bit as False, and the setter stores
+            ' the same way, so a value read and written back keeps the byte.
             Return Not ((Me.Memory(bt__ParamModulationATL) And Helper.GetBitValue(bt__ParamModulationATLBit)) = Helper.GetBitValue(bt__ParamModulationATLBit))
         End If
     End Get
     Set(ByVal value As Boolean)
         If bt__ParamModulationATL > -1 Then
-            Me.Memory(bt__ParamModulationATL) = Helper.SetBit(Me.Memory(bt__ParamModulationATL), bt__ParamModulationATLBit, value)
+            Me.Memory(bt__ParamModulationATL) = Helper.SetBit(Me.Memory(bt__ParamModulationATL), bt__ParamModulationATLBit, Not value)
         End If
     End Set
 End Property
@@ -258,7 +258,7 @@ Protected bt__ParamAil2Bit As Integer = 1
             Return Not ((Me.Memory(bt__ParamModulationPPM) And 1) = 1)
         End Get
         Set(ByVal value As Boolean)
-            Me.Memory(bt__ParamModulationPPM) = Helper.SetBit(Me.Memory(bt__ParamModulationPPM), 0, value)
+            Me.Memory(bt__ParamModulationPPM) = Helper.SetBit(Me.Memory(bt__ParamModulationPPM), 0, Not value)
         End Set
     End Property
 #End Region

@@ -61,6 +61,8 @@ Public Class LayoutTests
         Assert.False(target.Reverse(1))
         Assert.Equal(4, target.TrimStep(1))
         Assert.Equal(90, target.ATV(3, True))
+        Assert.Equal(source.ParamATL, target.ParamATL)
+        Assert.Equal(source.TrimDisp, target.TrimDisp)
     End Sub
 
     <Fact>
