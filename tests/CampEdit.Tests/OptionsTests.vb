@@ -2,8 +2,8 @@ Imports Microsoft.Win32
 
 ''' <summary>
 ''' View &gt; Options, the notes of a layout, Help &gt; About and Contents, and the file associations,
-''' from the main window as the program starts it. The settings key is the test host's,
-''' HKCU\Software\SYSALIX\CampEdit.Tests; each test takes out again what it wrote there.
+''' from the main window as the program starts it. The settings key is the test host's
+''' (FilesHelper.Key); each test takes out again what it wrote there.
 ''' </summary>
 Public Class OptionsTests
     Private Const T9CAP As String = "T9CAP/T9CHP, ID=0701, DLL=CampEdit.TX.Base"
@@ -11,10 +11,9 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub OptionsRoundTripThroughTheRegistryAndAnUntickedLayoutOpensNoFile()
-        Dim name As String = Campac(&H701, {"CUB"}, {0})
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
-                   Dim key As RegistryKey = UI.Field(f, "_RegKey")
+                   Dim f As frmMain = NewMain()
+                   Dim name As String = Campac(MemoryOf(&H701, {"CUB"}, {0}))
                    Try
                        UI.FormAnswers.Enqueue(Sub(d As frmOptions)
                                                   d.chkImages.Checked = False
@@ -31,38 +30,39 @@ Public Class OptionsTests
                        Assert.False(Constants.ShowImages)
 
                        Dim shown As String = Nothing
+                       Dim autoUpdate As Object = Key.GetValue("AutoUpdate")
                        UI.FormAnswers.Enqueue(Sub(d As frmOptions)
                                                   shown = d.chkImages.Checked & " " & d.nudMarginL.Value & " " & d.rbLandscape.Checked & " " & d.clbTXs.GetItemChecked(d.clbTXs.Items.IndexOf(T9CAP))
-                                                  d.chkAutoUpdate.Checked = False
+                                                  d.chkAutoUpdate.Checked = Not d.chkAutoUpdate.Checked
                                                   d.btnCancel.PerformClick()
                                               End Sub)
                        UI.Invoke(f, "mnuOptions_Click", f, EventArgs.Empty)
                        Assert.Equal("False 40 False False", shown)
-                       Assert.True(CBool(key.GetValue("AutoUpdate", True)), "Cancel writes nothing")
+                       Assert.Equal(autoUpdate, Key.GetValue("AutoUpdate"))
 
                        OpenFile(f, name)
                        Assert.Contains(Info.TXType & " 0701 " & Warnings.NotSupportedOrDisabled, UI.Messages.Last)
                        Assert.Equal(0, f.cbMemories.Items.Count)
                    Finally
-                       f.Close()
+                       CloseMain(f)
                        For Each value As String In Settings.Concat({T9CAP})
-                           key.DeleteValue(value, False)
+                           Key.DeleteValue(value, False)
                        Next
-                       Loader.LoadTXTypes(Application.StartupPath, key)
+                       Loader.LoadTXTypes(Application.StartupPath, Key)
                    End Try
                End Sub)
     End Sub
 
     <Fact>
     Public Sub OpenLastFileOffOpensNothingAtStart()
-        Dim name As String = Campac(&H701, {"CUB"}, {0})
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
-                   Dim key As RegistryKey = UI.Field(f, "_RegKey")
+                   Dim f As frmMain = NewMain(OpenLastFile:=True)
+                   Dim name As String = Campac(MemoryOf(&H701, {"CUB"}, {0}))
                    Try
                        OpenFile(f, name)
                        f.Close()
-                       f = StartMain()
+                       f = New frmMain
+                       f.Show()
                        Assert.Equal(name, f.sbpFilename.Text)
                        UI.FormAnswers.Enqueue(Sub(d As frmOptions)
                                                   d.chkOpenLast.Checked = False
@@ -70,29 +70,36 @@ Public Class OptionsTests
                                               End Sub)
                        UI.Invoke(f, "mnuOptions_Click", f, EventArgs.Empty)
                        f.Close()
-                       f = StartMain()
+                       f = New frmMain
+                       f.Show()
                        Assert.Equal("", f.sbpFilename.Text)
                        Assert.Null(UI.Field(f, "_Memory"))
                    Finally
-                       f.Close()
+                       CloseMain(f)
                        For Each value As String In Settings
-                           key.DeleteValue(value, False)
+                           Key.DeleteValue(value, False)
                        Next
                    End Try
                End Sub)
     End Sub
 
     ''' <summary>
-    ''' The T8UAP and T8UAFS layouts carry notes, the T9CAP none. Told not to show them again, the
-    ''' notes of one layout no longer come up when its file is opened; another's still do.
+    ''' The T8UAP and T8UAFS layouts carry notes, the T9CAP none. In Options, Notes opens a layout's
+    ''' notes; told there not to show them again, they no longer come up when a file of that
+    ''' layout is opened, while another layout's still do.
     ''' </summary>
     <Fact>
     Public Sub NotesOfALayoutShowUntilToldNotTo()
-        Dim t8uap As String = Campac(&H400, {"CUB"}, {0})
-        Dim t8uafs As String = Campac(&H402, {"CUB"}, {0})
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
-                   Dim key As RegistryKey = UI.Field(f, "_RegKey")
+                   Dim f As frmMain = NewMain()
+                   Dim t8uap As String = Campac(MemoryOf(&H400, {"CUB"}, {0}))
+                   Dim t8uafs As String = Campac(MemoryOf(&H402, {"CUB"}, {0}))
+                   Dim forget As Action = Sub()
+                                              For Each value As String In Key.GetValueNames.Where(Function(v) v.StartsWith("Warn"))
+                                                  Key.DeleteValue(value)
+                                              Next
+                                          End Sub
+                   forget()
                    Try
                        Dim notes As New List(Of String)
                        UI.FormAnswers.Enqueue(Sub(d As frmOptions)
@@ -121,12 +128,8 @@ Public Class OptionsTests
                        Assert.Equal({"Dual rates and expo values may be incorrect, glider routines incomplete"}, opened)
                    Finally
                        UI.FormAnswers.Clear()
-                       f.Close()
-                       ' The recent files go too: the next start would open the last one and bring
-                       ' up its notes.
-                       For Each value As String In key.GetValueNames.Where(Function(v) v.StartsWith("Warn") OrElse v.StartsWith("File"))
-                           key.DeleteValue(value)
-                       Next
+                       CloseMain(f)
+                       forget()
                    End Try
                End Sub)
     End Sub
@@ -134,7 +137,7 @@ Public Class OptionsTests
     <Fact>
     Public Sub AboutFromTheHelpMenuStaysUntilOK()
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
+                   Dim f As frmMain = NewMain()
                    Try
                        Dim timer As Boolean = True
                        UI.FormAnswers.Enqueue(Sub(d As frmAbout)
@@ -144,7 +147,7 @@ Public Class OptionsTests
                        UI.Invoke(f, "mnuAbout_Click", f, EventArgs.Empty)
                        Assert.False(timer)
                    Finally
-                       f.Close()
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -162,9 +165,9 @@ Public Class OptionsTests
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
+                   Dim f As frmMain = NewMain()
                    UI.Invoke(f, "mnuHelpContents_Click", f, EventArgs.Empty)
-                   f.Close()
+                   CloseMain(f)
                End Sub)
         Dim until As Date = Date.Now.AddSeconds(10)
         Do Until File.Exists(given) AndAlso File.ReadAllText(given).EndsWith(vbLf) OrElse Date.Now > until
@@ -180,7 +183,7 @@ Public Class OptionsTests
         For Each k As String In {".cmp", ".cml", "CAMpEditFilecmp", "CAMpEditFilecml"}
             Registry.ClassesRoot.DeleteSubKeyTree(k, False)
         Next
-        UI.Run(Sub() StartMain().Close())
+        UI.Run(Sub() CloseMain(NewMain()))
         Dim exe As String = """" & Application.ExecutablePath & """"
         Dim hkcr As Func(Of String, Object) = Function(k) Registry.ClassesRoot.OpenSubKey(k)?.GetValue("")
         Assert.Equal(New Object() {"CAMpEditFilecmp", "CAMPac Editor File", "Open", exe & " ""%1""", exe & ",0"},

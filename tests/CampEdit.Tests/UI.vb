@@ -19,6 +19,8 @@ Public Module UI
     Public CloseSplash As Boolean = True
     ''' <summary>Names to give the next file dialogs; when empty, the dialog is cancelled.</summary>
     Public ReadOnly FileAnswers As New Queue(Of String)
+    ''' <summary>Filters (1 the first) to pick in the next file dialogs that get a name; when empty, the dialog's own.</summary>
+    Public ReadOnly FilterAnswers As New Queue(Of Integer)
     ''' <summary>
     ''' What to do in the next modal forms of the program's own (frmOptions, frmNotes, ...): each
     ''' action is run once, on the next one shown, and ends by closing it. When empty, such a form
@@ -89,6 +91,7 @@ Public Module UI
                 Dim lister As Thread = CType(Field(Field(Field(fd, "mwfFileView"), "vfs"), "worker"), Thread)
                 If lister IsNot Nothing AndAlso lister.IsAlive Then Continue For
                 If FileAnswers.Count > 0 Then
+                    If FilterAnswers.Count > 0 Then CType(Field(fd, "fileTypeComboBox"), ComboBox).SelectedIndex = FilterAnswers.Dequeue - 1
                     CType(Field(fd, "fileNameComboBox"), ComboBox).Text = FileAnswers.Dequeue
                     CType(Field(fd, "openSaveButton"), Button).PerformClick()
                 Else

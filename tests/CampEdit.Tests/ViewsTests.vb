@@ -9,9 +9,9 @@ Public Class ViewsTests
 
     <Fact>
     Public Sub MemoryMapShowsTheBytesAndNamesTheModelAndSetting()
-        Dim name As String = Campac(&H701, Models, Types)
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
+                   Dim f As frmMain = NewMain()
+                   Dim name As String = Campac(MemoryOf(&H701, Models, Types))
                    Try
                        OpenFile(f, name)
                        ClickTool(f, f.tbbViewMemoryMap)
@@ -22,17 +22,19 @@ Public Class ViewsTests
                        Assert.Equal("0x0158 = 0x41   Model 2 - ASW28 (ModelName)", StatusAt(v, v.txtMainMemory, &H158))
                        v.Close()
                    Finally
-                       f.Close()
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
 
     <Fact>
     Public Sub BytesOutsideTheModelsOrOfNoSettingOrOfNoKnownLayoutAreSaidSo()
-        Dim name As String = Campac(&H701, Models, Types)
-        Dim unknown As String = Campac(&H701, Models, Types, Sub(m) m(2) = &H9)
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
+                   Dim f As frmMain = NewMain()
+                   Dim name As String = Campac(MemoryOf(&H701, Models, Types))
+                   Dim image() As Byte = MemoryOf(&H701, Models, Types)
+                   image(2) = &H9
+                   Dim unknown As String = Campac(image)
                    Try
                        OpenFile(f, name)
                        ClickTool(f, f.tbbViewMemoryMap)
@@ -49,16 +51,16 @@ Public Class ViewsTests
                        Assert.EndsWith(Warnings.UnknownMemoryFormat, StatusAt(v, v.txtMainMemory, &H20))
                        v.Close()
                    Finally
-                       f.Close()
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
 
     <Fact>
     Public Sub ViewFileShowsTheFileAsOnDiskOrNothingWithoutOne()
-        Dim name As String = Campac(&H701, Models, Types)
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
+                   Dim f As frmMain = NewMain()
+                   Dim name As String = Campac(MemoryOf(&H701, Models, Types), "view-file.cmp")
                    Try
                        OpenFile(f, name)
                        ClickTool(f, f.tbbViewFile)
@@ -74,20 +76,20 @@ Public Class ViewsTests
                        Assert.Equal(Warnings.NothingToDisplay, v.txtMainMemory.Text)
                        v.Close()
                    Finally
-                       f.Close()
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
 
     <Fact>
     Public Sub CompareShowsBothMemoriesWithTheDifferingBytesMarked()
-        Dim name As String = Campac(&H701, Models, Types)
-        Dim other As String = Campac(&H701, Models, Types, Sub(m)
-                                                               m(&H21) = &HFF
-                                                               m(&H100) = &H55
-                                                           End Sub)
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
+                   Dim f As frmMain = NewMain()
+                   Dim name As String = Campac(MemoryOf(&H701, Models, Types))
+                   Dim image() As Byte = MemoryOf(&H701, Models, Types)
+                   image(&H21) = &HFF
+                   image(&H100) = &H55
+                   Dim other As String = Campac(image)
                    Try
                        OpenFile(f, name)
                        UI.FileAnswers.Enqueue(other)
@@ -102,7 +104,7 @@ Public Class ViewsTests
                        Assert.Equal(name, f.sbpFilename.Text)
                        v.Close()
                    Finally
-                       f.Close()
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
@@ -113,16 +115,16 @@ Public Class ViewsTests
     ''' </summary>
     <Fact>
     Public Sub ClosingTheFileTurnsTheMemoryViewsOff()
-        Dim name As String = Campac(&H701, Models, Types)
         UI.Run(Sub()
-                   Dim f As frmMain = StartMain()
+                   Dim f As frmMain = NewMain()
+                   Dim name As String = Campac(MemoryOf(&H701, Models, Types))
                    Try
                        OpenFile(f, name)
                        Assert.True(f.tbbViewMemoryMap.Enabled)
                        UI.Invoke(f, "mnuClose_Click", f, EventArgs.Empty)
                        Assert.False(f.mnuViewMemoryMap.Enabled Or f.tbbViewMemoryMap.Enabled Or f.mnuCompare.Enabled Or f.tbbCompare.Enabled)
                    Finally
-                       f.Close()
+                       CloseMain(f)
                    End Try
                End Sub)
     End Sub
