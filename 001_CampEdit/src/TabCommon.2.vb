@@ -60,55 +60,60 @@ Partial Public Class TabCommon
             End If
 
             'dual rate
+            ' Side indexes as FillData reads them: left/down is index 1 for aileron and rudder but
+            ' index 0 for elevator.
             ModelMemory.NormalRateValue(0, 1) = CByte(rcAileron.NormalRateLeftDown)
-            ModelMemory.NormalRateValue(1, 1) = CByte(rcElevator.NormalRateLeftDown)
+            ModelMemory.NormalRateValue(1, 0) = CByte(rcElevator.NormalRateLeftDown)
             ModelMemory.NormalRateValue(3, 1) = CByte(rcRudder.NormalRateLeftDown)
             ModelMemory.DualRateValue(0, 1) = CByte(rcAileron.DualRateLeftDown)
-            ModelMemory.DualRateValue(1, 1) = CByte(rcElevator.DualRateLeftDown)
+            ModelMemory.DualRateValue(1, 0) = CByte(rcElevator.DualRateLeftDown)
             ModelMemory.DualRateValue(3, 1) = CByte(rcRudder.DualRateLeftDown)
             ' Right/up values are written only when the memory keeps separate values per side.
-            ' Otherwise only the left/down value at index 1 is saved.
             If ModelMemory.DualRateDualValues Then
                 ModelMemory.NormalRateValue(0, 0) = CByte(rcAileron.NormalRateRightUp)
-                ModelMemory.NormalRateValue(1, 0) = CByte(rcElevator.NormalRateRightUp)
+                ModelMemory.NormalRateValue(1, 1) = CByte(rcElevator.NormalRateRightUp)
                 ModelMemory.NormalRateValue(3, 0) = CByte(rcRudder.NormalRateRightUp)
                 ModelMemory.DualRateValue(0, 0) = CByte(rcAileron.DualRateRightUp)
-                ModelMemory.DualRateValue(1, 0) = CByte(rcElevator.DualRateRightUp)
+                ModelMemory.DualRateValue(1, 1) = CByte(rcElevator.DualRateRightUp)
                 ModelMemory.DualRateValue(3, 0) = CByte(rcRudder.DualRateRightUp)
             End If
             ' Triple rates are written only when bt__TripleRateValue is not -1. Otherwise those
             ' fields keep their stored values.
             If ModelMemory.bt__TripleRateValue > -1 Then
                 ModelMemory.TripleRateValue(0, 1) = CByte(rcAileron.TripleRateLeftDown)
-                ModelMemory.TripleRateValue(0, 0) = CByte(rcAileron.TripleRateRightUp)
-                ModelMemory.TripleRateValue(1, 1) = CByte(rcElevator.TripleRateLeftDown)
-                ModelMemory.TripleRateValue(1, 0) = CByte(rcElevator.TripleRateRightUp)
+                ModelMemory.TripleRateValue(1, 0) = CByte(rcElevator.TripleRateLeftDown)
                 ModelMemory.TripleRateValue(3, 1) = CByte(rcRudder.TripleRateLeftDown)
-                ModelMemory.TripleRateValue(3, 0) = CByte(rcRudder.TripleRateRightUp)
+                If ModelMemory.DualRateDualValues Then
+                    ModelMemory.TripleRateValue(0, 0) = CByte(rcAileron.TripleRateRightUp)
+                    ModelMemory.TripleRateValue(1, 1) = CByte(rcElevator.TripleRateRightUp)
+                    ModelMemory.TripleRateValue(3, 0) = CByte(rcRudder.TripleRateRightUp)
+                End If
             End If
 
             'normal / dual rate expo
             ModelMemory.NormalExpoValue(0, 1) = CShort(rcAileron.NormalExpoLeftDown)
-            ModelMemory.NormalExpoValue(1, 1) = CShort(rcElevator.NormalExpoLeftDown)
+            ModelMemory.NormalExpoValue(1, 0) = CShort(rcElevator.NormalExpoLeftDown)
             ModelMemory.NormalExpoValue(3, 1) = CShort(rcRudder.NormalExpoLeftDown)
             ModelMemory.DualExpoValue(0, 1) = CShort(rcAileron.DualExpoLeftDown)
-            ModelMemory.DualExpoValue(1, 1) = CShort(rcElevator.DualExpoLeftDown)
+            ModelMemory.DualExpoValue(1, 0) = CShort(rcElevator.DualExpoLeftDown)
             ModelMemory.DualExpoValue(3, 1) = CShort(rcRudder.DualExpoLeftDown)
             If ModelMemory.DualRateDualValues Then
                 ModelMemory.NormalExpoValue(0, 0) = CShort(rcAileron.NormalExpoRightUp)
-                ModelMemory.NormalExpoValue(1, 0) = CShort(rcElevator.NormalExpoRightUp)
+                ModelMemory.NormalExpoValue(1, 1) = CShort(rcElevator.NormalExpoRightUp)
                 ModelMemory.NormalExpoValue(3, 0) = CShort(rcRudder.NormalExpoRightUp)
                 ModelMemory.DualExpoValue(0, 0) = CShort(rcAileron.DualExpoRightUp)
-                ModelMemory.DualExpoValue(1, 0) = CShort(rcElevator.DualExpoRightUp)
+                ModelMemory.DualExpoValue(1, 1) = CShort(rcElevator.DualExpoRightUp)
                 ModelMemory.DualExpoValue(3, 0) = CShort(rcRudder.DualExpoRightUp)
             End If
             If ModelMemory.bt__TripleRateValue > -1 Then
                 ModelMemory.TripleExpoValue(0, 1) = CShort(rcAileron.TripleExpoLeftDown)
-                ModelMemory.TripleExpoValue(0, 0) = CShort(rcAileron.TripleExpoRightUp)
-                ModelMemory.TripleExpoValue(1, 1) = CShort(rcElevator.TripleExpoLeftDown)
-                ModelMemory.TripleExpoValue(1, 0) = CShort(rcElevator.TripleExpoRightUp)
+                ModelMemory.TripleExpoValue(1, 0) = CShort(rcElevator.TripleExpoLeftDown)
                 ModelMemory.TripleExpoValue(3, 1) = CShort(rcRudder.TripleExpoLeftDown)
-                ModelMemory.TripleExpoValue(3, 0) = CShort(rcRudder.TripleExpoRightUp)
+                If ModelMemory.DualRateDualValues Then
+                    ModelMemory.TripleExpoValue(0, 0) = CShort(rcAileron.TripleExpoRightUp)
+                    ModelMemory.TripleExpoValue(1, 1) = CShort(rcElevator.TripleExpoRightUp)
+                    ModelMemory.TripleExpoValue(3, 0) = CShort(rcRudder.TripleExpoRightUp)
+                End If
             End If
 
             'dr switch
@@ -169,7 +174,9 @@ Partial Public Class TabCommon
                         ModelMemory.PMIXSlave(n) = ModelMemory.GetSwitchValue(ucpmCurr.SlaveChannel, Nothing, SwitchTypes.Mixer, False)
                         ModelMemory.PMIXSwitch(n) = ModelMemory.GetSwitchValue(ucpmCurr.switchSwitchControl.Switch, ucpmCurr.switchSwitchControl.SwitchPos, SwitchTypes.Normal, False)
                         ModelMemory.PMIXSwitchStickPos(n) = CByte(ucpmCurr.switchSwitchControl.StickPos)
-                        ModelMemory.PMIXOffset(n) = CShort(ucpmCurr.Offset)
+                        ' Like the fail-safe values, written only when changed: the offset reads
+                        ' back scaled and truncated, so rewriting an untouched one would lower it.
+                        If ModelMemory.PMIXOffset(n) <> CShort(ucpmCurr.Offset) Then ModelMemory.PMIXOffset(n) = CShort(ucpmCurr.Offset)
                         ModelMemory.PMIXRateL(n) = CShort(ucpmCurr.RateL)
                         ModelMemory.PMIXRateR(n) = CShort(ucpmCurr.RateR)
                         ModelMemory.PMIXLink(n) = ucpmCurr.Link

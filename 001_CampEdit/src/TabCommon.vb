@@ -22,7 +22,9 @@ Partial Public Class TabCommon
         Else
             v = s
         End If
-        For Each tp As TabPage In tcCommon.TabPages
+        ' A copy is walked, since Remove changes the collection (under Mono the page after a
+        ' removed one would be skipped).
+        For Each tp As TabPage In New ArrayList(tcCommon.TabPages)
             Dim ss As String = tp.Tag
             If ss Is Nothing Then ss = ""
             ' A tag holding a space lists several model types and is matched against the short
@@ -59,9 +61,9 @@ Partial Public Class TabCommon
             rbPCM.Checked = Not ModelMemory.ParamModulationPPM
             gbTrimDisplay.Enabled = ModelMemory.HasReverseDisplayTrims
 
-            ' A value of -1 means the memory has no triple-rate data. In that case the aileron-2
-            ' group is left as it is.
-            If ModelMemory.bt__TripleRateValue > -1 Then
+            ' A value of -1 means the memory has no aileron-2 setting (GetChanges and printing test
+            ' the same field). In that case the aileron-2 group is left as it is.
+            If ModelMemory.bt__ParamAil2 > -1 Then
                 If False = ModelMemory.IsHeli Then
                     gbAileron2Channel.Enabled = True
                     If ModelMemory.ParamAil2 Then

@@ -475,7 +475,9 @@ Partial Public Class frmMain
         ' the model actions are disabled.
         If cbMemories.SelectedIndex >= 0 AndAlso Not _ModelMemories Is Nothing AndAlso _ModelMemories.Count >= cbMemories.SelectedIndex + 1 Then
             _mmSelected = _ModelMemories(cbMemories.SelectedIndex)
-            DisplayModel(True)
+            ' The chosen name stays in the box. (Windows put it back after this event even when
+            ' the text was cleared here; Mono keeps a text set now.)
+            DisplayModel(False)
         Else
             tbbCopy.Enabled = False
             mnuCopy.Enabled = False
@@ -573,10 +575,11 @@ Partial Public Class frmMain
         End If
         sbpMemories.Icon = _Icon_Green
         sbpMemories.ToolTipText = Words.Memories
-        ' The slot offset assumes every model has the same length as this one and that combo
+        ' The slot offset assumes every model has the same length as this one and that list
         ' position equals slot order. For example, a 256-byte model at index 2 with txModelStart
-        ' 64 starts at 576.
-        MemoryIndex = (_mmSelected.Memory.Length * cbMemories.SelectedIndex) + _TXHeader.txModelStart
+        ' 64 starts at 576. The model's own place in the list is used, since the combo already
+        ' shows the next model when a switch asks to store this one.
+        MemoryIndex = (_mmSelected.Memory.Length * _ModelMemories.IndexOf(_mmSelected)) + _TXHeader.txModelStart
         Buffer.BlockCopy(_mmSelected.Memory, 0, _Memory, MemoryIndex, _mmSelected.Memory.Length - 1)
         _bIsFileDirty = True
         sbpFilename.Icon = _Icon_Red

@@ -654,14 +654,14 @@ Public Class ucMultiGraph
 #End Region
 
 #Region "Control Events"
-    Private Sub ucMultiGraph_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ucMultiGraph_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If _showBorder Then
             pctGraph.BorderStyle = BorderStyle.FixedSingle
             pnlControls.Visible = _showControls
         End If
     End Sub
 
-    Private Sub Graph_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Graph_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         If Not IsNothing(_Graph) Then
             lblInfo.Visible = False
             pctGraph.Image = _Graph
@@ -697,7 +697,7 @@ Public Class ucMultiGraph
 
     End Sub
 
-    Private Sub ucMultiGraph_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ucMultiGraph_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Not g Is Nothing Then
             g.Dispose()
             g = Nothing
