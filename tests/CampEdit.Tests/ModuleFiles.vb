@@ -1,0 +1,79 @@
+Imports System.Reflection
+Imports Microsoft.Win32
+
+''' <summary>
+''' Modules for the interface stand-in (stubs/hhInterface.vb: the module's memory is the file that
+''' CAMPEDIT_MODULE names), and a frmMain to run the interface jobs on.
+''' </summary>
+Public Module ModuleFiles
+    Private ReadOnly Settings As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
+
+    ''' <summary>
+    ''' Size bytes of a T9CAP memory (layout ID &amp;H701) holding the glider SOARER and the acro CUB;
+    ''' the bytes after the models are Fill.
+    ''' </summary>
+    Public Function Image(ByVal Size As Integer, Optional ByVal Fill As Byte = 0) As Byte()
+        Dim result() As Byte = Enumerable.Repeat(Fill, Size).ToArray
+        Dim start As Integer = New clsTXHeaderNormal(330).txModelStart
+        Array.Clear(result, 0, start)
+        result(2) = &H7
+        result(3) = &H1
+        Dim names() As String = {"SOARER", "CUB"}
+        For i As Integer = 0 To 1
+            Dim m As New clsMemoryT9CAP With {.Memory = New Byte(329) {}}
+            m.ModelTypeValue = CByte(1 - i)
+            m.ModelName = names(i)
+            Array.Copy(m.Memory, 0, result, start + i * 330, 330)
+        Next
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' Plugs in the interface with a module holding Memory (an empty one for a zero-length array):
+    ''' writes a new module file and names it in CAMPEDIT_MODULE. Returns the file's name.
+    ''' </summary>
+    Public Function Plug(ByVal Memory() As Byte) As String
+        Dim name As String = Path.Combine(Path.GetTempPath, "campedit-module-" & Guid.NewGuid.ToString("N") & ".bin")
+        File.WriteAllBytes(name, Memory)
+        Environment.SetEnvironmentVariable("CAMPEDIT_MODULE", name)
+        Return name
+    End Function
+
+    ''' <summary>
+    ''' A frmMain started as the program starts it (its Load starts Timer1 and the device watcher),
+    ''' with the TestModule option as given, Timer1 stopped so that the test ticks it itself, and
+    ''' the interface opened as a tick opens it. Call on the UI thread, after Plug.
+    ''' </summary>
+    Public Function Started(Optional ByVal TestModule As Boolean = True) As frmMain
+        Settings.SetValue("TestModule", TestModule.ToString)
+        Dim f As New frmMain
+        f.Show()
+        f.Timer1.Enabled = False
+        hhInterface.hhUSB = hhInterface.GetUSBDevice
+        Return f
+    End Function
+
+    ''' <summary>Timer1's tick.</summary>
+    Public Sub Tick(ByVal f As frmMain)
+        UI.Invoke(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The lines of f's module test window.</summary>
+    Public Function Steps(ByVal f As frmMain) As String()
+        Return CType(UI.Field(f, "_fmTest"), frmTest).lstSteps.Items.Cast(Of String).ToArray
+    End Function
+
+    ''' <summary>
+    ''' Ends f and its module test window; removes the module file and the TestModule setting.
+    ''' </summary>
+    Public Sub Done(ByVal f As frmMain)
+        CType(UI.Field(f, "_fmTest"), frmTest).Dispose()
+        f.Dispose()
+        File.Delete(Environment.GetEnvironmentVariable("CAMPEDIT_MODULE"))
+        Settings.DeleteValue("TestModule", False)
+    End Sub
+
+    Public Sub SetField(ByVal o As Object, ByVal name As String, ByVal value As Object)
+        o.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(o, value)
+    End Sub
+End Module
