@@ -267,7 +267,8 @@ Partial Public Class TabCommon
     Private Sub CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkATL.CheckedChanged
         SetIsDirty = True
     End Sub
-    Private Sub rbEGS0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbEGS0.CheckedChanged
+    Private Sub rbEGS0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbEGS0.CheckedChanged, rbEGS1.CheckedChanged, rbEGS2.CheckedChanged, rbEGS3.CheckedChanged, rbEGS4.CheckedChanged, rbEGS5.CheckedChanged, rbEGS6.CheckedChanged, rbEGS7.CheckedChanged
+        ' Every channel button marks the edit, so a move between two channels counts too.
         SetIsDirty = True
         cboEngineStarterSwitch.Enabled = Not rbEGS0.Checked
     End Sub

@@ -30,6 +30,9 @@ Public Class tabACRO
             Return False
         End If
         Try
+            ' The base ends its own Filling; the controls set below directly on this page (throttle
+            ' delay, engine starter, idle down) are loading too.
+            Filling = True
 #Region "Mixes"
 #Region "Flaperon"
             ' Every assignment to a control sits between Filling = True and Filling = False; keep
@@ -270,6 +273,7 @@ Public Class tabACRO
             End If
 
 #End Region
+            Filling = False
             Return True
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, Errors._Error)

@@ -11,8 +11,8 @@ Public Class ModelSetupTests
     ''' The Acro model EXTRA of a T9CAP memory (layout &amp;H701) with values on its tabs: end
     ''' point 90, elevator rates 100 down / 80 up, p-mix 1 on with offset byte 6 (read as 6.8, shown
     ''' as 6, so not to be written back untouched), sub trim -5, fail-safe -50, rate switch SWC
-    ''' "Up or Centre", timer on STK3 above stick position 25, needle point 2 at 10.5, curve mixer 1
-    ''' (PMix 6) from -100 to 100.
+    ''' "Up or Centre", timer on STK3 above stick position 25, throttle delay and idle down on,
+    ''' needle point 2 at 10.5, curve mixer 1 (PMix 6) from -100 to 100.
     ''' </summary>
     Private Shared Function Extra() As clsMemoryT9CAP
         Dim m As New clsMemoryT9CAP With {.Memory = New Byte(Size - 1) {}}
@@ -29,6 +29,8 @@ Public Class ModelSetupTests
         m.TimerSwitch1 = &HCA
         m.TimerStickPosition1 = 25
         m.A_ThrottleNeedleEnable = True
+        m.A_ThrottleDelayEnable = True
+        m.A_IdleDownEnable = True
         m.A_ThrottleNeedlePoint(1) = 10.5D
         m.PMIXCurveEnabled(1) = True
         For p As Integer = 0 To 4
@@ -187,16 +189,17 @@ Public Class ModelSetupTests
     ''' Signed bytes and their factors: sub trim -20 is 236; fail-safe -50 % is read from -64 counts
     ''' (× 0.78125) and -25 % stored as -32 (× 1.28, byte 224); p-mix offset 50 stored × 0.88 as 44.
     ''' Curve points: the needle's are stored × 2 (10.5 read from 21, 37.5 stored as 75), the curve
-    ''' mixer's as they are; a point edited on the graph marks the model changed like any edit.
+    ''' mixer's as they are; filling the tab is no edit, a point edited on the graph is one.
     ''' </summary>
     <Fact>
     Public Sub SignedValuesFactorsAndCurvePointsAreStoredAsTheTransmitterKeepsThem()
         UI.Run(Sub()
                    Dim m As clsMemoryT9CAP = Extra()
                    Dim tab As New tabACRO
-                   tab.FillData(m)
                    Dim edits As Integer = 0
                    AddHandler tab.Edited, Sub() edits += 1
+                   tab.FillData(m)
+                   Assert.Equal(0, edits)
                    Dim pmix As ucPMixer = tab.tcPMixes.TabPages(0).Controls(0)
                    Dim curve As ucMultiGraph = CType(tab.tcPMixes.TabPages(5).Controls(0), ucPMixerCurve).Graph
                    Assert.Equal(New Decimal() {-5, -50}, {tab.nudSubTrim0.Value, tab.nudFS1.Value})
