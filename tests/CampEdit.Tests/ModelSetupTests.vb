@@ -4,8 +4,8 @@
 ''' tabs rest on: switch and position bytes, signed and scaled values, curve points.
 ''' </summary>
 Public Class ModelSetupTests
-    Private Const Start As Integer = &HA
-    Private Const Size As Integer = 330
+    ''' <summary>Where T9CAP models start in the file's memory, and their size.</summary>
+    Private Const Start As Integer = &HA, Size As Integer = 330
 
     ''' <summary>
     ''' The Acro model EXTRA of a T9CAP memory (layout &amp;H701) with values on its tabs: end
@@ -14,9 +14,8 @@ Public Class ModelSetupTests
     ''' "Up or Centre", timer on STK3 above stick position 25, throttle delay and idle down on,
     ''' needle point 2 at 10.5, curve mixer 1 (PMix 6) from -100 to 100.
     ''' </summary>
-    Private Shared Function Extra() As clsMemoryT9CAP
-        Dim m As New clsMemoryT9CAP With {.Memory = New Byte(Size - 1) {}}
-        m.ModelTypeValue = 0
+    Private Shared Function Extra() As clsMemoryBase
+        Dim m As clsMemoryBase = TabFiles.Model(&H701, 0)
         m.ModelName = "EXTRA"
         m.ATV(0, True) = 90
         m.NormalRateValue(1, 0) = 100
@@ -40,36 +39,15 @@ Public Class ModelSetupTests
     End Function
 
     ''' <summary>
-    ''' A CAMPac file in the program's Save format holding the Acro model CUB, EXTRA and BAD, a
-    ''' model of type 7, which no layout supports.
+    ''' A CAMPac file holding the Acro models CUB and EXTRA, and BAD, a model of type 7, which no
+    ''' layout supports.
     ''' </summary>
     Private Shared Function AcroFile() As String
-        Dim image(((Start + 3 * Size) \ 16) * 16 + 15) As Byte
-        image(2) = &H7 : image(3) = &H1
-        Dim cub As New clsMemoryT9CAP With {.Memory = New Byte(Size - 1) {}}
+        Dim cub As clsMemoryBase = TabFiles.Model(&H701, 0)
         cub.ModelName = "CUB"
-        Dim bad As New clsMemoryT9CAP With {.Memory = New Byte(Size - 1) {}}
+        Dim bad As clsMemoryBase = TabFiles.Model(&H701, 7)
         bad.ModelName = "BAD"
-        bad.ModelTypeValue = 7
-        Dim models() As clsMemoryBase = {cub, Extra(), bad}
-        For i As Integer = 0 To 2
-            Array.Copy(models(i).Memory, 0, image, Start + i * Size, Size)
-        Next
-        Dim name As String = Path.Combine(Path.GetTempPath, "campedit-setup-" & Guid.NewGuid.ToString("N") & ".cmp")
-        File.WriteAllLines(name, {"CAMPac Editor File - CampEdit.Tests", "*BEGIN* CLONE/CAMPAC DATA"}.Concat( _
-            Enumerable.Range(0, image.Length \ 16).Select(Function(i) " " & (i * 16).ToString("X4") & ":  " & String.Join("  ", image.Skip(i * 16).Take(16).Select(Function(b) b.ToString("X2"))))).Concat( _
-            {"*END* CLONE/CAMPAC DATA"}))
-        Return name
-    End Function
-
-    ''' <summary>frmMain started as the program starts, with File > Open given the file.</summary>
-    Private Shared Function Opened(ByVal FileName As String) As frmMain
-        Dim f As New frmMain
-        f.Show()
-        f.Timer1.Enabled = False
-        UI.FileAnswers.Enqueue(FileName)
-        UI.Invoke(f, "mnuOpen_Click", f.mnuOpen, EventArgs.Empty)
-        Return f
+        Return TabFiles.ModelsFile(cub, Extra(), bad)
     End Function
 
     Private Shared Function Memory(ByVal f As frmMain) As Byte()
@@ -90,9 +68,9 @@ Public Class ModelSetupTests
     Public Sub AcroModelShowsItsValuesAndStoresAnEdit()
         Dim name As String = AcroFile()
         UI.Run(Sub()
-                   Dim f As frmMain = Opened(name)
+                   Dim f As frmMain = TabFiles.Main()
                    Try
-                       f.cbMemories.SelectedIndex = 1
+                       TabFiles.Open(f, name, 1)
                        Dim tab As tabACRO = Assert.IsType(Of tabACRO)(f.ctlTabInfo)
                        Assert.Equal("EXTRA", f.cbMemories.Text)
                        Assert.Equal(New String() {"General", "Servo", "FailSafe", "Rates", "Throttle", "Mixes", "Prog Mixes", "Snap Roll"}, tab.tcCommon.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
@@ -114,14 +92,13 @@ Public Class ModelSetupTests
                        Assert.False(f.mnuStore.Enabled)
 
                        UI.Invoke(f, "mnuSave_Click", f.mnuSave, EventArgs.Empty)
-                       UI.FileAnswers.Enqueue(name)
-                       UI.Invoke(f, "mnuOpen_Click", f.mnuOpen, EventArgs.Empty)
-                       f.cbMemories.SelectedIndex = 1
+                       TabFiles.Open(f, name, 1)
                        Assert.Equal(77D, f.ctlTabInfo.nudATVH0.Value)
                    Finally
-                       f.Close()
+                       FilesHelper.CloseMain(f)
                    End Try
                End Sub)
+        Directory.Delete(Path.GetDirectoryName(name), True)
     End Sub
 
     ''' <summary>
@@ -133,9 +110,9 @@ Public Class ModelSetupTests
     Public Sub SwitchingModelsStoresTheEditInItsSlotAndKeepsTheChosenTab()
         Dim name As String = AcroFile()
         UI.Run(Sub()
-                   Dim f As frmMain = Opened(name)
+                   Dim f As frmMain = TabFiles.Main()
                    Try
-                       f.cbMemories.SelectedIndex = 1
+                       TabFiles.Open(f, name, 1)
                        Dim tab As TabCommon = f.ctlTabInfo
                        tab.tcCommon.SelectedTab = tab.tpPMixes
                        tab.tcPMixes.SelectedIndex = 6
@@ -155,9 +132,10 @@ Public Class ModelSetupTests
                        Assert.Equal("PMix 7", f.ctlTabInfo.tcPMixes.SelectedTab.Text)
                    Finally
                        UI.Answers.Enqueue(DialogResult.No)
-                       f.Close()
+                       FilesHelper.CloseMain(f)
                    End Try
                End Sub)
+        Directory.Delete(Path.GetDirectoryName(name), True)
     End Sub
 
     ''' <summary>
@@ -168,7 +146,7 @@ Public Class ModelSetupTests
     <Fact>
     Public Sub SwitchesAreStoredAsControlPlusPositionAndStickPositionsApart()
         UI.Run(Sub()
-                   Dim m As clsMemoryT9CAP = Extra()
+                   Dim m As clsMemoryBase = Extra()
                    Dim tab As New tabACRO
                    tab.FillData(m)
                    Assert.Equal(New Object() {"SWC", "Up or Centre"}, {tab.rcAileron.Switch, tab.rcAileron.SwitchPos})
@@ -194,7 +172,7 @@ Public Class ModelSetupTests
     <Fact>
     Public Sub SignedValuesFactorsAndCurvePointsAreStoredAsTheTransmitterKeepsThem()
         UI.Run(Sub()
-                   Dim m As clsMemoryT9CAP = Extra()
+                   Dim m As clsMemoryBase = Extra()
                    Dim tab As New tabACRO
                    Dim edits As Integer = 0
                    AddHandler tab.Edited, Sub() edits += 1
