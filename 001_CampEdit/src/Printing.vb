@@ -137,7 +137,6 @@ Module Printing
                 If mm.SwitchIsStick(mm.TimerSwitch3) Then
                     S = String.Concat(S, Words.Switch, ": ", Words.ThrottleStick, ", ", Words.Position, ": ", MemHelper.ByteToStickPos(mm.TimerStickPosition3))
                     S = String.Concat(S, " (", mm.GetSwitchPositionTextForValue(mm.TimerSwitch3), ")")
-                    S = String.Concat(S, " (", mm.GetSwitchPositionTextForValue(mm.TimerSwitch3), ")")
                 Else
                     S = String.Concat(S, Words.Switch, ": ", mm.GetTextForSwitchValue(mm.TimerSwitch3, clsMemoryBase.SwitchTypes.Normal))
                     S = String.Concat(S, ",", Words.Position, ": ", mm.GetSwitchPositionTextForValue(mm.TimerSwitch3))
@@ -678,10 +677,9 @@ Module Printing
                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, Words.ThrottleCut, Columns) Then GoTo PrintFooter
                                 End If
 
-                                ' The model type is taken from the first letter of ModelTypeName
-                                ' and compared case-sensitively. An empty ModelTypeName makes
-                                ' Substring throw.
-                                Select Case mm.ModelTypeName.Substring(0, 1)
+                                ' The model type is taken from the first letter of ModelTypeName,
+                                ' lower-cased. An empty ModelTypeName makes Substring throw.
+                                Select Case mm.ModelTypeName.Substring(0, 1).ToLower
                                     Case "a"
                                         ClearValues(Columns, True)
                                         'N's Needle Mix	ENA	Point 1:	-100.0	Point 2:	100.0	Point 3:	0.0	Point 4:	70.0	Point 5:	-5.5
@@ -689,9 +687,9 @@ Module Printing
                                         Columns(7) = ""
                                         Columns(0) = IIf(mm.A_ThrottleNeedleEnable = True, Words.ENA, Words.INH).ToString()
                                         For i As Integer = 1 To 5
-                                            Columns(i) = String.Concat(Words.Point, CType(i, String), ": ", CType(mm.A_ThrottleNeedlePoint(i), String))
+                                            Columns(i) = String.Concat(Words.Point, CType(i, String), ": ", CType(mm.A_ThrottleNeedlePoint(i - 1), String))
                                         Next
-                                        Columns(5) = String.Concat(Words.Accel, ": ", mm.A_ThrottleNeedleAccel.ToString())
+                                        Columns(6) = String.Concat(Words.Accel, ": ", mm.A_ThrottleNeedleAccel.ToString())
                                         If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, Words.NeedleMixure, Columns) Then GoTo PrintFooter
                                         ClearValues(Columns, True)
                                         Columns(0) = IIf(mm.A_IdleDownEnable = True, Words.ENA, Words.INH).ToString()
@@ -734,7 +732,7 @@ Module Printing
                                                 End Select
                                                 Columns(1) &= T
                                                 For i As Integer = 1 To 5
-                                                    Columns(i + 1) = String.Concat(Words.Point, CType(i, String), ": ", mm.H_ThrottleNeedlePoint(X, i - 1))
+                                                    Columns(i + 1) = String.Concat(Words.Point, CType(i, String), ": ", mm.H_ThrottleNeedlePoint(X, i - 1).ToString)
                                                 Next
                                                 Columns(7) = String.Concat(Words.Accel, ": ", mm.H_ThrottleNeedleAccel(X).ToString())
                                                 If IU = 0 Then
@@ -786,11 +784,11 @@ Module Printing
                                                 Case Else
                                                     Columns(1) = String.Concat(Words.IdleUp, " ", CType(i, String))
                                             End Select
-                                            Columns(2) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_IdleUpPoint(i, 0))
-                                            Columns(3) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_IdleUpPoint(i, 1))
-                                            Columns(4) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_IdleUpPoint(i, 2))
-                                            Columns(5) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_IdleUpPoint(i, 3))
-                                            Columns(6) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_IdleUpPoint(i, 4))
+                                            Columns(2) = String.Concat(Words.Point, " 1: ", mm.H_IdleUpPoint(i, 0))
+                                            Columns(3) = String.Concat(Words.Point, " 2: ", mm.H_IdleUpPoint(i, 1))
+                                            Columns(4) = String.Concat(Words.Point, " 3: ", mm.H_IdleUpPoint(i, 2))
+                                            Columns(5) = String.Concat(Words.Point, " 4: ", mm.H_IdleUpPoint(i, 3))
+                                            Columns(6) = String.Concat(Words.Point, " 5: ", mm.H_IdleUpPoint(i, 4))
                                             Dim lbl As String = ""
                                             If i = 0 Then lbl = Words.ThrottleCurve
                                             ' Only conditions the model has are printed. With
@@ -846,11 +844,11 @@ Module Printing
                                                 Case Else
                                                     Columns(1) = String.Concat(Words.IdleUp, " ", CType(i, String))
                                             End Select
-                                            Columns(2) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_PitchPoint(i, 0))
-                                            Columns(3) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_PitchPoint(i, 1))
-                                            Columns(4) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_PitchPoint(i, 2))
-                                            Columns(5) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_PitchPoint(i, 3))
-                                            Columns(6) = String.Concat(Words.Point, " ", CType(i, String), ": ", mm.H_PitchPoint(i, 4))
+                                            Columns(2) = String.Concat(Words.Point, " 1: ", mm.H_PitchPoint(i, 0))
+                                            Columns(3) = String.Concat(Words.Point, " 2: ", mm.H_PitchPoint(i, 1))
+                                            Columns(4) = String.Concat(Words.Point, " 3: ", mm.H_PitchPoint(i, 2))
+                                            Columns(5) = String.Concat(Words.Point, " 4: ", mm.H_PitchPoint(i, 3))
+                                            Columns(6) = String.Concat(Words.Point, " 5: ", mm.H_PitchPoint(i, 4))
                                             Dim lbl As String = ""
                                             If i = 0 Then lbl = Words.PitchCurve
                                             ' This uses the throttle curve rule, except that the
@@ -914,7 +912,7 @@ Module Printing
                                             End Select
                                             Columns(1) &= T
                                             For X2 As Integer = 1 To 5
-                                                Columns(X2 + 1) = String.Concat(Words.Point, CType(X2, String), ": ", mm.H_RevoPoint(X, X2 - 1))
+                                                Columns(X2 + 1) = String.Concat(Words.Point, CType(X2, String), ": ", mm.H_RevoPoint(X, X2 - 1).ToString)
                                             Next
                                             If i = 0 Then
                                                 If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, Words.RevoMix, Columns) Then GoTo PrintFooter
@@ -982,7 +980,7 @@ Module Printing
                                                 Columns(2) = String.Concat(Words.Elevator.Substring(0, 4), ": ", mm.A_MixValue(MX, 1, 0))
                                                 Columns(3) = String.Concat(Words.Flap.Substring(0, 4), ": ", mm.A_MixValue(MX, 5, 0))
                                                 Columns(4) = String.Concat(Words.Aileron.Substring(0, 4), "2: ", mm.A_MixValue(MX, 8, 0))
-                                                Columns(5) = String.Concat(Words.Elevator.Substring(0, 3), Words.Delay.Substring(0, 3), ": ", mm.A_AirBrakeEleDelay)
+                                                Columns(5) = String.Concat(Words.Elevator.Substring(0, 3), Words.Delay.Substring(0, 3), ": ", mm.A_AirBrakeEleDelay.ToString)
                                                 Columns(6) = String.Concat(Words.Mode, ": ", IIf(mm.A_AirBrakeLinear, Words.Linear, Words.Manual).ToString)
                                                 If mm.A_AirBrakeLinear Then Columns(7) = String.Concat(Words.Value, ": ", mm.A_AirBrakeStickPos)
                                         End Select
@@ -1125,10 +1123,10 @@ Module Printing
                                                 Columns(6) = String.Concat(Words.Switch, ": ", mm.GetTextForSwitchValue(mm.G3_AilToFlpSwitch, clsMemoryBase.SwitchTypes.Normal))
                                                 Columns(7) = String.Concat(Words.Position.Substring(0, 3), ": ", mm.GetSwitchPositionTextForValue(mm.G3_AilToFlpSwitch))
                                             Case clsMemoryBase.MixerType.ButterflyToEle
-                                                Columns(1) = String.Concat("P-Mid ", Words.Rate, ": ", mm.G3_BFlyToElePMidRate)
-                                                Columns(2) = String.Concat("P-Mid ", Words.Position.Substring(0, 3), ": ", mm.G3_BFlyToElePMidPos)
-                                                Columns(3) = String.Concat("P-End ", Words.Rate, ": ", mm.G3_BFlyToElePEndRate)
-                                                Columns(4) = String.Concat("P-End ", Words.Position.Substring(0, 3), ": ", mm.G3_BFlyToElePEndPos)
+                                                Columns(1) = String.Concat("P-Mid ", Words.Rate, ": ", mm.G3_BFlyToElePMidRate.ToString)
+                                                Columns(2) = String.Concat("P-Mid ", Words.Position.Substring(0, 3), ": ", mm.G3_BFlyToElePMidPos.ToString)
+                                                Columns(3) = String.Concat("P-End ", Words.Rate, ": ", mm.G3_BFlyToElePEndRate.ToString)
+                                                Columns(4) = String.Concat("P-End ", Words.Position.Substring(0, 3), ": ", mm.G3_BFlyToElePEndPos.ToString)
                                                 Columns(5) = String.Concat(Words.Delay, ": ", mm.G3_BFlyToEleDelay)
                                         End Select
                                         If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, MX.ToString, Columns) Then GoTo PrintFooter
@@ -1247,8 +1245,8 @@ Module Printing
                                     End If
 
                                     LineCount += 1
-                                    ' Here the first letter is lower-cased before comparing,
-                                    ' unlike the earlier Select. "g" covers all the glider types.
+                                    ' The first letter, lower-cased, again; "g" covers all the
+                                    ' glider types.
                                     Select Case mm.ModelTypeName.Substring(0, 1).ToLower
                                         Case "a"
                                             '===============================================================================
@@ -1287,17 +1285,17 @@ Module Printing
                                             ClearValues(Columns, True)
                                             Columns(0) = ""
                                             Columns(1) = Words.RightUp
-                                            Columns(2) = mm.A_SnapRollValue(2, 0).ToString
-                                            Columns(3) = mm.A_SnapRollValue(2, 1).ToString
-                                            Columns(4) = mm.A_SnapRollValue(2, 3).ToString
+                                            Columns(2) = mm.A_SnapRollValue(0, 0).ToString
+                                            Columns(3) = mm.A_SnapRollValue(0, 1).ToString
+                                            Columns(4) = mm.A_SnapRollValue(0, 3).ToString
                                             If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
 
                                             ClearValues(Columns, True)
                                             Columns(0) = ""
                                             Columns(1) = Words.LeftDown
-                                            Columns(2) = mm.A_SnapRollValue(1, 0).ToString
-                                            Columns(3) = mm.A_SnapRollValue(1, 1).ToString
-                                            Columns(4) = mm.A_SnapRollValue(1, 3).ToString
+                                            Columns(2) = mm.A_SnapRollValue(3, 0).ToString
+                                            Columns(3) = mm.A_SnapRollValue(3, 1).ToString
+                                            Columns(4) = mm.A_SnapRollValue(3, 3).ToString
                                             If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
 
                                             ClearValues(Columns, True)

@@ -6,8 +6,8 @@ Imports System.Reflection
 Public Class ucPrintPreview
     Private _RegKey As RegistryKey
     ''' <summary>
-    ''' Hides the Update, TX and History tabs; the flag tells Activated to refresh once the modal
-    ''' dialog closes.
+    ''' Hides the Update, TX and History tabs; the flag, which Cancel clears, tells whether to
+    ''' refresh once the modal dialog closes.
     ''' </summary>
     Private Sub btnSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetup.Click
         'open the printer setup dialog thru the options dialog
@@ -22,11 +22,13 @@ Public Class ucPrintPreview
             .tcOptions.TabPages.Remove(.tpHistory)
             .ShowDialog()
         End With
+        If _bSetupOpened Then OptionsClosed()
 
     End Sub
 
     ''' <summary>
-    ''' Activated fires again when the modal options dialog closes and focus returns here.
+    ''' Activated fires again when the modal options dialog closes and focus returns here, on
+    ''' Windows; Mono raises none then, so btnSetup_Click refreshes as well.
     ''' </summary>
     Private Sub ucPrintPreview_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If _bSetupOpened Then 'if setup was opened, then printer settings may have changed

@@ -1,0 +1,168 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' Printing's jobs: File > Print and File > Print preview draw the file's models through
+''' Printing.PrintModel, page after page, with the margins, orientation and graphs set in Options.
+''' The pages go to a PreviewPrintController, so no sheet is printed; Mono still needs an installed
+''' printer for that (README, "Printing").
+''' </summary>
+Public Class PrintingTests
+    Private Shared ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
+    Private Shared ReadOnly Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit")
+    ''' <summary>Every model type of the T9CAP layout: Acro, the three gliders, five helis.</summary>
+    Private Shared ReadOnly Types() As Byte = {0, 1, 2, 3, &H81, &H82, &H83, &H84, &H85}
+
+    ''' <summary>One printed page: PageComplete as the page handler left it, the page's settings, and the picture.</summary>
+    Private Class Page
+        Public Complete As Boolean
+        Public MarginBounds As Drawing.Rectangle
+        Public Landscape As Boolean
+        Public Picture() As Byte
+    End Class
+
+    ''' <summary>Runs the action once on the first visible form of that type name, when it shows.</summary>
+    Private Shared Sub WhenShown(ByVal typeName As String, ByVal action As Action(Of Form))
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = typeName)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               action(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>
+    ''' frmMain as its Load leaves it (Load itself needs the entry assembly, which the test runner
+    ''' lacks), with a T9CAP file of one model per type opened through File > Open.
+    ''' </summary>
+    Private Shared Function Open(ByVal Types() As Byte) As CampEdit.frmMain
+        Dim f As New CampEdit.frmMain
+        f.GetType.GetField("_RegKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, Key)
+        Loader.LoadTXTypes(Folder, Nothing)
+        UI.FileAnswers.Enqueue(Campac(Types.Select(Function(t) "M" & t.ToString("X2")).ToArray, Types))
+        UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
+        Return f
+    End Function
+
+    ''' <summary>File > Print with OK in the print dialog, into a PreviewPrintController.</summary>
+    Private Shared Function Print(ByVal f As CampEdit.frmMain) As List(Of Page)
+        Dim pages As New List(Of Page)
+        Dim h As PrintPageEventHandler = Sub(o, e) pages.Add(New Page With {.Complete = Printing.PageComplete, .MarginBounds = e.MarginBounds, .Landscape = e.PageSettings.Landscape})
+        Dim pc As New PreviewPrintController
+        f.PrintDocument1.PrintController = pc
+        AddHandler f.PrintDocument1.PrintPage, h
+        WhenShown("DialogForm", Sub(d) CType(UI.Field(UI.Field(d, "owner"), "accept_button"), Button).PerformClick())
+        UI.Invoke(f, "mnuPrint_Click", f, EventArgs.Empty)
+        RemoveHandler f.PrintDocument1.PrintPage, h
+        Dim infos() As PreviewPageInfo = pc.GetPreviewPageInfo
+        For i As Integer = 0 To pages.Count - 1
+            Using m As New MemoryStream
+                infos(i).Image.Save(m, Drawing.Imaging.ImageFormat.Png)
+                pages(i).Picture = m.ToArray
+            End Using
+        Next
+        Return pages
+    End Function
+
+    ''' <summary>Stand-in until the shared maker lands: a T9CAP file (models of 330 bytes from &amp;HA).</summary>
+    Private Shared Function Campac(ByVal Names() As String, ByVal Types() As Byte) As String
+        Dim image(((&HA + Names.Length * 330) \ 16 + 1) * 16 - 1) As Byte
+        image(2) = 7 : image(3) = 1
+        For i As Integer = 0 To Names.Length - 1
+            image(&HA + i * 330 + 3) = Types(i)
+            System.Text.Encoding.ASCII.GetBytes(Names(i).PadRight(8)).CopyTo(image, &HA + i * 330 + 4)
+        Next
+        Dim name As String = Path.Combine(Path.GetTempPath, "campedit-" & Guid.NewGuid.ToString("N") & ".cmp")
+        Using w As New StreamWriter(name)
+            w.WriteLine("CAMPac Editor File - CampEdit.Tests")
+            w.WriteLine("*BEGIN* CLONE/CAMPAC DATA")
+            For i As Integer = 0 To image.Length - 1 Step 16
+                w.WriteLine(" " & i.ToString("X4") & ":  " & String.Join("", Enumerable.Range(i, 16).Select(Function(j) image(j).ToString("X2") & "  ")))
+            Next
+            w.WriteLine("*END* CLONE/CAMPAC DATA")
+        End Using
+        Return name
+    End Function
+
+    ''' <summary>
+    ''' With no model chosen, File > Print draws every model, of every type: each ends on the page
+    ''' where PageComplete turns True and the next starts on a new page. With one chosen, only its
+    ''' pages.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintDrawsEveryModelPageAfterPageOrTheChosenOne()
+        Dim whole, chosen As List(Of Page)
+        Key.SetValue("Landscape", "True")
+        Key.SetValue("PrintGraphs", "True")
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As CampEdit.frmMain = Open(Types)
+                   whole = Print(f)
+                   f.cbMemories.SelectedIndex = 4
+                   chosen = Print(f)
+                   f.Dispose()
+               End Sub)
+        Assert.Empty(UI.Messages)
+        Assert.Equal(Types.Length, whole.Where(Function(p) p.Complete).Count)
+        Assert.True(whole.Last.Complete)
+        Assert.True(whole.Count > Types.Length)
+        Assert.Equal({False, False, True}, chosen.Select(Function(p) p.Complete))
+    End Sub
+
+    ''' <summary>
+    ''' The settings Options keeps reach the page: the margins (GetMargins), portrait or landscape,
+    ''' and whether the rate graphs are drawn.
+    ''' </summary>
+    <Fact>
+    Public Sub OptionsSetMarginsOrientationAndGraphs()
+        Dim without, withGraphs As List(Of Page)
+        ' As frmOptions' Okay stores them.
+        Key.SetValue("PrintMarginL", 100D)
+        Key.SetValue("PrintMarginT", 80D)
+        Key.SetValue("Landscape", "True")
+        UI.Run(Sub()
+                   Dim f As CampEdit.frmMain = Open({0})
+                   Key.SetValue("PrintGraphs", "False")
+                   without = Print(f)
+                   Key.SetValue("PrintGraphs", "True")
+                   withGraphs = Print(f)
+                   f.Dispose()
+               End Sub)
+        Key.DeleteValue("PrintMarginL")
+        Key.DeleteValue("PrintMarginT")
+        Assert.True(without(0).Landscape)
+        Assert.Equal(New Drawing.Point(100, 80), without(0).MarginBounds.Location)
+        Assert.NotEqual(without(0).Picture, withGraphs(0).Picture)
+    End Sub
+
+    ''' <summary>File > Print preview shows the file's pages in ucPrintPreview.</summary>
+    <Fact>
+    Public Sub PrintPreviewShowsThePages()
+        Dim shown() As PreviewPageInfo = Nothing
+        Key.SetValue("Landscape", "True")
+        Key.SetValue("PrintGraphs", "True")
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As CampEdit.frmMain = Open({0, &H81})
+                   ' A page that fails shows a message, and the preview, repainted under it, prints
+                   ' again: the preview is closed at the first message.
+                   Dim guard As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+                   AddHandler guard.Tick, Sub() If UI.Messages.Count > 0 Then f.ucPrintPreview.Close()
+                   WhenShown("ucPrintPreview", Sub(d)
+                                                   Dim c As PrintPreviewControl = CType(d, PrintPreviewDialog).PrintPreviewControl
+                                                   Dim until As Date = Date.Now.AddSeconds(10)
+                                                   Do While UI.Field(c, "page_infos") Is Nothing AndAlso Date.Now < until
+                                                       UI.Pump(50)
+                                                   Loop
+                                                   shown = CType(UI.Field(c, "page_infos"), PreviewPageInfo())
+                                                   d.Close()
+                                               End Sub)
+                   UI.Invoke(f, "mnuPrintPreview_Click", f, EventArgs.Empty)
+                   guard.Dispose()
+                   f.Dispose()
+               End Sub)
+        Assert.Empty(UI.Messages)
+        Assert.Equal(5, shown.Length)
+    End Sub
+End Class
