@@ -7,8 +7,8 @@ Imports System.Drawing.Printing
 ''' printer for that (README, "Printing").
 ''' </summary>
 Public Class PrintingTests
-    Private Shared ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
-    Private Shared ReadOnly Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit")
+    ''' <summary>frmMain's settings under the test host.</summary>
+    Private Shared ReadOnly Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
     ''' <summary>Every model type of the T9CAP layout: Acro, the three gliders, five helis.</summary>
     Private Shared ReadOnly Types() As Byte = {0, 1, 2, 3, &H81, &H82, &H83, &H84, &H85}
 
@@ -33,13 +33,13 @@ Public Class PrintingTests
     End Sub
 
     ''' <summary>
-    ''' frmMain as its Load leaves it (Load itself needs the entry assembly, which the test runner
-    ''' lacks), with a T9CAP file of one model per type opened through File > Open.
+    ''' frmMain started (Timer1, which polls the interface, stopped), with a T9CAP file of one model
+    ''' per type opened through File > Open.
     ''' </summary>
     Private Shared Function Open(ByVal Types() As Byte) As CampEdit.frmMain
         Dim f As New CampEdit.frmMain
-        f.GetType.GetField("_RegKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, Key)
-        Loader.LoadTXTypes(Folder, Nothing)
+        f.Show()
+        f.Timer1.Enabled = False
         UI.FileAnswers.Enqueue(Campac(Types.Select(Function(t) "M" & t.ToString("X2")).ToArray, Types))
         UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
         Return f
@@ -57,12 +57,26 @@ Public Class PrintingTests
         RemoveHandler f.PrintDocument1.PrintPage, h
         Dim infos() As PreviewPageInfo = pc.GetPreviewPageInfo
         For i As Integer = 0 To pages.Count - 1
-            Using m As New MemoryStream
-                infos(i).Image.Save(m, Drawing.Imaging.ImageFormat.Png)
-                pages(i).Picture = m.ToArray
-            End Using
+            pages(i).Picture = Picture(infos(i))
         Next
         Return pages
+    End Function
+
+    Private Shared Function Picture(ByVal page As PreviewPageInfo) As Byte()
+        Using m As New MemoryStream
+            page.Image.Save(m, Drawing.Imaging.ImageFormat.Png)
+            Return m.ToArray
+        End Using
+    End Function
+
+    ''' <summary>The pages the preview shows, once it has drawn them (it draws them when painted).</summary>
+    Private Shared Function Shown(ByVal d As Form) As PreviewPageInfo()
+        Dim c As PrintPreviewControl = CType(d, PrintPreviewDialog).PrintPreviewControl
+        Dim until As Date = Date.Now.AddSeconds(10)
+        Do While UI.Field(c, "page_infos") Is Nothing AndAlso Date.Now < until
+            UI.Pump(50)
+        Loop
+        Return CType(UI.Field(c, "page_infos"), PreviewPageInfo())
     End Function
 
     ''' <summary>Stand-in until the shared maker lands: a T9CAP file (models of 330 bytes from &amp;HA).</summary>
@@ -136,10 +150,16 @@ Public Class PrintingTests
         Assert.NotEqual(without(0).Picture, withGraphs(0).Picture)
     End Sub
 
-    ''' <summary>File > Print preview shows the file's pages in ucPrintPreview.</summary>
+    ''' <summary>
+    ''' File > Print preview shows the file's pages. Its Setup button opens Options with the
+    ''' Printing page alone, and after Okay the preview draws the pages again with the new margins.
+    ''' </summary>
     <Fact>
-    Public Sub PrintPreviewShowsThePages()
-        Dim shown() As PreviewPageInfo = Nothing
+    Public Sub PrintPreviewShowsThePagesAndSetupRedrawsThem()
+        Dim before, after As PreviewPageInfo()
+        Dim beforePicture, afterPicture As Byte()
+        Dim tabs As String() = Nothing
+        Dim margin As Integer
         Key.SetValue("Landscape", "True")
         Key.SetValue("PrintGraphs", "True")
         UI.Messages.Clear()
@@ -150,19 +170,30 @@ Public Class PrintingTests
                    Dim guard As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
                    AddHandler guard.Tick, Sub() If UI.Messages.Count > 0 Then f.ucPrintPreview.Close()
                    WhenShown("ucPrintPreview", Sub(d)
-                                                   Dim c As PrintPreviewControl = CType(d, PrintPreviewDialog).PrintPreviewControl
-                                                   Dim until As Date = Date.Now.AddSeconds(10)
-                                                   Do While UI.Field(c, "page_infos") Is Nothing AndAlso Date.Now < until
-                                                       UI.Pump(50)
-                                                   Loop
-                                                   shown = CType(UI.Field(c, "page_infos"), PreviewPageInfo())
+                                                   before = Shown(d)
+                                                   beforePicture = Picture(before(0))
+                                                   WhenShown("frmOptions", Sub(o)
+                                                                               Dim options As frmOptions = CType(o, frmOptions)
+                                                                               tabs = options.tcOptions.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray
+                                                                               options.nudMarginL.Value = 200
+                                                                               options.btnOkay.PerformClick()
+                                                                           End Sub)
+                                                   f.ucPrintPreview.btnSetup.PerformClick()
+                                                   after = Shown(d)
+                                                   afterPicture = Picture(after(0))
+                                                   margin = f.PrintDocument1.DefaultPageSettings.Margins.Left
                                                    d.Close()
                                                End Sub)
                    UI.Invoke(f, "mnuPrintPreview_Click", f, EventArgs.Empty)
                    guard.Dispose()
                    f.Dispose()
                End Sub)
+        Key.DeleteValue("PrintMarginL")
         Assert.Empty(UI.Messages)
-        Assert.Equal(5, shown.Length)
+        Assert.Equal(5, before.Length)
+        Assert.Equal({"Printing"}, tabs)
+        Assert.Equal(200, margin)
+        Assert.NotSame(before, after)
+        Assert.NotEqual(beforePicture, afterPicture)
     End Sub
 End Class
