@@ -751,11 +751,14 @@ Partial Public Class frmMain
         Me.ucPrintPreview.WindowState = FormWindowState.Maximized
 
         Me.PrintDocument1.DefaultPageSettings.Margins = Printing.GetMargins(_RegKey)
+        ' Mono's preview leaves its own controller on the document; File > Print needs the old one.
+        Dim controller As PrintController = Me.PrintDocument1.PrintController
         Try
             Me.ucPrintPreview.ShowDialog(Me)
         Catch exc As Exception
             MsgBox(exc.Message, vbCritical, Errors._Error)
         End Try
+        Me.PrintDocument1.PrintController = controller
 
     End Sub
 

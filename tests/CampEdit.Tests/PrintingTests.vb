@@ -45,12 +45,17 @@ Public Class PrintingTests
         Return f
     End Function
 
-    ''' <summary>File > Print with OK in the print dialog, into a PreviewPrintController.</summary>
-    Private Shared Function Print(ByVal f As CampEdit.frmMain) As List(Of Page)
+    ''' <summary>
+    ''' File > Print with OK in the print dialog, into the PreviewPrintController given, which the
+    ''' document already has, or else into a new one.
+    ''' </summary>
+    Private Shared Function Print(ByVal f As CampEdit.frmMain, Optional ByVal pc As PreviewPrintController = Nothing) As List(Of Page)
         Dim pages As New List(Of Page)
         Dim h As PrintPageEventHandler = Sub(o, e) pages.Add(New Page With {.Complete = Printing.PageComplete, .MarginBounds = e.MarginBounds, .Landscape = e.PageSettings.Landscape})
-        Dim pc As New PreviewPrintController
-        f.PrintDocument1.PrintController = pc
+        If pc Is Nothing Then
+            pc = New PreviewPrintController
+            f.PrintDocument1.PrintController = pc
+        End If
         AddHandler f.PrintDocument1.PrintPage, h
         WhenShown("DialogForm", Sub(d) CType(UI.Field(UI.Field(d, "owner"), "accept_button"), Button).PerformClick())
         UI.Invoke(f, "mnuPrint_Click", f, EventArgs.Empty)
@@ -120,8 +125,12 @@ Public Class PrintingTests
         Assert.Empty(UI.Messages)
         Assert.Equal(Types.Length, whole.Where(Function(p) p.Complete).Count)
         Assert.True(whole.Last.Complete)
-        Assert.True(whole.Count > Types.Length)
-        Assert.Equal({False, False, True}, chosen.Select(Function(p) p.Complete))
+        ' The pages of the fifth model in the whole file: after the fourth complete page, up to the fifth.
+        Dim ends() As Integer = Enumerable.Range(0, whole.Count).Where(Function(i) whole(i).Complete).ToArray
+        Dim fifth = whole.Skip(ends(3) + 1).Take(ends(4) - ends(3)).ToList
+        Assert.True(fifth.Count > 1, "the model goes on over pages")
+        Assert.Equal(fifth.Select(Function(p) p.Picture), chosen.Select(Function(p) p.Picture))
+        Assert.True(chosen.Last.Complete)
     End Sub
 
     ''' <summary>
@@ -153,18 +162,22 @@ Public Class PrintingTests
     ''' <summary>
     ''' File > Print preview shows the file's pages. Its Setup button opens Options with the
     ''' Printing page alone, and after Okay the preview draws the pages again with the new margins.
+    ''' File > Print afterwards prints those pages, through the document's own controller.
     ''' </summary>
     <Fact>
     Public Sub PrintPreviewShowsThePagesAndSetupRedrawsThem()
         Dim before, after As PreviewPageInfo()
         Dim beforePicture, afterPicture As Byte()
         Dim tabs As String() = Nothing
-        Dim margin As Integer
+        Dim first, printed As List(Of Page)
         Key.SetValue("Landscape", "True")
         Key.SetValue("PrintGraphs", "True")
         UI.Messages.Clear()
         UI.Run(Sub()
                    Dim f As CampEdit.frmMain = Open({0, &H81})
+                   first = Print(f)
+                   Dim pc As New PreviewPrintController
+                   f.PrintDocument1.PrintController = pc
                    ' A page that fails shows a message, and the preview, repainted under it, prints
                    ' again: the preview is closed at the first message.
                    Dim guard As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
@@ -181,19 +194,21 @@ Public Class PrintingTests
                                                    f.ucPrintPreview.btnSetup.PerformClick()
                                                    after = Shown(d)
                                                    afterPicture = Picture(after(0))
-                                                   margin = f.PrintDocument1.DefaultPageSettings.Margins.Left
                                                    d.Close()
                                                End Sub)
                    UI.Invoke(f, "mnuPrintPreview_Click", f, EventArgs.Empty)
                    guard.Dispose()
+                   printed = Print(f, pc)
                    f.Dispose()
                End Sub)
-        Key.DeleteValue("PrintMarginL")
+        Key.DeleteValue("PrintMarginL", False)
         Assert.Empty(UI.Messages)
-        Assert.Equal(5, before.Length)
+        Assert.Equal(first.Count, before.Length)
+        Assert.Equal(first(0).Picture, beforePicture)
         Assert.Equal({"Printing"}, tabs)
-        Assert.Equal(200, margin)
-        Assert.NotSame(before, after)
         Assert.NotEqual(beforePicture, afterPicture)
+        Assert.Equal(after.Length, printed.Count)
+        Assert.Equal(afterPicture, printed(0).Picture)
+        Assert.Equal(200, printed(0).MarginBounds.Left)
     End Sub
 End Class
