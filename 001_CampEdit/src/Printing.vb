@@ -75,7 +75,7 @@ Module Printing
         S = String.Concat(Words.Modulation, " ", IIf(mm.ParamModulationPPM = True, "PPM", "PCM").ToString)
         A.Add(S)
         S = String.Concat(Words.TrimStep, " - ")
-        ' Trim steps are listed only for channels 0 through Channel_4, each labelled by its enum
+        ' Trim steps are listed only for channels 0 through Rudder, each labelled by its enum
         ' entry name.
         For ch As clsMemoryBase.Channel = 0 To clsMemoryBase.Channel.Rudder
             S = String.Concat(S, " ", MemHelper.GetEnumEntryFromValue(GetType(clsMemoryBase.Channel), ch, True))
