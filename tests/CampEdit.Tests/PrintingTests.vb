@@ -40,7 +40,7 @@ Public Class PrintingTests
         Dim f As New CampEdit.frmMain
         f.Show()
         f.Timer1.Enabled = False
-        UI.FileAnswers.Enqueue(Campac(Types.Select(Function(t) "M" & t.ToString("X2")).ToArray, Types))
+        UI.FileAnswers.Enqueue(TabFiles.ModelsFile(Types.Select(Function(t) TabFiles.Model(&H701, t)).ToArray))
         UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
         Return f
     End Function
@@ -82,26 +82,6 @@ Public Class PrintingTests
             UI.Pump(50)
         Loop
         Return CType(UI.Field(c, "page_infos"), PreviewPageInfo())
-    End Function
-
-    ''' <summary>Stand-in until the shared maker lands: a T9CAP file (models of 330 bytes from &amp;HA).</summary>
-    Private Shared Function Campac(ByVal Names() As String, ByVal Types() As Byte) As String
-        Dim image(((&HA + Names.Length * 330) \ 16 + 1) * 16 - 1) As Byte
-        image(2) = 7 : image(3) = 1
-        For i As Integer = 0 To Names.Length - 1
-            image(&HA + i * 330 + 3) = Types(i)
-            System.Text.Encoding.ASCII.GetBytes(Names(i).PadRight(8)).CopyTo(image, &HA + i * 330 + 4)
-        Next
-        Dim name As String = Path.Combine(Path.GetTempPath, "campedit-" & Guid.NewGuid.ToString("N") & ".cmp")
-        Using w As New StreamWriter(name)
-            w.WriteLine("CAMPac Editor File - CampEdit.Tests")
-            w.WriteLine("*BEGIN* CLONE/CAMPAC DATA")
-            For i As Integer = 0 To image.Length - 1 Step 16
-                w.WriteLine(" " & i.ToString("X4") & ":  " & String.Join("", Enumerable.Range(i, 16).Select(Function(j) image(j).ToString("X2") & "  ")))
-            Next
-            w.WriteLine("*END* CLONE/CAMPAC DATA")
-        End Using
-        Return name
     End Function
 
     ''' <summary>
