@@ -80,9 +80,9 @@ Partial Public MustInherit Class clsMemoryBase
         Hold = 5
     End Enum
     Enum SnapRollSafetyOptions
-        Off = 0
-        [On] = 1
-        Free = 2
+        Free = 0
+        Off = 1
+        [On] = 2
     End Enum
     Enum RateValue
         Normal = 0
