@@ -1,0 +1,194 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' Printing's jobs: File > Print and File > Print preview draw the file's models through
+''' Printing.PrintModel, page after page, with the margins, orientation and graphs set in Options.
+''' The pages go to a PreviewPrintController, so no sheet is printed; Mono still needs an installed
+''' printer for that (README, "Printing").
+''' </summary>
+Public Class PrintingTests
+    ''' <summary>frmMain's settings under the test host.</summary>
+    Private Shared ReadOnly Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
+    ''' <summary>Every model type of the T9CAP layout: Acro, the three gliders, five helis.</summary>
+    Private Shared ReadOnly Types() As Byte = {0, 1, 2, 3, &H81, &H82, &H83, &H84, &H85}
+
+    ''' <summary>One printed page: PageComplete as the page handler left it, the page's settings, and the picture.</summary>
+    Private Class Page
+        Public Complete As Boolean
+        Public MarginBounds As Drawing.Rectangle
+        Public Landscape As Boolean
+        Public Picture() As Byte
+    End Class
+
+    ''' <summary>Runs the action once on the first visible form of that type name, when it shows.</summary>
+    Private Shared Sub WhenShown(ByVal typeName As String, ByVal action As Action(Of Form))
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = typeName)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               action(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>
+    ''' frmMain started (Timer1, which polls the interface, stopped), with a T9CAP file of one model
+    ''' per type opened through File > Open.
+    ''' </summary>
+    Private Shared Function Open(ByVal Types() As Byte) As CampEdit.frmMain
+        Dim f As New CampEdit.frmMain
+        f.Show()
+        f.Timer1.Enabled = False
+        UI.FileAnswers.Enqueue(TabFiles.ModelsFile(Types.Select(Function(t) TabFiles.Model(&H701, t)).ToArray))
+        UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' File > Print with OK in the print dialog, into the PreviewPrintController given, which the
+    ''' document already has, or else into a new one.
+    ''' </summary>
+    Private Shared Function Print(ByVal f As CampEdit.frmMain, Optional ByVal pc As PreviewPrintController = Nothing) As List(Of Page)
+        Dim pages As New List(Of Page)
+        Dim h As PrintPageEventHandler = Sub(o, e) pages.Add(New Page With {.Complete = Printing.PageComplete, .MarginBounds = e.MarginBounds, .Landscape = e.PageSettings.Landscape})
+        If pc Is Nothing Then
+            pc = New PreviewPrintController
+            f.PrintDocument1.PrintController = pc
+        End If
+        AddHandler f.PrintDocument1.PrintPage, h
+        WhenShown("DialogForm", Sub(d) CType(UI.Field(UI.Field(d, "owner"), "accept_button"), Button).PerformClick())
+        UI.Invoke(f, "mnuPrint_Click", f, EventArgs.Empty)
+        RemoveHandler f.PrintDocument1.PrintPage, h
+        Dim infos() As PreviewPageInfo = pc.GetPreviewPageInfo
+        For i As Integer = 0 To pages.Count - 1
+            pages(i).Picture = Picture(infos(i))
+        Next
+        Return pages
+    End Function
+
+    Private Shared Function Picture(ByVal page As PreviewPageInfo) As Byte()
+        Using m As New MemoryStream
+            page.Image.Save(m, Drawing.Imaging.ImageFormat.Png)
+            Return m.ToArray
+        End Using
+    End Function
+
+    ''' <summary>The pages the preview shows, once it has drawn them (it draws them when painted).</summary>
+    Private Shared Function Shown(ByVal d As Form) As PreviewPageInfo()
+        Dim c As PrintPreviewControl = CType(d, PrintPreviewDialog).PrintPreviewControl
+        Dim until As Date = Date.Now.AddSeconds(10)
+        Do While UI.Field(c, "page_infos") Is Nothing AndAlso Date.Now < until
+            UI.Pump(50)
+        Loop
+        Return CType(UI.Field(c, "page_infos"), PreviewPageInfo())
+    End Function
+
+    ''' <summary>
+    ''' With no model chosen, File > Print draws every model, of every type: each ends on the page
+    ''' where PageComplete turns True and the next starts on a new page. With one chosen, only its
+    ''' pages.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintDrawsEveryModelPageAfterPageOrTheChosenOne()
+        Dim whole, chosen As List(Of Page)
+        Key.SetValue("Landscape", "True")
+        Key.SetValue("PrintGraphs", "True")
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As CampEdit.frmMain = Open(Types)
+                   whole = Print(f)
+                   f.cbMemories.SelectedIndex = 4
+                   chosen = Print(f)
+                   f.Dispose()
+               End Sub)
+        Assert.Empty(UI.Messages)
+        Assert.Equal(Types.Length, whole.Where(Function(p) p.Complete).Count)
+        Assert.True(whole.Last.Complete)
+        ' The pages of the fifth model in the whole file: after the fourth complete page, up to the fifth.
+        Dim ends() As Integer = Enumerable.Range(0, whole.Count).Where(Function(i) whole(i).Complete).ToArray
+        Dim fifth = whole.Skip(ends(3) + 1).Take(ends(4) - ends(3)).ToList
+        Assert.True(fifth.Count > 1, "the model goes on over pages")
+        Assert.Equal(fifth.Select(Function(p) p.Picture), chosen.Select(Function(p) p.Picture))
+        Assert.True(chosen.Last.Complete)
+    End Sub
+
+    ''' <summary>
+    ''' The settings Options keeps reach the page: the margins (GetMargins), portrait or landscape,
+    ''' and whether the rate graphs are drawn.
+    ''' </summary>
+    <Fact>
+    Public Sub OptionsSetMarginsOrientationAndGraphs()
+        Dim without, withGraphs As List(Of Page)
+        ' As frmOptions' Okay stores them.
+        Key.SetValue("PrintMarginL", 100D)
+        Key.SetValue("PrintMarginT", 80D)
+        Key.SetValue("Landscape", "True")
+        UI.Run(Sub()
+                   Dim f As CampEdit.frmMain = Open({0})
+                   Key.SetValue("PrintGraphs", "False")
+                   without = Print(f)
+                   Key.SetValue("PrintGraphs", "True")
+                   withGraphs = Print(f)
+                   f.Dispose()
+               End Sub)
+        Key.DeleteValue("PrintMarginL")
+        Key.DeleteValue("PrintMarginT")
+        Assert.True(without(0).Landscape)
+        Assert.Equal(New Drawing.Point(100, 80), without(0).MarginBounds.Location)
+        Assert.NotEqual(without(0).Picture, withGraphs(0).Picture)
+    End Sub
+
+    ''' <summary>
+    ''' File > Print preview shows the file's pages. Its Setup button opens Options with the
+    ''' Printing page alone, and after Okay the preview draws the pages again with the new margins.
+    ''' File > Print afterwards prints those pages, through the document's own controller.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintPreviewShowsThePagesAndSetupRedrawsThem()
+        Dim before, after As PreviewPageInfo()
+        Dim beforePicture, afterPicture As Byte()
+        Dim tabs As String() = Nothing
+        Dim first, printed As List(Of Page)
+        Key.SetValue("Landscape", "True")
+        Key.SetValue("PrintGraphs", "True")
+        UI.Messages.Clear()
+        UI.Run(Sub()
+                   Dim f As CampEdit.frmMain = Open({0, &H81})
+                   first = Print(f)
+                   Dim pc As New PreviewPrintController
+                   f.PrintDocument1.PrintController = pc
+                   ' A page that fails shows a message, and the preview, repainted under it, prints
+                   ' again: the preview is closed at the first message.
+                   Dim guard As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+                   AddHandler guard.Tick, Sub() If UI.Messages.Count > 0 Then f.ucPrintPreview.Close()
+                   WhenShown("ucPrintPreview", Sub(d)
+                                                   before = Shown(d)
+                                                   beforePicture = Picture(before(0))
+                                                   WhenShown("frmOptions", Sub(o)
+                                                                               Dim options As frmOptions = CType(o, frmOptions)
+                                                                               tabs = options.tcOptions.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray
+                                                                               options.nudMarginL.Value = 200
+                                                                               options.btnOkay.PerformClick()
+                                                                           End Sub)
+                                                   f.ucPrintPreview.btnSetup.PerformClick()
+                                                   after = Shown(d)
+                                                   afterPicture = Picture(after(0))
+                                                   d.Close()
+                                               End Sub)
+                   UI.Invoke(f, "mnuPrintPreview_Click", f, EventArgs.Empty)
+                   guard.Dispose()
+                   printed = Print(f, pc)
+                   f.Dispose()
+               End Sub)
+        Key.DeleteValue("PrintMarginL", False)
+        Assert.Empty(UI.Messages)
+        Assert.Equal(first.Count, before.Length)
+        Assert.Equal(first(0).Picture, beforePicture)
+        Assert.Equal({"Printing"}, tabs)
+        Assert.NotEqual(beforePicture, afterPicture)
+        Assert.Equal(after.Length, printed.Count)
+        Assert.Equal(afterPicture, printed(0).Picture)
+        Assert.Equal(200, printed(0).MarginBounds.Left)
+    End Sub
+End Class
