@@ -186,7 +186,7 @@ Partial Public MustInherit Class clsMemoryBase
         ' The throttle has a single expo byte for all rate sides, so DualRateSide is ignored here.
         ' If that offset is -1, the throttle falls through to the shared table at its own channel
         ' index.
-        If bt__ExpoValueThrottle > -1 Then Return Memory(bt__ExpoValueThrottle)
+        If bt__ExpoValueThrottle > -1 Then Return Helper.ByteToSignedInt(Memory(bt__ExpoValueThrottle), 1)
       ElseIf Channel = 3 Then
         Channel = 2
       End If
@@ -204,8 +204,8 @@ Partial Public MustInherit Class clsMemoryBase
     Set(ByVal Value As Short)
       If Channel = clsMemoryBase.Channel.Throttle Then
         ' Every rate level writes the throttle expo to this same byte, so Normal, Dual and Triple
-        ' overwrite each other for the throttle.
-        If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1)
+        ' overwrite each other for the throttle. As in the getter, the shared table is left alone.
+        If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1) : Exit Property
       ElseIf Channel = 3 Then
         Channel = 2
       End If
@@ -221,7 +221,7 @@ Partial Public MustInherit Class clsMemoryBase
   Public Overridable Property DualExpoValue(ByVal Channel As Integer, ByVal DualRateSide As Integer) As Short
     Get
       If Channel = clsMemoryBase.Channel.Throttle Then
-        If bt__ExpoValueThrottle > -1 Then Return Memory(bt__ExpoValueThrottle)
+        If bt__ExpoValueThrottle > -1 Then Return Helper.ByteToSignedInt(Memory(bt__ExpoValueThrottle), 1)
       ElseIf Channel = 3 Then
         Channel = 2
       End If
@@ -235,7 +235,7 @@ Partial Public MustInherit Class clsMemoryBase
 
     Set(ByVal Value As Short)
       If Channel = clsMemoryBase.Channel.Throttle Then
-        If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1)
+        If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1) : Exit Property
       ElseIf Channel = 3 Then
         Channel = 2
       End If
@@ -251,7 +251,7 @@ Partial Public MustInherit Class clsMemoryBase
   Public Overridable Property TripleExpoValue(ByVal Channel As Integer, ByVal DualRateSide As Integer) As Short
     Get
       If Channel = clsMemoryBase.Channel.Throttle Then
-        If bt__ExpoValueThrottle > -1 Then Return Memory(bt__ExpoValueThrottle)
+        If bt__ExpoValueThrottle > -1 Then Return Helper.ByteToSignedInt(Memory(bt__ExpoValueThrottle), 1)
       ElseIf Channel = 3 Then
         Channel = 2
       End If
@@ -265,7 +265,7 @@ Partial Public MustInherit Class clsMemoryBase
 
     Set(ByVal Value As Short)
       If Channel = clsMemoryBase.Channel.Throttle Then
-        If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1)
+        If bt__ExpoValueThrottle > -1 Then Memory(bt__ExpoValueThrottle) = Helper.SignedIntToByte(Value, 1) : Exit Property
       ElseIf Channel = 3 Then
         Channel = 2
       End If

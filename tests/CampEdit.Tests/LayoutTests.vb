@@ -38,6 +38,17 @@ Public Class LayoutTests
         Assert.Equal(New Byte() {&H80, 0, 7, 100, &H24}, New Byte() {m.Memory(0), m.Memory(3), m.Memory(&H19), m.Memory(&H1E), m.Memory(&H36)})
     End Sub
 
+    ''' <summary>The throttle's own expo byte reads back signed and leaves the rudder's expo alone.</summary>
+    <Fact>
+    Public Sub ThrottleExpoKeepsToItsOwnByte()
+        Dim m As clsMemoryT9CAP = Soarer()
+        m.NormalExpoValue(3, 0) = -10
+        m.NormalExpoValue(2, 0) = 5
+        m.TripleExpoValue(2, 1) = -20
+        Assert.Equal(-10S, m.NormalExpoValue(3, 0))
+        Assert.Equal(-20S, m.NormalExpoValue(2, 0))
+    End Sub
+
     ''' <summary>
     ''' Conversion as frmMain's mnuConvertHandler does it: the new model takes the type, gets the
     ''' empty layout's defaults, then the original's settings.
