@@ -61,9 +61,9 @@ Partial Public Class TabCommon
             rbPCM.Checked = Not ModelMemory.ParamModulationPPM
             gbTrimDisplay.Enabled = ModelMemory.HasReverseDisplayTrims
 
-            ' A value of -1 means the memory has no triple-rate data. In that case the aileron-2
-            ' group is left as it is.
-            If ModelMemory.bt__TripleRateValue > -1 Then
+            ' A value of -1 means the memory has no aileron-2 setting (GetChanges and printing test
+            ' the same field). In that case the aileron-2 group is left as it is.
+            If ModelMemory.bt__ParamAil2 > -1 Then
                 If False = ModelMemory.IsHeli Then
                     gbAileron2Channel.Enabled = True
                     If ModelMemory.ParamAil2 Then
