@@ -174,6 +174,8 @@ Public Class OptionsTests
             Threading.Thread.Sleep(100)
         Loop
         Dim help As String = File.ReadAllText(given).Trim
+        File.Delete(given)
+        File.Delete(viewer)
         Assert.Equal(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CampEdit.htm"), help)
         Assert.Contains("<title>CampEdit Help</title>", File.ReadAllText(help))
     End Sub
