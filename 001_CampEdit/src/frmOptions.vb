@@ -79,7 +79,7 @@ Public Class frmOptions
             chkOpenLast.Checked = RegKey.GetValue("OpenLastFile", True)
             chkImages.Checked = RegKey.GetValue("DisplayImages", True)
             chkPrintGraphs.Checked = RegKey.GetValue("PrintGraphs", True)
-            chkTest.Checked = RegKey.GetValue("TestModule", False)
+            chkTest.Checked = RegKey.GetValue("TestModule", True)
             ' Margins are hundredths of an inch (30 = 0.3 in) and must lie within 0 to 300, the
             ' controls' range, or the assignment throws and the rest of the load is skipped.
             nudMarginL.Value = Convert.ToDecimal(RegKey.GetValue("PrintMarginL", 30))
