@@ -46,9 +46,7 @@ Public Module ModuleFiles
     ''' </summary>
     Public Function Started(Optional ByVal TestModule As Boolean = True) As frmMain
         Settings.SetValue("TestModule", TestModule.ToString)
-        Dim f As New frmMain
-        f.Show()
-        f.Timer1.Enabled = False
+        Dim f As frmMain = FilesHelper.NewMain()
         hhInterface.hhUSB = hhInterface.GetUSBDevice
         Return f
     End Function

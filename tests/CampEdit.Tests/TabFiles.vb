@@ -40,8 +40,7 @@ Public Module TabFiles
 
     ''' <summary>Shows the main window; layout notes are marked as read so no notes dialog waits.</summary>
     Public Function Main() As frmMain
-        Dim f As New frmMain
-        f.Show()
+        Dim f As frmMain = FilesHelper.NewMain()
         For Each ti As Loader.TXInfo In Loader.arTXs
             UI.Field(f, "_RegKey").SetValue("Warn" & ti.NameWithDLL, True)
         Next
