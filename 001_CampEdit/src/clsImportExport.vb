@@ -62,7 +62,7 @@ Friend Class clsImportExport
         Dim TXInfo As Loader.TXInfo = Loader.GetTXInfoWithID(ID)
         If TXInfo.Type Is Nothing Then
             Reader.Close()
-            Throw New Exception(Errors.TXInit & " " & Title.Substring(FILE_TITLE.Length + 3))
+            Throw New Exception(Errors.TXInit & Title.Substring(FILE_TITLE.Length + 3))
         End If
 
         ' The byte rows are read as a .cmp file's are, from the start; the other lines are not

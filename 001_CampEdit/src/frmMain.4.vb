@@ -422,7 +422,7 @@ Partial Public Class frmMain
         ' _Memory.
         _ModelMemories(cbMemories.SelectedIndex) = _mmSelected
 
-        iOffset = ((_mmSelected.Memory.Length - 1) * cbMemories.Items.IndexOf(sOldName)) + _
+        iOffset = (_mmSelected.Memory.Length * cbMemories.SelectedIndex) + _
         _TXHeader.txModelStart
 
         Buffer.BlockCopy(_mmSelected.Memory, 0, _Memory, iOffset, _mmSelected.Memory.Length - 1)
@@ -431,7 +431,7 @@ Partial Public Class frmMain
         DisplayModel(True)
 
         ' update display
-        If cbMemories.Items.Contains(sOldName) Then cbMemories.Items(cbMemories.Items.IndexOf(sOldName)) = _mmSelected.ModelName.Trim
+        If cbMemories.Items.Contains(sOldName) Then cbMemories.Items(cbMemories.SelectedIndex) = _mmSelected.ModelName.Trim
 
         _bIsFileDirty = True
         sbpFilename.Icon = _Icon_Red

@@ -140,10 +140,9 @@ Partial Public Class frmMain
         Dim mem As New clsMemoryEmpty
         mem.ModelTypeValue = _mmSelected.ModelTypeValue
         If CopyMemoryProperties(_mmSelected, mem) Then
-            ' The file becomes dirty, and _Memory is updated only when the model is stored.
+            ' The reset model is shown, then stored into _Memory, which marks the file changed.
             DisplayModel(False)
-            _bIsFileDirty = True
-            sbpFilename.Icon = _Icon_Red
+            StoreModel()
         Else
             MsgBox(Warnings.ResetFailed, MsgBoxStyle.Information Or MsgBoxStyle.OKOnly, Warnings.Warning)
         End If
