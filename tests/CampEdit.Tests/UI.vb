@@ -21,6 +21,13 @@ Public Module UI
     Public ReadOnly FileAnswers As New Queue(Of String)
     ''' <summary>Filters (1 the first) to pick in the next file dialogs that get a name; when empty, the dialog's own.</summary>
     Public ReadOnly FilterAnswers As New Queue(Of Integer)
+    ''' <summary>
+    ''' What to do in the next modal forms of the program's own (frmOptions, frmNotes, ...): each
+    ''' action is run once, on the next one shown, and ends by closing it. When empty, such a form
+    ''' waits.
+    ''' </summary>
+    Public ReadOnly FormAnswers As New Queue(Of Action(Of Form))
+    Private ReadOnly Answered As New HashSet(Of Form)
 
     ''' <summary>Runs the action on the UI thread and waits for it; its exception is thrown here.</summary>
     Public Sub Run(ByVal action As Action)
@@ -79,6 +86,10 @@ Public Module UI
                 f.Close()
             ElseIf t.Name = "DialogForm" AndAlso TypeOf Field(f, "owner") Is FileDialog Then
                 Dim fd As FileDialog = CType(Field(f, "owner"), FileDialog)
+                ' Mono lists the folder on a thread that then posts to the dialog: a dialog closed
+                ' before that ends the whole process (InvalidOperationException on that thread).
+                Dim lister As Thread = CType(Field(Field(Field(fd, "mwfFileView"), "vfs"), "worker"), Thread)
+                If lister IsNot Nothing AndAlso lister.IsAlive Then Continue For
                 If FileAnswers.Count > 0 Then
                     If FilterAnswers.Count > 0 Then CType(Field(fd, "fileTypeComboBox"), ComboBox).SelectedIndex = FilterAnswers.Dequeue - 1
                     CType(Field(fd, "fileNameComboBox"), ComboBox).Text = FileAnswers.Dequeue
@@ -86,6 +97,10 @@ Public Module UI
                 Else
                     CType(Field(fd, "cancelButton"), Button).PerformClick()
                 End If
+            ElseIf f.Modal AndAlso FormAnswers.Count > 0 AndAlso Answered.Add(f) Then
+                ' Run from the message loop, not in this tick, so that the message boxes the
+                ' action brings up are answered by the next ticks.
+                f.BeginInvoke(FormAnswers.Dequeue, f)
             End If
         Next
     End Sub
