@@ -44,10 +44,17 @@ Public Class StartTests
 
         Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(bin, "CampEdit.exe") & """ """ & name & """") With {.UseShellExecute = False})
         Try
-            Threading.Thread.Sleep(10000)
+            ' Load has run to its end once the About splash, which it shows, has come and gone.
+            Dim until As Date = Date.Now.AddSeconds(60)
+            For Each shown As Boolean In {True, False}
+                Do While (Xdotool("search --onlyvisible --name ^About") <> "") <> shown AndAlso Date.Now < until
+                    Threading.Thread.Sleep(200)
+                Loop
+            Next
+            Threading.Thread.Sleep(1000)
+            Dim w As String = Xdotool("search --onlyvisible --name ^CampEdit$").Split(ControlChars.Lf)(0)
             ' No window manager runs under Xvfb, so the window and its File menu stand at fixed
             ' places: File at (12, 10), Exit at (27, 230).
-            Dim w As String = Xdotool("search --name ^CampEdit$").Split(ControlChars.Lf)(0)
             Xdotool("mousemove --window " & w & " 12 10 click 1")
             Threading.Thread.Sleep(1000)
             Xdotool("mousemove --window " & w & " 27 230 click 1")
