@@ -1,13 +1,10 @@
 Imports System.Reflection
-Imports Microsoft.Win32
 
 ''' <summary>
 ''' Modules for the interface stand-in (stubs/hhInterface.vb: the module's memory is the file that
 ''' CAMPEDIT_MODULE names), and a frmMain to run the interface jobs on.
 ''' </summary>
 Public Module ModuleFiles
-    Private ReadOnly Settings As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
-
     ''' <summary>
     ''' Size bytes of a T9CAP memory (layout ID &amp;H701) holding the glider SOARER and the acro CUB;
     ''' the bytes after the models are Fill.
@@ -45,7 +42,7 @@ Public Module ModuleFiles
     ''' the interface opened as a tick opens it. Call on the UI thread, after Plug.
     ''' </summary>
     Public Function Started(Optional ByVal TestModule As Boolean = True) As frmMain
-        Settings.SetValue("TestModule", TestModule.ToString)
+        FilesHelper.Key.SetValue("TestModule", TestModule.ToString)
         Dim f As frmMain = FilesHelper.NewMain()
         hhInterface.hhUSB = hhInterface.GetUSBDevice
         Return f
@@ -68,7 +65,7 @@ Public Module ModuleFiles
         CType(UI.Field(f, "_fmTest"), frmTest).Dispose()
         f.Dispose()
         File.Delete(Environment.GetEnvironmentVariable("CAMPEDIT_MODULE"))
-        Settings.DeleteValue("TestModule", False)
+        FilesHelper.Key.DeleteValue("TestModule", False)
     End Sub
 
     Public Sub SetField(ByVal o As Object, ByVal name As String, ByVal value As Object)
