@@ -30,7 +30,7 @@ Partial Public Class frmMain
 
         'remove Autoupdate.exe
         Try
-            Dim AutoUpdateFile As String = System.Windows.Forms.Application.StartupPath & "\AutoUpdate.exe"
+            Dim AutoUpdateFile As String = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "AutoUpdate.exe")
             ' A failed delete is ignored so startup goes on.
             If File.Exists(AutoUpdateFile) Then File.Delete(AutoUpdateFile)
         Catch

@@ -20,13 +20,9 @@ Public Class OptionsTests
                                                   d.nudMarginL.Value = 40
                                                   d.rbPortrait.Checked = True
                                                   d.clbTXs.SetItemChecked(d.clbTXs.Items.IndexOf(T9CAP), False)
-                                                  d.cmdCheckUpdate.PerformClick()
-                                                  d.cmdDownload.PerformClick()
                                                   d.btnOkay.PerformClick()
                                               End Sub)
                        UI.Invoke(f, "mnuOptions_Click", f, EventArgs.Empty)
-                       Assert.Contains(UI.Messages, Function(m) m.EndsWith(": " & Info.LatestVersion))
-                       Assert.Contains(Errors._Error & ": " & Errors.DownloadFailed, UI.Messages)
                        Assert.False(Constants.ShowImages)
 
                        Dim shown As String = Nothing
@@ -132,6 +128,45 @@ Public Class OptionsTests
                        forget()
                    End Try
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The update server is a folder here, named by UpdateURL; the setup in it is Mono's makecert, a
+    ''' small managed program that writes a certificate to the file it is started with.
+    ''' </summary>
+    <Fact>
+    Public Sub UpdateCheckAsksTheServerInUpdateURLAndStartsANewerSetup()
+        Dim infoFile As String = TempFile("CampEdit.txt", "no version")
+        Dim server As String = Path.GetDirectoryName(infoFile)
+        Dim setup As String = Path.Combine(Application.StartupPath, "AutoUpdate.exe")
+        Dim started As String = Path.Combine(server, "started.cer")
+        File.Copy(Path.Combine(Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory, "makecert.exe"), Path.Combine(server, "setup.exe"))
+        UI.Run(Sub()
+                   Try
+                       UI.Messages.Clear()
+                       Key.DeleteValue("UpdateURL", False)
+                       Assert.False(AutoUpdate.CheckForUpdate(AutoUpdate.CommandLine, False))
+                       Assert.Empty(UI.Messages)
+                       Key.SetValue("UpdateURL", New Uri(server).AbsoluteUri)
+                       Assert.False(AutoUpdate.CheckForUpdate(AutoUpdate.CommandLine, False))
+                       Assert.Equal({Errors._Error & ": " & Errors.UpdateInfo}, UI.Messages)
+                       File.WriteAllLines(infoFile, {Application.ProductVersion, "setup.exe"})
+                       Assert.False(AutoUpdate.CheckForUpdate(AutoUpdate.CommandLine, False))
+                       Assert.Single(UI.Messages)
+                       Assert.False(File.Exists(setup))
+                       File.WriteAllLines(infoFile, {"99.0", "setup.exe"})
+                       UI.Answers.Enqueue(DialogResult.OK)
+                       UI.Answers.Enqueue(DialogResult.Yes)
+                       Assert.True(AutoUpdate.CheckForUpdate("""" & started & """", False))
+                       Assert.Equal({Info.AutoUpdate & ": " & Info.NewerVersion, Info.AutoUpdate & ": " & Warnings.AskUpdate}, UI.Messages.Skip(1))
+                       Assert.Equal(File.ReadAllBytes(Path.Combine(server, "setup.exe")), File.ReadAllBytes(setup))
+                       Assert.True(PumpUntil(Function() File.Exists(started)))
+                   Finally
+                       Key.DeleteValue("UpdateURL", False)
+                       File.Delete(setup)
+                   End Try
+               End Sub)
+        Directory.Delete(server, True)
     End Sub
 
     <Fact>
