@@ -397,7 +397,7 @@ Partial Public Class TabCommon
         Me.Timer3.Enabled = False
         Me.Timer3.Location = New System.Drawing.Point(304, 223)
         Me.Timer3.Name = "Timer3"
-        Me.Timer3.ShowModel = False
+        Me.Timer3.ShowModel = True
         Me.Timer3.Size = New System.Drawing.Size(282, 93)
         Me.Timer3.TabIndex = 12
         Me.Timer3.Title = "Timer 3"

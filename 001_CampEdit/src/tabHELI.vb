@@ -448,7 +448,7 @@ Public Class tabHELI
             ' cannot overwrite it, because that graph never holds slot 5.
             ModelMemory.H_IdleUpEnable(5) = Me.H_ThrottleHold.chkEnable.Checked
             ModelMemory.H_ThrottleHoldSwitch = ModelMemory.GetSwitchValue(Me.H_ThrottleHold.Switch.Switch, Me.H_ThrottleHold.Switch.SwitchPos, TX.clsMemoryBase.SwitchTypes.Normal, False)
-            ModelMemory.H_ThrottleHoldPosition = Convert.ToByte(Me.H_ThrottleHold.nudValue.Value)
+            ModelMemory.H_ThrottleHoldPosition = Convert.ToInt16(Me.H_ThrottleHold.nudValue.Value)
 
             'Hover Throttle
             ModelMemory.H_HoverThrottleEnable = Me.HoverThrottle.chkEnable.Checked
@@ -572,7 +572,7 @@ Public Class tabHELI
             'Rudder Offset
             ModelMemory.H_RudderOFSTEnable = Me.chkRudderOffset.Checked
             If ModelMemory.H_RudderOFSTEnable Then
-                ModelMemory.H_RudderOFSTValue = Convert.ToByte(Me.nudRudderOffset.Value)
+                ModelMemory.H_RudderOFSTValue = Convert.ToInt16(Me.nudRudderOffset.Value)
             End If
 
             ModelMemory.H_InvertedCross = Convert.ToByte(Me.nudInvertedCross.Value)

@@ -308,7 +308,7 @@ Public Class Helper
     ''' Byte0 and Byte1 overlay the two bytes of IntValue. On little-endian Windows, Byte0 is the
     ''' low byte: &amp;H1234 gives &amp;H34 and &amp;H12, and -1 gives 255 and 255.
     ''' </summary>
-    <Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Explicit)> _
+    <Serializable(), Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Explicit)> _
     Public Structure Int16Type
         <Runtime.InteropServices.FieldOffset(0)> Public IntValue As Short
         <Runtime.InteropServices.FieldOffset(0)> Public Byte0 As Byte
@@ -330,7 +330,7 @@ Public Class Helper
     ''' <summary>
     ''' Byte0 to Byte3 overlay the four bytes of IntValue, Byte0 the low byte, as in Int16Type.
     ''' </summary>
-    <Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Explicit)> _
+    <Serializable(), Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Explicit)> _
     Public Structure Int32Type
         <Runtime.InteropServices.FieldOffset(0)> Public IntValue As Integer
         <Runtime.InteropServices.FieldOffset(0)> Public Byte0 As Byte

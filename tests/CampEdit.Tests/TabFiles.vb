@@ -84,9 +84,12 @@ Public Module TabFiles
             bt__CondName = &H140
         End Sub
 
-        ''' <summary>The layout as the loader lists it, so the program finds it by its ID.</summary>
+        ''' <summary>
+        ''' The layout as the loader lists it, so the program finds it by its ID; the memory it gives
+        ''' a model (680 bytes) has room for a condition's 360 bytes from the condition name on.
+        ''' </summary>
         Public Shared Function Info() As Loader.TXInfo
-            Return New Loader.TXInfo With {.Type = GetType(CondLayout), .ID = &H7F1, .MemSize = 330, .Name = "Cond", .FileName = "CampEdit.Tests", .TXHeader = New clsTXHeaderCond(330), .Enabled = True}
+            Return New Loader.TXInfo With {.Type = GetType(CondLayout), .ID = &H7F1, .MemSize = 680, .Name = "Cond", .FileName = "CampEdit.Tests", .TXHeader = New clsTXHeaderCond(330), .Enabled = True}
         End Function
     End Class
 End Module

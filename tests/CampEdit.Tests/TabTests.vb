@@ -10,8 +10,8 @@ Public Class TabTests
     ''' then clicks Model &gt; Store, which the edit must have enabled. Every byte that Expect
     ''' changes in the model must then be in the file's memory.
     ''' </summary>
-    Private Sub EditAndStore(ByVal Model As clsMemoryBase, ByVal Edit As Action(Of frmMain), ByVal Expect As Action(Of clsMemoryBase), Optional ByVal Layout As Loader.TXInfo? = Nothing)
-        Dim name As String = TabFiles.ModelsFile(Model)
+    Private Sub EditAndStore(ByVal Model As clsMemoryBase, ByVal Edit As Action(Of frmMain), ByVal Expect As Action(Of clsMemoryBase), Optional ByVal Layout As Loader.TXInfo? = Nothing, Optional ByVal Image() As Byte = Nothing)
+        Dim name As String = If(Image Is Nothing, TabFiles.ModelsFile(Model), FilesHelper.Campac(Image))
         UI.Run(Sub()
                    Dim f As frmMain = TabFiles.Main()
                    Try
@@ -97,6 +97,29 @@ Public Class TabTests
                      Sub(x) x.H_SwashAFR(1) = -60)
     End Sub
 
+    ''' <summary>
+    ''' A T9CAPS heli stores a negative hold position and rudder offset (signed bytes), and timer 3
+    ''' shows its stored mode (Model) on its buttons and stores Down as 1.
+    ''' </summary>
+    <Fact>
+    Public Sub HeliStoresNegativeHoldAndRudderOffsetAndTimer3Mode()
+        Dim m As clsMemoryBase = TabFiles.Model(&H702, clsMemoryBase.ModelType.HELI_SWH1)
+        m.H_ThrottleHoldPosition = -10
+        m.H_RudderOFSTEnable = True
+        m.TimerCountDown3 = 2
+        EditAndStore(m, Sub(f)
+                            Assert.True(f.ctlTabInfo.Timer3.rbTimerModel.Visible AndAlso f.ctlTabInfo.Timer3.rbTimerModel.Checked)
+                            f.ctlTabInfo.Timer3.rbTimerDown.PerformClick()
+                            f.ctlTabInfo.H_ThrottleHold.nudValue.Value = -20
+                            f.ctlTabInfo.nudRudderOffset.Value = -5
+                        End Sub,
+                     Sub(x)
+                         x.H_ThrottleHoldPosition = -20
+                         x.H_RudderOFSTValue = -5
+                         x.TimerCountDown3 = 1
+                     End Sub)
+    End Sub
+
     ''' <summary>A layout with inverted flight shows and stores the inverted cross value.</summary>
     <Fact>
     Public Sub HeliWithInvertedStoresInvertedCross()
@@ -165,14 +188,22 @@ Public Class TabTests
     End Function
 
     ''' <summary>
-    ''' A model of a transmitter with conditions opens in TabCondTX: its channel functions are
-    ''' shown, and a fail-safe value and a function edited there are stored.
+    ''' A model of a transmitter with conditions opens in TabCondTX: its channel functions and its
+    ''' condition (id 1 in the model's position byte and in condition entry 1, which byte 17 of the
+    ''' 8K memory's header enables) are shown, and a fail-safe value and a function edited there
+    ''' are stored.
     ''' </summary>
     <Fact>
     Public Sub ConditionEditorStoresFailSafeAndFunction()
         Dim m As clsMemoryBase = TabFiles.Typed(New TabFiles.CondLayout, clsMemoryBase.ModelType.ACRO)
         m.ChannelCtl(2) = 5
+        m.Memory(&H13C) = 1
+        Dim image() As Byte = MemHelper.LoadMemoryFile(File.OpenRead(TabFiles.ModelsFile(m)), "")
+        ReDim Preserve image(&H1FFF)
+        image(17) = 1
+        image(146) = 1
         EditAndStore(m, Sub(f)
+                            Assert.Equal(2, f.ctlTabCond.cboCondition.Items.Count)
                             Dim fnc As ucFNC = f.ctlTabCond.FNCs.UcFNC2
                             Assert.Equal(5, fnc.CtlIndex)
                             f.ctlTabCond.nudFS3.Value = 40
@@ -183,6 +214,6 @@ Public Class TabTests
                      Sub(x)
                          x.FailSafeValue(3) = 40
                          x.ChannelCtl(2) = 5 + 128
-                     End Sub, TabFiles.CondLayout.Info)
+                     End Sub, TabFiles.CondLayout.Info, image)
     End Sub
 End Class
