@@ -56,7 +56,8 @@ Public Module TabFiles
 
     ''' <summary>
     ''' A layout with flight conditions: T9CAP's model layout behind a header with conditions, its
-    ''' condition, channel function and trim bytes in the space T9CAP leaves unused.
+    ''' condition, channel function and trim bytes in the space T9CAP leaves unused, its memory of
+    ''' 680 bytes room for a condition's 360 bytes from the condition name on.
     ''' </summary>
     <Serializable>
     Public Class CondLayout
@@ -65,6 +66,12 @@ Public Module TabFiles
         Public Overrides ReadOnly Property IDInfo As Short
             Get
                 Return &H7F1
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property MemSize As Integer
+            Get
+                Return 680
             End Get
         End Property
 
@@ -84,12 +91,9 @@ Public Module TabFiles
             bt__CondName = &H140
         End Sub
 
-        ''' <summary>
-        ''' The layout as the loader lists it, so the program finds it by its ID; the memory it gives
-        ''' a model (680 bytes) has room for a condition's 360 bytes from the condition name on.
-        ''' </summary>
+        ''' <summary>The layout as the loader lists it, so the program finds it by its ID.</summary>
         Public Shared Function Info() As Loader.TXInfo
-            Return New Loader.TXInfo With {.Type = GetType(CondLayout), .ID = &H7F1, .MemSize = 680, .Name = "Cond", .FileName = "CampEdit.Tests", .TXHeader = New clsTXHeaderCond(330), .Enabled = True}
+            Return New Loader.TXInfo With {.Type = GetType(CondLayout), .ID = &H7F1, .MemSize = 680, .Name = "Cond", .FileName = "CampEdit.Tests", .TXHeader = New clsTXHeaderCond(680), .Enabled = True}
         End Function
     End Class
 End Module
