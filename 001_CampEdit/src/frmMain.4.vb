@@ -751,8 +751,10 @@ Partial Public Class frmMain
         Me.ucPrintPreview.WindowState = FormWindowState.Maximized
 
         Me.PrintDocument1.DefaultPageSettings.Margins = Printing.GetMargins(_RegKey)
-        ' Mono's preview leaves its own controller on the document; File > Print needs the old one.
+        ' Mono's preview prints through a PrintControllerWithStatusDialog it finds on the document (File >
+        ' Print leaves one) instead of drawing its pages, and leaves its own; File > Print needs the old one.
         Dim controller As PrintController = Me.PrintDocument1.PrintController
+        Me.PrintDocument1.PrintController = Nothing
         Try
             Me.ucPrintPreview.ShowDialog(Me)
         Catch exc As Exception

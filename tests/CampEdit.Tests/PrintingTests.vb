@@ -140,9 +140,10 @@ Public Class PrintingTests
     End Sub
 
     ''' <summary>
-    ''' File > Print preview shows the file's pages. Its Setup button opens Options with the
-    ''' Printing page alone, and after Okay the preview draws the pages again with the new margins.
-    ''' File > Print afterwards prints those pages, through the document's own controller.
+    ''' File > Print preview shows the file's pages, also after File > Print to the PDF queue, and
+    ''' writes no PDF. Its Setup button opens Options with the Printing page alone, and after Okay the
+    ''' preview draws the pages again with the new margins. File > Print afterwards writes a PDF again
+    ''' and prints those pages.
     ''' </summary>
     <Fact>
     Public Sub PrintPreviewShowsThePagesAndSetupRedrawsThem()
@@ -150,14 +151,24 @@ Public Class PrintingTests
         Dim beforePicture, afterPicture As Byte()
         Dim tabs As String() = Nothing
         Dim first, printed As List(Of Page)
+        Dim pdfs As New List(Of Integer)
+        ' File > Print to the queue; cups-pdf writes into PDF in the home /etc/passwd gives (not the
+        ' tests' HOME). The files are counted once the queue holds no job.
+        Dim toPdf As Action(Of CampEdit.frmMain) = Sub(f)
+                                                       WhenShown("DialogForm", Sub(d) CType(UI.Field(UI.Field(d, "owner"), "accept_button"), Button).PerformClick())
+                                                       UI.Invoke(f, "mnuPrint_Click", f, EventArgs.Empty)
+                                                       FilesHelper.PumpUntil(Function() Process.Start(New ProcessStartInfo("lpstat", "-o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd = "")
+                                                       pdfs.Add(Directory.GetFiles(Path.Combine(File.ReadLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5), "PDF")).Length)
+                                                   End Sub
         Key.SetValue("Landscape", "True")
         Key.SetValue("PrintGraphs", "True")
         UI.Messages.Clear()
         UI.Run(Sub()
                    Dim f As CampEdit.frmMain = Open({0, &H81})
                    first = Print(f)
-                   Dim pc As New PreviewPrintController
-                   f.PrintDocument1.PrintController = pc
+                   ' The controller the document starts with, which the print dialog's OK wraps in its own.
+                   f.PrintDocument1.PrintController = New StandardPrintController
+                   toPdf(f)
                    ' A page that fails shows a message, and the preview, repainted under it, prints
                    ' again: the preview is closed at the first message.
                    Dim guard As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
@@ -178,11 +189,13 @@ Public Class PrintingTests
                                                End Sub)
                    UI.Invoke(f, "mnuPrintPreview_Click", f, EventArgs.Empty)
                    guard.Dispose()
-                   printed = Print(f, pc)
+                   toPdf(f)
+                   printed = Print(f)
                    f.Dispose()
                End Sub)
         Key.DeleteValue("PrintMarginL", False)
         Assert.Empty(UI.Messages)
+        Assert.Equal(pdfs(0) + 1, pdfs(1))
         Assert.Equal(first.Count, before.Length)
         Assert.Equal(first(0).Picture, beforePicture)
         Assert.Equal({"Printing"}, tabs)
