@@ -1536,7 +1536,7 @@ Module Printing
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, Words.Camber, Columns, True) Then GoTo PrintFooter
                                                     Columns(0) = Words.Normal
                                                     ' The control is read with ByteValue at the stored
-                                                    ' offset and named using the Heli switch type.
+                                                    ' offset and named as a VR control (SwitchTypes.Vr).
                                                     Columns(1) = mm.GetTextForSwitchValue(mm.ByteValue(mm.btG3_Camber0VRControl), clsMemoryBase.SwitchTypes.Vr)
                                                     Columns(2) = mm.ShortValue(mm.btG3_Camber0AilUp).ToString
                                                     Columns(3) = mm.ShortValue(mm.btG3_Camber0AilDown).ToString

@@ -5,10 +5,10 @@ Imports System.IO
 ''' transmitter layout and its ID, a line with the model's name and type for the reader, and the
 ''' model's memory as rows of hex bytes in the same form as a .cmp file:
 ''' <code>
-''' CAMPac Model File - T9CAP, ID=0402
+''' CAMPac Model File - T9CAP/T9CHP, ID=0701
 ''' Model: CUB, Acro
 ''' *BEGIN* MODEL DATA
-'''  0000:  00  00  43  55  42 ...
+'''  0000:  00  00  00  00  43  55  42 ...
 ''' *END* MODEL DATA
 ''' </code>
 ''' The memory carries the model's type, name and settings; the ID finds its layout on import.

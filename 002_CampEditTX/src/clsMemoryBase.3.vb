@@ -371,7 +371,7 @@ Partial Public MustInherit Class clsMemoryBase
       Else
         If bt__AuxChannel5 > -1 Then
           ' AX9 has its own byte. The other aux channels are contiguous from bt__AuxChannel5,
-          ' indexed as Channel − AX5.
+          ' indexed as Channel − GearGyro.
           Return Memory(bt__AuxChannel5 + Channel - clsMemoryBase.Channel.GearGyro)
         End If
       End If
