@@ -82,21 +82,30 @@ Public Module FilesHelper
         Return TempFile(".rom", {"1", "2", "3", "4", "5"}.Concat(Image.Select(Function(b) b.ToString)).ToArray)
     End Function
 
-    ''' <summary>A memory image of layout ID with one model per name, of the type at the same index.</summary>
-    Public Function MemoryOf(ByVal ID As Short, ByVal Names() As String, ByVal Types() As Byte) As Byte()
-        Dim tx As Loader.TXInfo = Loader.GetTXInfoWithID(ID)
-        Dim m As clsMemoryBase = Loader.InvokeTX(tx.Type, New Byte(tx.MemSize) {})
-        Dim start As Integer = tx.TXHeader.txModelStart
-        Dim result(((start + Names.Length * m.MemSize) \ 16) * 16 + 15) As Byte
-        result(2) = CByte(ID >> 8)
-        result(3) = CByte(ID And &HFF)
-        For i As Integer = 0 To Names.Length - 1
-            m.Memory = New Byte(m.MemSize) {}
-            m.ModelTypeValue = Types(i)
-            m.ModelName = Names(i)
-            Array.Copy(m.Memory, 0, result, start + i * m.MemSize, m.MemSize)
+    ''' <summary>
+    ''' A memory image of the models (made by TabFiles.Model, so no layout need be loaded): one
+    ''' after the other from their layout's header's end, the layout's ID in bytes 2 and 3 (and for
+    ''' a header with conditions, model 1 enabled in byte 11); Size bytes long when given, the bytes
+    ''' after the models Fill.
+    ''' </summary>
+    Public Function MemoryOf(ByVal Models() As clsMemoryBase, Optional ByVal Size As Integer = 0, Optional ByVal Fill As Byte = 0) As Byte()
+        Dim m As clsMemoryBase = Models(0)
+        Dim start As Integer = TabFiles.Start(m)
+        Dim used As Integer = start + Models.Length * m.MemSize
+        Dim result() As Byte = Enumerable.Repeat(Fill, If(Size > 0, Size, (used \ 16) * 16 + 16)).ToArray
+        Array.Clear(result, 0, used)
+        result(2) = CByte((m.IDInfo >> 8) And &HFF)
+        result(3) = CByte(m.IDInfo And &HFF)
+        If m.ConditionTX Then result(11) = 1
+        For i As Integer = 0 To Models.Length - 1
+            Array.Copy(Models(i).Memory, 0, result, start + i * m.MemSize, m.MemSize)
         Next
         Return result
+    End Function
+
+    ''' <summary>The image of layout ID with one model per name, of the type at the same index.</summary>
+    Public Function MemoryOf(ByVal ID As Short, ByVal Names() As String, ByVal Types() As Byte, Optional ByVal Size As Integer = 0, Optional ByVal Fill As Byte = 0) As Byte()
+        Return MemoryOf(Enumerable.Range(0, Names.Length).Select(Function(i) TabFiles.Model(ID, Types(i), Names(i))).ToArray, Size, Fill)
     End Function
 
     ''' <summary>The image as a CAMPac file (hex dump between *BEGIN* and *END*) with the given name or extension.</summary>

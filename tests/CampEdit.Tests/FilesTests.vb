@@ -1,5 +1,5 @@
 ''' <summary>
-''' The file jobs of the main window (issue 5): open, notes, recent files, drop, save, close, demo,
+''' The file jobs of the main window (issue 5): open, recent files, drop, save, close, demo,
 ''' exit, and the files it refuses.
 ''' </summary>
 Public Class FilesTests
@@ -40,43 +40,6 @@ Public Class FilesTests
                    Try
                        OpenFile(f, romFile)
                        Assert.Equal(4, f.OpenFileDialog1.FilterIndex)
-                   Finally
-                       CloseMain(f)
-                   End Try
-               End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' A layout with notes shows frmNotes before its models load; ticked "don't show" on OK, it is
-    ''' not shown again.
-    ''' </summary>
-    <Fact>
-    Public Sub NotesShowBeforeModelsUntilTicked()
-        UI.Run(Sub()
-                   Dim f As frmMain = NewMain()
-                   Try
-                       Dim warn As String = "Warn" & Loader.GetTXInfoWithID(&H400S).NameWithDLL
-                       Key.DeleteValue(warn, False)
-                       Dim name As String = Campac(MemoryOf(&H400S, Names, Types))
-                       Dim note As String = Nothing
-                       Using WhenShown(Of frmNotes)(Sub(n)
-                                                        note = n.Note & " " & Models(f).Length
-                                                        n.chkDontShow.Checked = True
-                                                        n.btnOk.PerformClick()
-                                                    End Sub)
-                           OpenFile(f, name)
-                       End Using
-                       Assert.Equal("Glider routines incomplete 0", note)
-                       Assert.Equal(Names, Models(f))
-                       Assert.Equal("True", Key.GetValue(warn))
-                       note = Nothing
-                       Using WhenShown(Of frmNotes)(Sub(n)
-                                                        note = "shown"
-                                                        n.Close()
-                                                    End Sub)
-                           OpenFile(f, name)
-                       End Using
-                       Assert.Null(note)
                    Finally
                        CloseMain(f)
                    End Try
@@ -187,17 +150,17 @@ Public Class FilesTests
     Public Sub ModuleMemorySavesThroughSaveAs()
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
-                   Dim saved As String = Plug(Image(2048)) & ".cmp"
+                   Dim saved As String = Plug(MemoryOf(&H701S, Names, Types, 2048)) & ".cmp"
                    Try
                        hhInterface.hhUSB = hhInterface.GetUSBDevice
                        f.mnuReadInterface.PerformClick()
                        Assert.Equal("", f.sbpFilename.Text)
-                       Assert.Equal({"SOARER", "CUB"}, Models(f).Take(2).ToArray)
+                       Assert.Equal(Names, Models(f).Take(3).ToArray)
                        Assert.True(f.mnuSave.Enabled)
                        UI.FileAnswers.Enqueue(saved)
                        f.mnuSave.PerformClick()
                        Assert.Equal(saved, f.sbpFilename.Text)
-                       Assert.Equal(Image(2048), MemHelper.LoadMemoryFile(File.OpenRead(saved), saved))
+                       Assert.Equal(MemoryOf(&H701S, Names, Types, 2048), MemHelper.LoadMemoryFile(File.OpenRead(saved), saved))
                    Finally
                        Environment.SetEnvironmentVariable("CAMPEDIT_MODULE", Nothing)
                        hhInterface.hhUSB = IntPtr.Zero
@@ -207,7 +170,8 @@ Public Class FilesTests
     End Sub
 
     ''' <summary>
-    ''' Close asks to store a changed model and to save the changed file, then empties the window.
+    ''' Close asks to store a changed model and to save the changed file, then empties the window
+    ''' and turns off what needs a memory: Save and the memory views.
     ''' </summary>
     <Fact>
     Public Sub CloseAsksThenEmptiesTheWindow()
@@ -226,7 +190,7 @@ Public Class FilesTests
                        Assert.Equal({Warnings.Warning & ": " & Warnings.AskStore, "CampEdit: " & Warnings.AskFileSave}, UI.Messages)
                        Assert.Empty(Models(f))
                        Assert.Equal("", f.sbpFilename.Text & f.sbpSize.Text & f.sbpMemories.Text & f.sbpTXType.Text)
-                       Assert.False(f.mnuClose.Enabled Or f.mnuSave.Enabled)
+                       Assert.False(f.mnuClose.Enabled Or f.mnuSave.Enabled Or f.mnuViewMemoryMap.Enabled Or f.tbbViewMemoryMap.Enabled Or f.mnuCompare.Enabled Or f.tbbCompare.Enabled)
                        Assert.Equal(before, File.ReadAllText(name))
                    Finally
                        CloseMain(f)

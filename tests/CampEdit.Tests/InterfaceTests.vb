@@ -7,10 +7,12 @@ Public Class InterfaceTests
     Private Shared ReadOnly Failed As String = "Testing complete - MODULE FAILED!"
     Private Shared ReadOnly IFace As String = Words.IFace & " "
     Private Shared ReadOnly ModuleFound As String = " " & Words.ModuleWord & " " & Words.Found & "!"
+    ''' <summary>The models of the modules' T9CAP memory: the glider SOARER and the acro CUB.</summary>
+    Private Shared ReadOnly Names() As String = {"SOARER", "CUB"}, Types() As Byte = {1, 0}
 
     ''' <summary>A 256k module: four banks of 8 KiB, each filled after the models with its number.</summary>
     Private Shared Function Banks() As Byte()
-        Return Enumerable.Range(1, 4).SelectMany(Function(b) Image(8192, CByte(b))).ToArray
+        Return Enumerable.Range(1, 4).SelectMany(Function(b) MemoryOf(&H701, Names, Types, 8192, CByte(b))).ToArray
     End Function
 
     ''' <summary>
@@ -52,7 +54,7 @@ Public Class InterfaceTests
     ''' </summary>
     <Fact>
     Public Sub WatcherEventsAreHandledOnTheUIThread()
-        Dim name As String = Plug(Image(4096))
+        Dim name As String = Plug(MemoryOf(&H701, Names, Types, 4096))
         Dim f As frmMain = Nothing
         UI.Run(Sub()
                    f = Started()
@@ -81,8 +83,8 @@ Public Class InterfaceTests
                    Dim f As frmMain = Started()
                    hhInterface.SetBank(2)
                    f.mnuReadInterface.PerformClick()
-                   Assert.Equal(Image(8192, 2), CType(UI.Field(f, "_Memory"), Byte()))
-                   Assert.Equal(New String() {"SOARER", "CUB"}, f.cbMemories.Items.Cast(Of String).Take(2))
+                   Assert.Equal(MemoryOf(&H701, Names, Types, 8192, 2), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Equal(Names, f.cbMemories.Items.Cast(Of String).Take(2))
                    Assert.Equal("", f.sbpFilename.Text)
                    Assert.Same(UI.Field(f, "_Icon_Red"), f.sbpFilename.Icon)
                    Assert.EndsWith("(256k " & Words.ModuleWord & ")", f.sbpSize.Text)
@@ -95,10 +97,10 @@ Public Class InterfaceTests
         Dim name As String = Plug(New Byte(4095) {})
         UI.Run(Sub()
                    Dim f As frmMain = Started()
-                   SetField(f, "_Memory", Image(4096))
+                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 4096))
                    UI.Messages.Clear()
                    UI.Invoke(f, "tbTop_ButtonClick", f.tbTop, New ToolBarButtonClickEventArgs(f.tbbIntWrite))
-                   Assert.Equal(Image(4096), File.ReadAllBytes(name))
+                   Assert.Equal(MemoryOf(&H701, Names, Types, 4096), File.ReadAllBytes(name))
                    Done(f)
                End Sub)
         Assert.Equal(New String() {Warnings.Warning & ": " & Warnings.ModuleWrite & vbCr & Warnings.Continue, Info.a & ": " & Info.WriteComplete}, UI.Messages)
@@ -113,17 +115,17 @@ Public Class InterfaceTests
         Dim name As String = Plug(New Byte(4095) {})
         UI.Run(Sub()
                    Dim f As frmMain = Started()
-                   SetField(f, "_Memory", Image(8192))
+                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 8192))
                    f.mnuWriteInterface.PerformClick()
-                   Assert.Equal(Image(4096), File.ReadAllBytes(name))
-                   Dim cut() As Byte = Image(4096)
+                   Assert.Equal(MemoryOf(&H701, Names, Types, 4096), File.ReadAllBytes(name))
+                   Dim cut() As Byte = MemoryOf(&H701, Names, Types, 4096)
                    cut(1) = 3
                    Assert.Equal(cut, CType(UI.Field(f, "_Memory"), Byte()))
 
                    File.WriteAllBytes(name, New Byte(8191) {})
-                   SetField(f, "_Memory", Image(4096))
+                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 4096))
                    f.mnuWriteInterface.PerformClick()
-                   Assert.Equal(Image(8192), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Equal(MemoryOf(&H701, Names, Types, 8192), CType(UI.Field(f, "_Memory"), Byte()))
                    Done(f)
                End Sub)
     End Sub
@@ -137,7 +139,7 @@ Public Class InterfaceTests
         Dim name As String = Plug(New Byte(4095) {})
         UI.Run(Sub()
                    Dim f As frmMain = Started()
-                   SetField(f, "_Memory", Image(4096))
+                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 4096))
                    UI.Messages.Clear()
                    UI.Answers.Enqueue(DialogResult.No)
                    f.mnuWriteInterface.PerformClick()
@@ -161,7 +163,7 @@ Public Class InterfaceTests
 
     <Fact>
     Public Sub InitZerosFillsTheModuleWithZerosAfterTheWarning()
-        Dim name As String = Plug(Image(4096, &H55))
+        Dim name As String = Plug(MemoryOf(&H701, Names, Types, 4096, &H55))
         UI.Run(Sub()
                    Dim f As frmMain = Started()
                    UI.Messages.Clear()
@@ -208,7 +210,7 @@ Public Class InterfaceTests
     ''' </summary>
     <Fact>
     Public Sub TestAndReadWithAFailingModuleOrNone()
-        Dim name As String = Plug(Image(4096))
+        Dim name As String = Plug(MemoryOf(&H701, Names, Types, 4096))
         UI.Run(Sub()
                    Dim f As frmMain = Started()
                    Using held As New FileStream(name, FileMode.Open, FileAccess.Read, FileShare.Read)
@@ -247,7 +249,7 @@ Public Class InterfaceTests
                    f.btn256kBank.PerformClick()
                    Assert.Equal(3, hhInterface.GetBank)
                    f.mnuReadInterface.PerformClick()
-                   Assert.Equal(Image(8192, 3), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Equal(MemoryOf(&H701, Names, Types, 8192, 3), CType(UI.Field(f, "_Memory"), Byte()))
                    Assert.Empty(UI.Messages)
 
                    File.WriteAllBytes(name, New Byte(4095) {})
@@ -259,7 +261,7 @@ Public Class InterfaceTests
 
     <Fact>
     Public Sub ClosingTheProgramReleasesTheInterface()
-        Plug(Image(4096))
+        Plug(MemoryOf(&H701, Names, Types, 4096))
         UI.Run(Sub()
                    Dim f As frmMain = Started()
                    Assert.True(hhInterface.UserLED(0))

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The transmitter layouts' jobs: model settings read from and written to the bytes the layout
-''' names, settings carried from one layout to another, layouts compared, and headers read.
+''' names, layouts compared, and headers read.
+''' (ModelOpsTests carries settings from one layout to another by converting a file.)
 ''' </summary>
 Public Class LayoutTests
     ''' <summary>A T9CAP model memory: glider "SOARER12", channel 2 reversed, trim step 4 on
@@ -47,33 +48,6 @@ Public Class LayoutTests
         m.TripleExpoValue(2, 1) = -20
         Assert.Equal(-10S, m.NormalExpoValue(3, 0))
         Assert.Equal(-20S, m.NormalExpoValue(2, 0))
-    End Sub
-
-    ''' <summary>
-    ''' Conversion as frmMain's mnuConvertHandler does it: the new model takes the type, gets the
-    ''' empty layout's defaults, then the original's settings.
-    ''' </summary>
-    <Fact>
-    Public Sub CopyMemoryPropertiesCarriesSettingsToAnotherLayout()
-        Dim source As clsMemoryT9CAP = Soarer()
-        source.ModelTypeValue = 0
-        Dim target As clsMemoryBase = Loader.InvokeTX(GetType(clsMemoryT8UAP), New Byte(245) {})
-        Dim empty As New clsMemoryEmpty With {.ModelTypeValue = 0}
-        target.ModelTypeValue = 0
-        Dim results As New List(Of Boolean)
-        UI.Messages.Clear()
-        UI.Run(Sub()
-                   results.Add(Helper.CopyMemoryProperties(target, empty))
-                   results.Add(Helper.CopyMemoryProperties(target, source))
-               End Sub)
-        Assert.Empty(UI.Messages)
-        Assert.Equal(New Boolean() {True, True}, results)
-        Assert.True(target.Reverse(2))
-        Assert.False(target.Reverse(1))
-        Assert.Equal(4, target.TrimStep(1))
-        Assert.Equal(90, target.ATV(3, True))
-        Assert.Equal(source.ParamATL, target.ParamATL)
-        Assert.Equal(source.TrimDisp, target.TrimDisp)
     End Sub
 
     <Fact>

@@ -18,7 +18,7 @@ Public Class ModelOpsTests
         glider.ModelName = "GLIDER"
         Dim heli As clsMemoryBase = TabFiles.Model(&H701, &H81)
         heli.ModelName = "HELI"
-        Return TabFiles.ModelsFile(cub, glider, heli)
+        Return FilesHelper.Campac(FilesHelper.MemoryOf({cub, glider, heli}))
     End Function
 
     ''' <summary>Clicks the menu item as a user does; it must be enabled.</summary>
@@ -155,9 +155,9 @@ Public Class ModelOpsTests
     End Sub
 
     ''' <summary>
-    ''' Convert to T8UAP: every model moved with its settings, names cut to six letters and
-    ''' numbered, the room left filled with MDL4, the T8UAP ID in bytes 2 and 3; with no file name,
-    ''' Save asks for one, and the file opens as T8UAP.
+    ''' Convert to T8UAP: every model moved with its settings (no error shown), names cut to six
+    ''' letters and numbered, the room left filled with MDL4, the T8UAP ID in bytes 2 and 3; with no
+    ''' file name, Save asks for one, and the file opens as T8UAP.
     ''' </summary>
     <Fact>
     Public Sub ConvertMovesEveryModelIntoTheChosenLayout()
@@ -167,7 +167,9 @@ Public Class ModelOpsTests
                    Dim f As frmMain = TabFiles.Main()
                    Try
                        TabFiles.Open(f, name, 0)
+                       UI.Messages.Clear()
                        Click(Menu(f.mnuConvert, "T8UAP"))
+                       Assert.Equal({Warnings.Warning & ": " & Warnings.UnderDevelopment}, UI.Messages)
                        Dim expected() As String = {"CUB  1", "GLIDE2", "HELI 3", "MDL4"}
                        Assert.Equal(expected, FilesHelper.Models(f))
                        Assert.Equal("T8UAP", f.sbpTXType.Text)
@@ -197,7 +199,7 @@ Public Class ModelOpsTests
     Public Sub ExportThenImportCarriesTheModel()
         Dim name As String = T9File()
         Dim cml As String = Path.Combine(Path.GetDirectoryName(name), "cub.cml")
-        Dim t8 As String = TabFiles.ModelsFile(TabFiles.Model(&H400, 0), TabFiles.Model(&H400, 0))
+        Dim t8 As String = FilesHelper.Campac(FilesHelper.MemoryOf({TabFiles.Model(&H400, 0), TabFiles.Model(&H400, 0)}))
         UI.Run(Sub()
                    Dim f As frmMain = TabFiles.Main()
                    Try

@@ -47,7 +47,7 @@ Public Class ModelSetupTests
         cub.ModelName = "CUB"
         Dim bad As clsMemoryBase = TabFiles.Model(&H701, 7)
         bad.ModelName = "BAD"
-        Return TabFiles.ModelsFile(cub, Extra(), bad)
+        Return FilesHelper.Campac(FilesHelper.MemoryOf({cub, Extra(), bad}))
     End Function
 
     Private Shared Function Memory(ByVal f As frmMain) As Byte()

@@ -6,26 +6,6 @@ Imports System.Reflection
 ''' </summary>
 Public Module ModuleFiles
     ''' <summary>
-    ''' Size bytes of a T9CAP memory (layout ID &amp;H701) holding the glider SOARER and the acro CUB;
-    ''' the bytes after the models are Fill.
-    ''' </summary>
-    Public Function Image(ByVal Size As Integer, Optional ByVal Fill As Byte = 0) As Byte()
-        Dim result() As Byte = Enumerable.Repeat(Fill, Size).ToArray
-        Dim start As Integer = New clsTXHeaderNormal(330).txModelStart
-        Array.Clear(result, 0, start)
-        result(2) = &H7
-        result(3) = &H1
-        Dim names() As String = {"SOARER", "CUB"}
-        For i As Integer = 0 To 1
-            Dim m As New clsMemoryT9CAP With {.Memory = New Byte(329) {}}
-            m.ModelTypeValue = CByte(1 - i)
-            m.ModelName = names(i)
-            Array.Copy(m.Memory, 0, result, start + i * 330, 330)
-        Next
-        Return result
-    End Function
-
-    ''' <summary>
     ''' Plugs in the interface with a module holding Memory (an empty one for a zero-length array):
     ''' writes a new module file and names it in CAMPEDIT_MODULE. Returns the file's name.
     ''' </summary>

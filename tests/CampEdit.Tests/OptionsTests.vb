@@ -86,7 +86,7 @@ Public Class OptionsTests
     ''' <summary>
     ''' The T8UAP and T8UAFS layouts carry notes, the T9CAP none. In Options, Notes opens a layout's
     ''' notes; told there not to show them again, they no longer come up when a file of that
-    ''' layout is opened, while another layout's still do.
+    ''' layout is opened, while another layout's still do, before its models load.
     ''' </summary>
     <Fact>
     Public Sub NotesOfALayoutShowUntilToldNotTo()
@@ -118,14 +118,13 @@ Public Class OptionsTests
 
                        Dim opened As New List(Of String)
                        UI.FormAnswers.Enqueue(Sub(d As frmNotes)
-                                                  opened.Add(d.Note)
+                                                  opened.Add(d.Note & " " & Models(f).Length)
                                                   d.btnOk.PerformClick()
                                               End Sub)
-                       OpenFile(f, t8uap)
-                       Assert.Empty(opened)
                        OpenFile(f, t8uafs)
+                       OpenFile(f, t8uap)
                        Assert.Equal({"T9CAP False", Words.Notes4TX & " T8UAP, ID=0400, DLL=CampEdit.TX.Base: Glider routines incomplete"}, notes)
-                       Assert.Equal({"Dual rates and expo values may be incorrect, glider routines incomplete"}, opened)
+                       Assert.Equal({"Dual rates and expo values may be incorrect, glider routines incomplete 0"}, opened)
                    Finally
                        UI.FormAnswers.Clear()
                        CloseMain(f)
@@ -163,12 +162,14 @@ Public Class OptionsTests
         File.Delete(given)
         File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > " & given & vbLf)
         Process.Start("chmod", "+x " & viewer).WaitForExit()
+        Dim before As String = Environment.GetEnvironmentVariable("MONO_HELP_VIEWER")
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
                    UI.Invoke(f, "mnuHelpContents_Click", f, EventArgs.Empty)
                    CloseMain(f)
                End Sub)
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", before)
         Dim until As Date = Date.Now.AddSeconds(10)
         Do Until File.Exists(given) AndAlso File.ReadAllText(given).EndsWith(vbLf) OrElse Date.Now > until
             Threading.Thread.Sleep(100)
@@ -180,6 +181,10 @@ Public Class OptionsTests
         Assert.Contains("<title>CampEdit Help</title>", File.ReadAllText(help))
     End Sub
 
+    ''' <summary>
+    ''' Start writes the .cmp and .cml associations into HKEY_CLASSES_ROOT, which Mono keeps in the
+    ''' folder MONO_REGISTRY_PATH names: tests/run gives each run a new one.
+    ''' </summary>
     <Fact>
     Public Sub StartWritesTheFileAssociations()
         For Each k As String In {".cmp", ".cml", "CAMpEditFilecmp", "CAMpEditFilecml"}

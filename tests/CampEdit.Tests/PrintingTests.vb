@@ -7,8 +7,6 @@ Imports System.Drawing.Printing
 ''' printer for that (README, "Printing").
 ''' </summary>
 Public Class PrintingTests
-    ''' <summary>frmMain's settings under the test host.</summary>
-    Private Shared ReadOnly Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
     ''' <summary>Every model type of the T9CAP layout: Acro, the three gliders, five helis.</summary>
     Private Shared ReadOnly Types() As Byte = {0, 1, 2, 3, &H81, &H82, &H83, &H84, &H85}
 
@@ -20,34 +18,19 @@ Public Class PrintingTests
         Public Picture() As Byte
     End Class
 
-    ''' <summary>Runs the action once on the first visible form of that type name, when it shows.</summary>
-    Private Shared Sub WhenShown(ByVal typeName As String, ByVal action As Action(Of Form))
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = typeName)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               action(f)
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>
     ''' frmMain started (Timer1, which polls the interface, stopped), with a T9CAP file of one model
     ''' per type opened through File > Open.
     ''' </summary>
     Private Shared Function Open(ByVal Types() As Byte) As CampEdit.frmMain
-        Dim f As New CampEdit.frmMain
-        f.Show()
-        f.Timer1.Enabled = False
-        UI.FileAnswers.Enqueue(TabFiles.ModelsFile(Types.Select(Function(t) TabFiles.Model(&H701, t)).ToArray))
-        UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
+        Dim f As CampEdit.frmMain = NewMain()
+        OpenFile(f, Campac(MemoryOf(Types.Select(Function(t) TabFiles.Model(&H701, t)).ToArray)))
         Return f
     End Function
 
     ''' <summary>
-    ''' File > Print with OK in the print dialog, into the PreviewPrintController given, which the
-    ''' document already has, or else into a new one.
+    ''' File > Print with Print pressed in the print dialog (UI does), into the PreviewPrintController
+    ''' given, which the document already has, or else into a new one.
     ''' </summary>
     Private Shared Function Print(ByVal f As CampEdit.frmMain, Optional ByVal pc As PreviewPrintController = Nothing) As List(Of Page)
         Dim pages As New List(Of Page)
@@ -57,7 +40,6 @@ Public Class PrintingTests
             f.PrintDocument1.PrintController = pc
         End If
         AddHandler f.PrintDocument1.PrintPage, h
-        WhenShown("DialogForm", Sub(d) CType(UI.Field(UI.Field(d, "owner"), "accept_button"), Button).PerformClick())
         UI.Invoke(f, "mnuPrint_Click", f, EventArgs.Empty)
         RemoveHandler f.PrintDocument1.PrintPage, h
         Dim infos() As PreviewPageInfo = pc.GetPreviewPageInfo
@@ -162,10 +144,10 @@ Public Class PrintingTests
                    ' again: the preview is closed at the first message.
                    Dim guard As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
                    AddHandler guard.Tick, Sub() If UI.Messages.Count > 0 Then f.ucPrintPreview.Close()
-                   WhenShown("ucPrintPreview", Sub(d)
+                   WhenShown(Of ucPrintPreview)(Sub(d)
                                                    before = Shown(d)
                                                    beforePicture = Picture(before(0))
-                                                   WhenShown("frmOptions", Sub(o)
+                                                   WhenShown(Of frmOptions)(Sub(o)
                                                                                Dim options As frmOptions = CType(o, frmOptions)
                                                                                tabs = options.tcOptions.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray
                                                                                options.nudMarginL.Value = 200

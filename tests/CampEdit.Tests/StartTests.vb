@@ -3,8 +3,8 @@ Imports Microsoft.Win32
 Public Class StartTests
     ''' <summary>
     ''' frmMain_Load runs to its end: the splash closes by its own timer, the layouts are loaded,
-    ''' the associations written, Timer1 and the device watcher started, and the menus carry the
-    ''' texts of the resources.
+    ''' Timer1 and the device watcher started, and the menus carry the texts of the resources (the
+    ''' file associations it writes: OptionsTests).
     ''' </summary>
     <Fact>
     Public Sub MainWindowLoadsToItsEnd()
@@ -22,8 +22,6 @@ Public Class StartTests
                        Assert.True(f.Timer1.Enabled)
                        Assert.NotNull(UI.Field(f, "_m_MediaConnectWatcher"))
                        Assert.NotNull(Registry.CurrentUser.OpenSubKey("Software\SYSALIX\CampEdit.Tests"))
-                       Assert.Equal("CAMpEditFilecmp", Registry.ClassesRoot.OpenSubKey(".cmp").GetValue(""))
-                       Assert.Equal("CAMpEditFilecml", Registry.ClassesRoot.OpenSubKey(".cml").GetValue(""))
                    Finally
                        f.Close()
                    End Try
@@ -37,10 +35,9 @@ Public Class StartTests
     <Fact>
     Public Sub FileOnTheCommandLineIsOpened()
         Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
-        Dim name As String = Path.Combine(Path.GetTempPath, "start-arg.cmp")
         Dim memory(8191) As Byte
         memory(2) = &H7 : memory(3) = &H1
-        File.WriteAllLines(name, Enumerable.Range(0, 512).Select(Function(i) (i * 16).ToString("X4") & ": " & String.Join(" ", memory.Skip(i * 16).Take(16).Select(Function(b) b.ToString("X2")))))
+        Dim name As String = FilesHelper.Campac(memory)
 
         Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(bin, "CampEdit.exe") & """ """ & name & """") With {.UseShellExecute = False})
         Try
@@ -61,6 +58,7 @@ Public Class StartTests
             Assert.True(p.WaitForExit(10000), "the program ended on Exit")
         Finally
             If Not p.HasExited Then p.Kill()
+            Directory.Delete(Path.GetDirectoryName(name), True)
         End Try
         Assert.Equal(name, Registry.CurrentUser.OpenSubKey("Software\SYSALIX\CampEdit").GetValue("File0"))
     End Sub

@@ -1,41 +1,25 @@
 ''' <summary>
-''' Test data for the model tabs: one model of a layout with chosen values, written as a CAMPac
-''' file in the program's Save format, and the main window that opens it as the user does.
+''' Test data for the model tabs: one model of a layout with chosen values (FilesHelper.MemoryOf
+''' puts models into a memory image), and the main window that opens it as the user does.
 ''' </summary>
 Public Module TabFiles
-    ''' <summary>A model of the layout with this ID and model type, its memory otherwise empty.</summary>
-    Public Function Model(ByVal ID As Short, ByVal Type As Byte) As clsMemoryBase
+    ''' <summary>A model of the layout with this ID, model type and name, its memory otherwise empty.</summary>
+    Public Function Model(ByVal ID As Short, ByVal Type As Byte, Optional ByVal Name As String = "TAB") As clsMemoryBase
         Dim t As Type = GetType(clsMemoryBase).Assembly.GetTypes.First(Function(x) x.IsSubclassOf(GetType(clsMemoryBase)) AndAlso Not x.IsAbstract AndAlso CType(Activator.CreateInstance(x), clsMemoryBase).IDInfo = ID)
-        Return Typed(CType(Activator.CreateInstance(t), clsMemoryBase), Type)
+        Return Typed(CType(Activator.CreateInstance(t), clsMemoryBase), Type, Name)
     End Function
 
     ''' <summary>Gives the model an empty memory of its layout's size (as the layouts hold it), the type and a name.</summary>
-    Public Function Typed(ByVal m As clsMemoryBase, ByVal Type As Byte) As clsMemoryBase
+    Public Function Typed(ByVal m As clsMemoryBase, ByVal Type As Byte, Optional ByVal Name As String = "TAB") As clsMemoryBase
         m.Memory = New Byte(m.MemSize) {}
         m.ModelTypeValue = Type
-        m.ModelName = "TAB"
+        m.ModelName = Name
         Return m
     End Function
 
     ''' <summary>Where the first model starts in the file's memory, after the layout's header.</summary>
     Public Function Start(ByVal m As clsMemoryBase) As Integer
         Return CType(Activator.CreateInstance(m.TXHeaderType, m.MemSize), clsTXHeaderBase).txModelStart
-    End Function
-
-    ''' <summary>
-    ''' The models one after the other from the header's end, the layout's ID in bytes 2 and 3 (and
-    ''' for a header with conditions, model 1 enabled in byte 11), as a .cmp file.
-    ''' </summary>
-    Public Function ModelsFile(ByVal ParamArray Models() As clsMemoryBase) As String
-        Dim m As clsMemoryBase = Models(0)
-        Dim image(((Start(m) + Models.Length * m.MemSize) \ 16) * 16 + 15) As Byte
-        image(2) = CByte((m.IDInfo >> 8) And &HFF)
-        image(3) = CByte(m.IDInfo And &HFF)
-        If m.ConditionTX Then image(11) = 1
-        For i As Integer = 0 To Models.Length - 1
-            Array.Copy(Models(i).Memory, 0, image, Start(m) + i * m.MemSize, m.MemSize)
-        Next
-        Return FilesHelper.Campac(image)
     End Function
 
     ''' <summary>Shows the main window; layout notes are marked as read so no notes dialog waits.</summary>

@@ -11,7 +11,7 @@ Public Class TabTests
     ''' changes in the model must then be in the file's memory.
     ''' </summary>
     Private Sub EditAndStore(ByVal Model As clsMemoryBase, ByVal Edit As Action(Of frmMain), ByVal Expect As Action(Of clsMemoryBase), Optional ByVal Layout As Loader.TXInfo? = Nothing)
-        Dim name As String = TabFiles.ModelsFile(Model)
+        Dim name As String = FilesHelper.Campac(FilesHelper.MemoryOf({Model}))
         UI.Run(Sub()
                    Dim f As frmMain = TabFiles.Main()
                    Try
@@ -33,15 +33,19 @@ Public Class TabTests
     End Sub
 
     <Fact>
-    Public Sub Glider1FlapStoresElevatorToFlap()
+    Public Sub Glider1FlapStoresElevatorToFlapAndTheStartOffsetVR()
         Dim m As clsMemoryBase = TabFiles.Model(T9CAP, clsMemoryBase.ModelType.GLID_1FLAP)
         m.G1_MixEnable(clsMemoryBase.MixerType.EleToFlp) = True
         m.G1_MixValue(clsMemoryBase.MixerType.EleToFlp, 1, 1) = 30
         EditAndStore(m, Sub(f)
                             Assert.Equal(30D, f.ctlTabInfo.G1EleToFlap.nudEle2FlapUp.Value)
                             f.ctlTabInfo.G1EleToFlap.nudEle2FlapUp.Value = -20
+                            f.ctlTabInfo.G1StartOffset.cboVR.SelectedItem = "-VrC"
                         End Sub,
-                     Sub(x) x.G1_MixValue(clsMemoryBase.MixerType.EleToFlp, 1, 1) = -20)
+                     Sub(x)
+                         x.G1_MixValue(clsMemoryBase.MixerType.EleToFlp, 1, 1) = -20
+                         x.Memory(&HCD) = &H12 ' T9CAP's start offset VR: -VrC is &H12 among the VR controls
+                     End Sub)
     End Sub
 
     <Fact>
@@ -125,19 +129,23 @@ Public Class TabTests
     End Sub
 
     ''' <summary>
-    ''' Every number and check box on the glider and heli pages marks the model changed: Store
+    ''' Each glider and heli type opens its tab with no message (but the one asking to save the file
+    ''' edited before); every number and check box on its pages marks the model changed: Store
     ''' becomes enabled after each change.
     ''' </summary>
     <Fact>
     Public Sub EveryGliderAndHeliControlMarksTheModelChanged()
         Dim types As Byte() = {1, 2, 3, &H83}
-        Dim name As String = TabFiles.ModelsFile(types.Select(Function(t) TabFiles.Model(T9CAP, t)).ToArray)
+        Dim name As String = FilesHelper.Campac(FilesHelper.MemoryOf(types.Select(Function(t) TabFiles.Model(T9CAP, t)).ToArray))
         Dim common As String() = {"General", "Servo", "FailSafe", "Rates", "Prog Mixes"}
+        Dim tabs As New List(Of String)
         UI.Run(Sub()
                    Dim f As frmMain = TabFiles.Main()
                    Try
                        For i As Integer = 0 To types.Length - 1
+                           UI.Messages.Clear()
                            TabFiles.Open(f, name, i)
+                           tabs.Add(f.ctlTabInfo.GetType.Name & String.Concat(UI.Messages.Where(Function(m) Not m.EndsWith(Warnings.AskFileSave))))
                            For Each page As TabPage In f.ctlTabInfo.tcCommon.TabPages.Cast(Of TabPage).Where(Function(p) Not common.Contains(p.Text)).ToArray
                                f.ctlTabInfo.tcCommon.SelectedTab = page
                                For Each c As Control In Inputs(page)
@@ -157,6 +165,7 @@ Public Class TabTests
                        f.Close()
                    End Try
                End Sub)
+        Assert.Equal({"tabGliderType1", "tabGliderType2", "tabGliderType3", "tabHELI"}, tabs)
     End Sub
 
     ''' <summary>Number and check boxes on the control, not looking into the graphs.</summary>

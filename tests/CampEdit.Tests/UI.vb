@@ -3,8 +3,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs the program's forms on one thread for the whole test run, as the program runs on its one
-''' UI thread, and answers the message boxes and file dialogs the code shows, so a test never
-''' waits for a person. Every text a message box showed is kept in Messages.
+''' UI thread, and answers the message boxes, file dialogs and print dialogs (Print) the code
+''' shows, so a test never waits for a person. Every text a message box showed is kept in Messages.
 ''' </summary>
 Public Module UI
     Private ReadOnly Work As New System.Collections.Concurrent.BlockingCollection(Of Action)
@@ -97,6 +97,8 @@ Public Module UI
                 Else
                     CType(Field(fd, "cancelButton"), Button).PerformClick()
                 End If
+            ElseIf t.Name = "DialogForm" AndAlso TypeOf Field(f, "owner") Is PrintDialog Then
+                CType(Field(Field(f, "owner"), "accept_button"), Button).PerformClick()
             ElseIf f.Modal AndAlso FormAnswers.Count > 0 AndAlso Answered.Add(f) Then
                 ' Run from the message loop, not in this tick, so that the message boxes the
                 ' action brings up are answered by the next ticks.

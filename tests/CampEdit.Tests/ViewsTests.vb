@@ -108,24 +108,4 @@ Public Class ViewsTests
                    End Try
                End Sub)
     End Sub
-
-    ''' <summary>
-    ''' Once the file is closed there is no memory to map or compare: the views were left on and
-    ''' Memory Map ended the program (a NullReferenceException in the menu handler).
-    ''' </summary>
-    <Fact>
-    Public Sub ClosingTheFileTurnsTheMemoryViewsOff()
-        UI.Run(Sub()
-                   Dim f As frmMain = NewMain()
-                   Dim name As String = Campac(MemoryOf(&H701, Models, Types))
-                   Try
-                       OpenFile(f, name)
-                       Assert.True(f.tbbViewMemoryMap.Enabled)
-                       UI.Invoke(f, "mnuClose_Click", f, EventArgs.Empty)
-                       Assert.False(f.mnuViewMemoryMap.Enabled Or f.tbbViewMemoryMap.Enabled Or f.mnuCompare.Enabled Or f.tbbCompare.Enabled)
-                   Finally
-                       CloseMain(f)
-                   End Try
-               End Sub)
-    End Sub
 End Class
