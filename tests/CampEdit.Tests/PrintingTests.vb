@@ -3,12 +3,10 @@ Imports System.Drawing.Printing
 ''' <summary>
 ''' Printing's jobs: File > Print and File > Print preview draw the file's models through
 ''' Printing.PrintModel, page after page, with the margins, orientation and graphs set in Options.
-''' The pages go to a PreviewPrintController, so no sheet is printed; Mono still needs an installed
-''' printer for that (README, "Printing").
+''' The pages go to a PreviewPrintController, and the preview test prints to the PDF queue too;
+''' Mono needs an installed printer for both (README, "Printing").
 ''' </summary>
 Public Class PrintingTests
-    ''' <summary>frmMain's settings under the test host.</summary>
-    Private Shared ReadOnly Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\SYSALIX\CampEdit.Tests")
     ''' <summary>Every model type of the T9CAP layout: Acro, the three gliders, five helis.</summary>
     Private Shared ReadOnly Types() As Byte = {0, 1, 2, 3, &H81, &H82, &H83, &H84, &H85}
 
@@ -20,44 +18,25 @@ Public Class PrintingTests
         Public Picture() As Byte
     End Class
 
-    ''' <summary>Runs the action once on the first visible form of that type name, when it shows.</summary>
-    Private Shared Sub WhenShown(ByVal typeName As String, ByVal action As Action(Of Form))
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = typeName)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               action(f)
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>
     ''' frmMain started (Timer1, which polls the interface, stopped), with a T9CAP file of one model
     ''' per type opened through File > Open.
     ''' </summary>
     Private Shared Function Open(ByVal Types() As Byte) As CampEdit.frmMain
-        Dim f As New CampEdit.frmMain
-        f.Show()
-        f.Timer1.Enabled = False
-        UI.FileAnswers.Enqueue(TabFiles.ModelsFile(Types.Select(Function(t) TabFiles.Model(&H701, t)).ToArray))
-        UI.Invoke(f, "mnuOpen_Click", f, EventArgs.Empty)
+        Dim f As CampEdit.frmMain = NewMain()
+        OpenFile(f, Campac(MemoryOf(Types.Select(Function(t) TabFiles.Model(&H701, t)).ToArray)))
         Return f
     End Function
 
     ''' <summary>
-    ''' File > Print with OK in the print dialog, into the PreviewPrintController given, which the
-    ''' document already has, or else into a new one.
+    ''' File > Print with Print pressed in the print dialog (UI does), into a new PreviewPrintController.
     ''' </summary>
-    Private Shared Function Print(ByVal f As CampEdit.frmMain, Optional ByVal pc As PreviewPrintController = Nothing) As List(Of Page)
+    Private Shared Function Print(ByVal f As CampEdit.frmMain) As List(Of Page)
         Dim pages As New List(Of Page)
         Dim h As PrintPageEventHandler = Sub(o, e) pages.Add(New Page With {.Complete = Printing.PageComplete, .MarginBounds = e.MarginBounds, .Landscape = e.PageSettings.Landscape})
-        If pc Is Nothing Then
-            pc = New PreviewPrintController
-            f.PrintDocument1.PrintController = pc
-        End If
+        Dim pc As New PreviewPrintController
+        f.PrintDocument1.PrintController = pc
         AddHandler f.PrintDocument1.PrintPage, h
-        WhenShown("DialogForm", Sub(d) CType(UI.Field(UI.Field(d, "owner"), "accept_button"), Button).PerformClick())
         UI.Invoke(f, "mnuPrint_Click", f, EventArgs.Empty)
         RemoveHandler f.PrintDocument1.PrintPage, h
         Dim infos() As PreviewPageInfo = pc.GetPreviewPageInfo
@@ -155,7 +134,6 @@ Public Class PrintingTests
         ' File > Print to the queue; cups-pdf writes into PDF in the home /etc/passwd gives (not the
         ' tests' HOME). The files are counted once the queue holds no job.
         Dim toPdf As Action(Of CampEdit.frmMain) = Sub(f)
-                                                       WhenShown("DialogForm", Sub(d) CType(UI.Field(UI.Field(d, "owner"), "accept_button"), Button).PerformClick())
                                                        UI.Invoke(f, "mnuPrint_Click", f, EventArgs.Empty)
                                                        FilesHelper.PumpUntil(Function() Process.Start(New ProcessStartInfo("lpstat", "-o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd = "")
                                                        pdfs.Add(Directory.GetFiles(Path.Combine(File.ReadLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5), "PDF")).Length)
@@ -173,10 +151,10 @@ Public Class PrintingTests
                    ' again: the preview is closed at the first message.
                    Dim guard As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
                    AddHandler guard.Tick, Sub() If UI.Messages.Count > 0 Then f.ucPrintPreview.Close()
-                   WhenShown("ucPrintPreview", Sub(d)
+                   WhenShown(Of ucPrintPreview)(Sub(d)
                                                    before = Shown(d)
                                                    beforePicture = Picture(before(0))
-                                                   WhenShown("frmOptions", Sub(o)
+                                                   WhenShown(Of frmOptions)(Sub(o)
                                                                                Dim options As frmOptions = CType(o, frmOptions)
                                                                                tabs = options.tcOptions.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray
                                                                                options.nudMarginL.Value = 200
