@@ -33,8 +33,7 @@ Public Module TabFiles
 
     ''' <summary>Opens the file through File &gt; Open and chooses the model in the model list.</summary>
     Public Sub Open(ByVal f As frmMain, ByVal FileName As String, Optional ByVal Index As Integer = 0)
-        UI.FileAnswers.Enqueue(FileName)
-        f.mnuOpen.PerformClick()
+        FilesHelper.OpenFile(f, FileName)
         f.cbMemories.SelectedIndex = Index
     End Sub
 
