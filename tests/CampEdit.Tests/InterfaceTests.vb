@@ -10,9 +10,14 @@ Public Class InterfaceTests
     ''' <summary>The models of the modules' T9CAP memory: the glider SOARER and the acro CUB.</summary>
     Private Shared ReadOnly Names() As String = {"SOARER", "CUB"}, Types() As Byte = {1, 0}
 
+    ''' <summary>Size bytes of their memory; the bytes after the models are Fill.</summary>
+    Private Shared Function Image(ByVal Size As Integer, Optional ByVal Fill As Byte = 0) As Byte()
+        Return MemoryOf(&H701, Names, Types, Size, Fill)
+    End Function
+
     ''' <summary>A 256k module: four banks of 8 KiB, each filled after the models with its number.</summary>
     Private Shared Function Banks() As Byte()
-        Return Enumerable.Range(1, 4).SelectMany(Function(b) MemoryOf(&H701, Names, Types, 8192, CByte(b))).ToArray
+        Return Enumerable.Range(1, 4).SelectMany(Function(b) Image(8192, CByte(b))).ToArray
     End Function
 
     ''' <summary>
@@ -54,7 +59,7 @@ Public Class InterfaceTests
     ''' </summary>
     <Fact>
     Public Sub WatcherEventsAreHandledOnTheUIThread()
-        Dim name As String = Plug(MemoryOf(&H701, Names, Types, 4096))
+        Dim name As String = Plug(Image(4096))
         Dim f As frmMain = Nothing
         UI.Run(Sub()
                    f = Started()
@@ -83,7 +88,7 @@ Public Class InterfaceTests
                    Dim f As frmMain = Started()
                    hhInterface.SetBank(2)
                    f.mnuReadInterface.PerformClick()
-                   Assert.Equal(MemoryOf(&H701, Names, Types, 8192, 2), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Equal(Image(8192, 2), CType(UI.Field(f, "_Memory"), Byte()))
                    Assert.Equal(Names, f.cbMemories.Items.Cast(Of String).Take(2))
                    Assert.Equal("", f.sbpFilename.Text)
                    Assert.Same(UI.Field(f, "_Icon_Red"), f.sbpFilename.Icon)
@@ -97,10 +102,10 @@ Public Class InterfaceTests
         Dim name As String = Plug(New Byte(4095) {})
         UI.Run(Sub()
                    Dim f As frmMain = Started()
-                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 4096))
+                   SetField(f, "_Memory", Image(4096))
                    UI.Messages.Clear()
                    UI.Invoke(f, "tbTop_ButtonClick", f.tbTop, New ToolBarButtonClickEventArgs(f.tbbIntWrite))
-                   Assert.Equal(MemoryOf(&H701, Names, Types, 4096), File.ReadAllBytes(name))
+                   Assert.Equal(Image(4096), File.ReadAllBytes(name))
                    Done(f)
                End Sub)
         Assert.Equal(New String() {Warnings.Warning & ": " & Warnings.ModuleWrite & vbCr & Warnings.Continue, Info.a & ": " & Info.WriteComplete}, UI.Messages)
@@ -115,17 +120,17 @@ Public Class InterfaceTests
         Dim name As String = Plug(New Byte(4095) {})
         UI.Run(Sub()
                    Dim f As frmMain = Started()
-                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 8192))
+                   SetField(f, "_Memory", Image(8192))
                    f.mnuWriteInterface.PerformClick()
-                   Assert.Equal(MemoryOf(&H701, Names, Types, 4096), File.ReadAllBytes(name))
-                   Dim cut() As Byte = MemoryOf(&H701, Names, Types, 4096)
+                   Assert.Equal(Image(4096), File.ReadAllBytes(name))
+                   Dim cut() As Byte = Image(4096)
                    cut(1) = 3
                    Assert.Equal(cut, CType(UI.Field(f, "_Memory"), Byte()))
 
                    File.WriteAllBytes(name, New Byte(8191) {})
-                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 4096))
+                   SetField(f, "_Memory", Image(4096))
                    f.mnuWriteInterface.PerformClick()
-                   Assert.Equal(MemoryOf(&H701, Names, Types, 8192), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Equal(Image(8192), CType(UI.Field(f, "_Memory"), Byte()))
                    Done(f)
                End Sub)
     End Sub
@@ -139,7 +144,7 @@ Public Class InterfaceTests
         Dim name As String = Plug(New Byte(4095) {})
         UI.Run(Sub()
                    Dim f As frmMain = Started()
-                   SetField(f, "_Memory", MemoryOf(&H701, Names, Types, 4096))
+                   SetField(f, "_Memory", Image(4096))
                    UI.Messages.Clear()
                    UI.Answers.Enqueue(DialogResult.No)
                    f.mnuWriteInterface.PerformClick()
@@ -163,7 +168,7 @@ Public Class InterfaceTests
 
     <Fact>
     Public Sub InitZerosFillsTheModuleWithZerosAfterTheWarning()
-        Dim name As String = Plug(MemoryOf(&H701, Names, Types, 4096, &H55))
+        Dim name As String = Plug(Image(4096, &H55))
         UI.Run(Sub()
                    Dim f As frmMain = Started()
                    UI.Messages.Clear()
@@ -210,7 +215,7 @@ Public Class InterfaceTests
     ''' </summary>
     <Fact>
     Public Sub TestAndReadWithAFailingModuleOrNone()
-        Dim name As String = Plug(MemoryOf(&H701, Names, Types, 4096))
+        Dim name As String = Plug(Image(4096))
         UI.Run(Sub()
                    Dim f As frmMain = Started()
                    Using held As New FileStream(name, FileMode.Open, FileAccess.Read, FileShare.Read)
@@ -249,7 +254,7 @@ Public Class InterfaceTests
                    f.btn256kBank.PerformClick()
                    Assert.Equal(3, hhInterface.GetBank)
                    f.mnuReadInterface.PerformClick()
-                   Assert.Equal(MemoryOf(&H701, Names, Types, 8192, 3), CType(UI.Field(f, "_Memory"), Byte()))
+                   Assert.Equal(Image(8192, 3), CType(UI.Field(f, "_Memory"), Byte()))
                    Assert.Empty(UI.Messages)
 
                    File.WriteAllBytes(name, New Byte(4095) {})
@@ -261,7 +266,7 @@ Public Class InterfaceTests
 
     <Fact>
     Public Sub ClosingTheProgramReleasesTheInterface()
-        Plug(MemoryOf(&H701, Names, Types, 4096))
+        Plug(Image(4096))
         UI.Run(Sub()
                    Dim f As frmMain = Started()
                    Assert.True(hhInterface.UserLED(0))
