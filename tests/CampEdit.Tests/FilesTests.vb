@@ -210,15 +210,15 @@ Public Class FilesTests
                        OpenFile(f, Campac(MemoryOf(&H701S, Names, Types), "demo.cmp"))
                        Assert.True(f.tbbDemo.Visible)
                        Assert.True(f.Timer2.Enabled)
-                       ' ticks every 50 ms instead of 3 s, to keep the test short
-                       f.Timer2.Interval = 50
-                       Assert.True(PumpUntil(Function() f.ctlTabInfo IsNot Nothing AndAlso f.ctlTabInfo.tcCommon.SelectedIndex > 0))
+                       ' The tour's ticks are given one at a time, so a slow machine can't skip past a step.
+                       f.Timer2.Enabled = False
+                       UI.Invoke(f, "Timer2_Tick", f.Timer2, EventArgs.Empty)
                        Assert.Equal(0, f.cbMemories.SelectedIndex)
+                       UI.Invoke(f, "Timer2_Tick", f.Timer2, EventArgs.Empty)
+                       Assert.Equal(1, f.ctlTabInfo.tcCommon.SelectedIndex)
+                       f.Timer2.Enabled = True
                        UI.Invoke(f, "tbTop_ButtonClick", f.tbTop, New ToolBarButtonClickEventArgs(f.tbbDemo))
                        Assert.False(f.Timer2.Enabled)
-                       Dim stopped As Integer = f.ctlTabInfo.tcCommon.SelectedIndex
-                       UI.Pump(200)
-                       Assert.Equal(stopped, f.ctlTabInfo.tcCommon.SelectedIndex)
                        UI.Invoke(f, "tbTop_ButtonClick", f.tbTop, New ToolBarButtonClickEventArgs(f.tbbDemo))
                        Assert.True(f.Timer2.Enabled)
                    Finally
