@@ -34,6 +34,7 @@ Module FileAssociation
             rkClasses = Registry.ClassesRoot
             rkAssoc = rkClasses.CreateSubKey(extension)
             rkAssoc.SetValue("", FileType)
+            rkAssoc.Close()
         Catch
         End Try
     End Sub
@@ -45,6 +46,7 @@ Module FileAssociation
             rkClasses = Registry.ClassesRoot
             rkPlayer = rkClasses.CreateSubKey(FileType)
             rkPlayer.SetValue("", Description)
+            rkPlayer.Close()
         Catch
         End Try
     End Sub
@@ -58,6 +60,9 @@ Module FileAssociation
             rkShell = rkPlayer.CreateSubKey("Shell")
             rkVerb = rkShell.CreateSubKey(Verb)
             rkVerb.SetValue("", ActionDescription)
+            rkVerb.Close()
+            rkShell.Close()
+            rkPlayer.Close()
         Catch
         End Try
     End Sub
@@ -77,6 +82,10 @@ Module FileAssociation
             rkCmd = rkVerbs.CreateSubKey("Command")
             ' An empty Name sets the default value, which the shell runs for the verb.
             rkCmd.SetValue(Name, CommandLine)
+            rkCmd.Close()
+            rkVerbs.Close()
+            rkShell.Close()
+            rkPlayer.Close()
         Catch
         End Try
     End Sub
@@ -90,6 +99,8 @@ Module FileAssociation
             rkPlayer = rkClasses.OpenSubKey(FileType, True)
             rkShell = rkPlayer.OpenSubKey("Shell", True)
             rkShell.SetValue("", Verb)
+            rkShell.Close()
+            rkPlayer.Close()
         Catch
         End Try
     End Sub
@@ -103,6 +114,8 @@ Module FileAssociation
             rkIcon = rkPlayer.CreateSubKey("DefaultIcon")
             ' Stored as "path",index.
             rkIcon.SetValue("", Chr(34) & Icon & Chr(34) & "," & IconNumber.ToString)
+            rkIcon.Close()
+            rkPlayer.Close()
         Catch
         End Try
     End Sub
