@@ -45,14 +45,14 @@ Module GraphHelper
             Select Case RateValue
                 Case TX.clsMemoryBase.RateValue.Normal
                     max = mm.NormalRateValue(Channel, 0)
-                    ' Result(0) now holds the negated left rate, so min here depends on it.
-                    min = Result(0) / 2.0F - CType(mm.NormalExpoValue(Channel, 0) / 3.0, Single)
+                    ' Result(0) now holds the negated left rate, so min here starts from -100 instead.
+                    min = -100.0F / 2.0F - CType(mm.NormalExpoValue(Channel, 0) / 3.0, Single)
                 Case TX.clsMemoryBase.RateValue.DualRate
                     max = mm.DualRateValue(Channel, 0)
-                    min = Result(0) / 2.0F - CType(mm.DualExpoValue(Channel, 0) / 3.0, Single)
+                    min = -100.0F / 2.0F - CType(mm.DualExpoValue(Channel, 0) / 3.0, Single)
                 Case TX.clsMemoryBase.RateValue.TripleRate
                     max = mm.TripleRateValue(Channel, 0)
-                    min = Result(0) / 2.0F - CType(mm.TripleExpoValue(Channel, 0) / 3.0, Single)
+                    min = -100.0F / 2.0F - CType(mm.TripleExpoValue(Channel, 0) / 3.0, Single)
             End Select
             Result(4) = max
             Result(3) = Math.Min(Result(4), (Result(4) / 2) + min)
