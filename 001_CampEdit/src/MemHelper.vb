@@ -178,11 +178,11 @@ Friend Class MemHelper
             Return Nothing
         End If
         ' Copies the bytes before the model area into the header.
-        Array.Copy(Memory, 0, TXHeader.Memory, 0, TXHeader.txModelStart - 1)
+        Array.Copy(Memory, 0, TXHeader.Memory, 0, TXHeader.txModelStart)
 
         If Not MM.ConditionTX Then
             ' Models are read as back-to-back blocks of MemSize bytes from txModelStart on.
-            Do While idx + MM.MemSize < Memory.Length
+            Do While idx + MM.MemSize <= Memory.Length
                 'we have to clone here to create a new memory block for this class
                 'otherwise all memory classes would point to the same memory block
                 Dim newMM As TX.clsMemoryBase = MM.Clone
