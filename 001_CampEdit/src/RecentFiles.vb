@@ -225,10 +225,10 @@ Public Class RecentFiles
         If HistoryIndex = -1 Then
             ' File name is not in the list, so make sure we haven't 
             ' maxed out.
-            If Count = MaxCount Then
-                ' List is full, so remove oldest item to make room for 
+            If Count >= MaxCount Then
+                ' List is full, so remove oldest items to make room for 
                 ' the new file.
-                FileList.RemoveAt(Count - 1)
+                FileList.RemoveRange(MaxCount - 1, Count - MaxCount + 1)
             End If
         Else
             ' File already exists in the list, so just move it to the 
