@@ -39,16 +39,16 @@ Partial Public Class TabCommon
             End If
         Next
         ' Selects the first page that is still left after the removals.
-        tcCommon.TabPages(0).Select()
+        tcCommon.SelectedTab = tcCommon.TabPages(0)
     End Sub
 
     Friend Overridable Function FillData(ByVal ModelMemory As clsMemoryBase) As Boolean
         Dim i As Integer
+        Dim oldFilling As Boolean = Me.Filling
         Try
             ' The combos are filled before anything else, so the SelectedItem assignments below
             ' can match existing items.
             FillCombos(ModelMemory)
-            Dim oldFilling As Boolean = Me.Filling
             ' Filling stays True until the end so the assignments below count as loading. The
             ' dirty flag is cleared before the first field is set.
             Me.Filling = True
@@ -241,7 +241,6 @@ Partial Public Class TabCommon
             Dim nud As NumericUpDown
             For i = 0 To 3
                 nud = CType(MemHelper.FindControl("nudTrim" & i, Me), NumericUpDown)
-                nud.Value = ModelMemory.TrimValue(i)
                 ' Two-byte trims allow ±32767, and single-byte trims allow ±120. A value outside
                 ' the current Minimum/Maximum makes the Value setter throw.
                 If ModelMemory.blTrimTwoBytes Then
@@ -251,6 +250,7 @@ Partial Public Class TabCommon
                     nud.Minimum = -120
                     nud.Maximum = 120
                 End If
+                nud.Value = ModelMemory.TrimValue(i)
                 CType(MemHelper.FindControl("nudTrS" & i, TrimStep), NumericUpDown).Value = _
                     ModelMemory.TrimStep(i)
             Next
@@ -377,9 +377,14 @@ Partial Public Class TabCommon
             Next
 
 
-            Filling = False
+            Filling = oldFilling
             Return True
         Catch ex As Exception
+            rcAileron.Filling = False
+            rcElevator.Filling = False
+            rcThrottle.Filling = False
+            rcRudder.Filling = False
+            Me.Filling = oldFilling
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, Errors._Error)
             Return False
         End Try
