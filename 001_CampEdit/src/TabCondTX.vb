@@ -114,9 +114,9 @@ Public Class TabCondTX
             Dim ucFnc0 As ucFNC
             For count As Integer = 0 To 3
                 chanNum = ModelMemory.TrimMapToChannel(count)
-                ' The low 3 bits hold a 1-based channel, so subtract 1 to get the UcFNC name. Bit
+                ' The low 7 bits hold a 1-based channel, so subtract 1 to get the UcFNC name. Bit
                 ' 7 marks trim minus. Example: 130 finds UcFNC1 with TrimPlus False.
-                ucFnc0 = CType(MemHelper.FindControl("UcFNC" & CStr(((chanNum And 7) - 1)), FNCs), ucFNC)
+                ucFnc0 = CType(MemHelper.FindControl("UcFNC" & CStr(((chanNum And 127) - 1)), FNCs), ucFNC)
                 If Not ucFnc0 Is Nothing Then
                     ' TrimIndex is 1-based here because 0 means the channel has no trim.
                     ucFnc0.TrimIndex = count + 1
