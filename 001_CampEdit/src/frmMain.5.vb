@@ -177,9 +177,9 @@ Partial Public Class frmMain
         _mmSelected = Nothing
         ' The menu item index matches the index in _RecentFiles.
         _FileName = _RecentFiles(CType(sender, MenuItem).Index)
-        Dim fs As New IO.FileStream(_FileName, IO.FileMode.Open)
-        _Memory = MemHelper.LoadMemoryFile(fs, _FileName)
-        fs.Close()
+        Using fs As New IO.FileStream(_FileName, IO.FileMode.Open)
+            _Memory = MemHelper.LoadMemoryFile(fs, _FileName)
+        End Using
         UpdateDisplay()
         _RecentFiles.Add(_FileName)
         _RecentFiles.BuildMenu(mnuRecentFiles, AddressOf mnuRFHandler)
@@ -326,7 +326,10 @@ Partial Public Class frmMain
             mnuStore.Enabled = False
             _bIsModelDirty = False
             sbpModelType.Text = _mmSelected.ModelTypeName
-            sbpModelType.Icon = Icon.FromHandle(CType(ilModelTypes.Images.Item(GetModelIcon(_mmSelected.ModelTypeName)), Bitmap).GetHicon())
+            ' Each image's icon is made once and kept, since the handle GetHicon makes is never freed.
+            Dim iconIndex As Integer = GetModelIcon(_mmSelected.ModelTypeName)
+            If Not _ModelTypeIcons.Contains(iconIndex) Then _ModelTypeIcons(iconIndex) = Icon.FromHandle(CType(ilModelTypes.Images.Item(iconIndex), Bitmap).GetHicon())
+            sbpModelType.Icon = CType(_ModelTypeIcons(iconIndex), Icon)
             ' SelectedIndex is zero-based, so 1 is added to show "1 of N".
             sbpMemories.Text = Words.Memory & ": " & cbMemories.SelectedIndex + 1 & " of " & _ModelMemories.Count & " (" & _mmSelected.ModelName.Trim & ")"
             If Not ctlTabInfo Is Nothing Then
@@ -581,7 +584,7 @@ Partial Public Class frmMain
         ' 64 starts at 576. The model's own place in the list is used, since the combo already
         ' shows the next model when a switch asks to store this one.
         MemoryIndex = (_mmSelected.Memory.Length * _ModelMemories.IndexOf(_mmSelected)) + _TXHeader.txModelStart
-        Buffer.BlockCopy(_mmSelected.Memory, 0, _Memory, MemoryIndex, _mmSelected.Memory.Length - 1)
+        Buffer.BlockCopy(_mmSelected.Memory, 0, _Memory, MemoryIndex, _mmSelected.Memory.Length)
         _bIsFileDirty = True
         sbpFilename.Icon = _Icon_Red
         Return True

@@ -213,6 +213,8 @@ Partial Public Class frmMain
     ''' it.
     ''' </summary>
     Private _PMIXTab As String = Nothing
+
+    Private _ModelTypeIcons As New Hashtable
 #End Region
 
 End Class
