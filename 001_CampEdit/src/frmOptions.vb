@@ -185,6 +185,7 @@ Public Class frmOptions
         f.Note = _Notes
         f.Author = _Author
         f.ShowDialog()
+        f.Dispose()
 
     End Sub
 
