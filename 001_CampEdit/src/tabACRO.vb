@@ -366,7 +366,7 @@ Public Class tabACRO
 #Region "FlapTrim"
             ModelMemory.A_MixEnable(128) = A_FlapTrim.chkFlapTrim.Checked
             If A_FlapTrim.chkFlapTrim.Checked = True Then
-                ModelMemory.A_MixValue(128, 5, 1) = A_FlapTrim.nudFlapTrim.Value
+                ModelMemory.A_MixValue(128, 5, 0) = A_FlapTrim.nudFlapTrim.Value
             End If
 #End Region
 #Region "AirBrake"
