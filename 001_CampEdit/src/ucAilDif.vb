@@ -21,6 +21,8 @@ Public Class ucAilDif
         Me.SetIsDirty = True
     End Sub
 
+    Private m_FlapRowRemoved As Boolean = False
+
     Public Property FlapChannelVisible() As Boolean
         Get
             Return Me.dudAilDiffFlapChan.Visible
@@ -28,9 +30,14 @@ Public Class ucAilDif
         Set(ByVal Value As Boolean)
             Me.dudAilDiffFlapChan.Visible = Value
             Me.lblFlapChannel.Visible = Value
-            ' Each False assignment shrinks the group box by the flap row's height again, and
-            ' setting True does not restore it.
-            If Not Value Then Me.gbAilDiff.Height -= Me.dudAilDiffFlapChan.Height
+            ' Hiding the flap row shrinks the group box by its height once; showing it restores that height.
+            If Not Value AndAlso Not m_FlapRowRemoved Then
+                Me.gbAilDiff.Height -= Me.dudAilDiffFlapChan.Height
+                m_FlapRowRemoved = True
+            ElseIf Value AndAlso m_FlapRowRemoved Then
+                Me.gbAilDiff.Height += Me.dudAilDiffFlapChan.Height
+                m_FlapRowRemoved = False
+            End If
         End Set
     End Property
 
