@@ -34,6 +34,9 @@ Public Class ucEleToFlap
         SetIsDirty = True
     End Sub
 
+    Private mRangeVisible As Boolean = True
+    Private mAileronVisible As Boolean = True
+
     <System.ComponentModel.DefaultValue(True)> _
     Public Property RangeVisible() As Boolean
         Get
@@ -46,9 +49,14 @@ Public Class ucEleToFlap
             With Me
                 .nudRange.Visible = Value
                 .lblRange.Visible = Value
-                If Not Value Then
-                    ' Only hiding changes the height; showing again does not restore it.
-                    .gbEle2Flap.Height -= .nudRange.Height
+                If Value <> mRangeVisible Then
+                    ' Hiding shrinks the height; showing again restores it.
+                    If Value Then
+                        .gbEle2Flap.Height += .nudRange.Height
+                    Else
+                        .gbEle2Flap.Height -= .nudRange.Height
+                    End If
+                    mRangeVisible = Value
                 End If
             End With
         End Set
@@ -65,8 +73,13 @@ Public Class ucEleToFlap
         Set(ByVal Value As Boolean)
             With Me
                 .gbAileron.Visible = Value
-                If Not Value Then
-                    .gbEle2Flap.Height -= .gbAileron.Height
+                If Value <> mAileronVisible Then
+                    If Value Then
+                        .gbEle2Flap.Height += .gbAileron.Height
+                    Else
+                        .gbEle2Flap.Height -= .gbAileron.Height
+                    End If
+                    mAileronVisible = Value
                 End If
             End With
         End Set
