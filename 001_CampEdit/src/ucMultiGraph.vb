@@ -321,11 +321,13 @@ Public Class ucMultiGraph
         End If
 
         If _showLabels Then
-            g.DrawString(_Max.ToString, New Font(FontFamily.GenericMonospace, 7), Brushes.Black, 0, _Border - 5)
-            g.DrawString("  0", New Font(FontFamily.GenericMonospace, 7), Brushes.Black, 0, scY(0) - 5)
-            If _Min < 0 Then
-                g.DrawString(_Min.ToString, New Font(FontFamily.GenericMonospace, 7), Brushes.Black, 0, pctGraph.Height - _Border - 5)
-            End If
+            Using f As New Font(FontFamily.GenericMonospace, 7)
+                g.DrawString(_Max.ToString, f, Brushes.Black, 0, _Border - 5)
+                g.DrawString("  0", f, Brushes.Black, 0, scY(0) - 5)
+                If _Min < 0 Then
+                    g.DrawString(_Min.ToString, f, Brushes.Black, 0, pctGraph.Height - _Border - 5)
+                End If
+            End Using
         End If
 
         p.Dispose()
@@ -336,7 +338,10 @@ Public Class ucMultiGraph
     Public Sub DrawLine(ByRef gp As GraphicsPath, ByVal l As clsGraphData, _
                         ByVal Pen As Pen, ByVal Enabled As Boolean)
         If g Is Nothing Then Exit Sub
-        If l.Hidden Then Exit Sub
+        If l.Hidden Then
+            gp.Reset()
+            Exit Sub
+        End If
 
         Dim i As Integer
         Dim Brush As SolidBrush
@@ -369,7 +374,9 @@ Public Class ucMultiGraph
 
             'Draw the label
             If _showLabels Then
-                g.DrawString(l.ReturnPoints(i).ToString, New Font(FontFamily.GenericMonospace, 7), Brush, scX(i), scY(l.ReturnPoints(i)))
+                Using f As New Font(FontFamily.GenericMonospace, 7)
+                    g.DrawString(l.ReturnPoints(i).ToString, f, Brush, scX(i), scY(l.ReturnPoints(i)))
+                End Using
             End If
         Next
 
@@ -378,7 +385,9 @@ Public Class ucMultiGraph
         gp.AddRectangle(rect)
 
         If _showLabels Then
-            g.DrawString(l.ReturnPoints(_PointCount - 1).ToString, New Font(FontFamily.GenericSansSerif, 7), Brush, scX(_PointCount - 1), scY(l.ReturnPoints(_PointCount - 1)))
+            Using f As New Font(FontFamily.GenericSansSerif, 7)
+                g.DrawString(l.ReturnPoints(_PointCount - 1).ToString, f, Brush, scX(_PointCount - 1), scY(l.ReturnPoints(_PointCount - 1)))
+            End Using
         End If
 
         ' Callers pass the shared Pens.Yellow and Pens.Black, which are immutable and throw when
@@ -395,11 +404,16 @@ Public Class ucMultiGraph
 
 
         g.DrawPath(Pen, gp)
+        Brush.Dispose()
 
     End Sub
 
     Public Sub DrawKey(ByVal DrawBorder As Boolean, _
                        Optional ByVal MoveInBy As Integer = 100)
+        If g IsNot Nothing Then
+            g.Dispose()
+            g = Nothing
+        End If
         If _Graph IsNot Nothing Then
             _Graph.Dispose()
         End If
@@ -427,8 +441,9 @@ Public Class ucMultiGraph
         f = New Font(FontFamily.GenericMonospace, 7)
         For y = 0 To _GraphData.Count - 1
             If _GraphData(y).Enabled Then
-                g.DrawString(_GraphData(y).Name, f, _
-                    New SolidBrush(_GraphData(y).Pen.Color), x, yC)
+                Using b As New SolidBrush(_GraphData(y).Pen.Color)
+                    g.DrawString(_GraphData(y).Name, f, b, x, yC)
+                End Using
                 yC += f.GetHeight(g)
             End If
         Next
@@ -639,11 +654,11 @@ Public Class ucMultiGraph
         If _GraphData Is Nothing Then Exit Sub
 
         Me.Cursor = Cursors.Default
-        ' Commits whatever is in the text box, including a typed value not yet accepted, to the
-        ' current point, then reads the stored value back. This runs on every mouse up over the
-        ' graph and needs a selected line.
+        ' Commits the text box, including a typed value not yet accepted (held to the range), to
+        ' the current point, then reads the stored value back. This runs on every mouse up over
+        ' the graph and needs a selected line.
         _GraphData(cboLine.SelectedIndex).ReturnPoints(CInt(nudPoint.Value) - 1) = _
-            CSng(nudValue.Text)
+            CSng(nudValue.Value)
 
         nudValue.Value = CDec(_GraphData(cboLine.SelectedIndex).ReturnPoints(CInt(nudPoint.Value) - 1))
 
@@ -926,8 +941,8 @@ Public Class ucMultiGraph
 
         ' Points holds the loaded values and ReturnPoints the edited ones. Revert copies the first
         ' over the second.
-        _GraphData(cboLine.SelectedIndex).Points.CopyTo(_GraphData(cboLine.SelectedIndex).ReturnPoints, 0)
         If cboLine.SelectedIndex >= 0 Then
+            _GraphData(cboLine.SelectedIndex).Points.CopyTo(_GraphData(cboLine.SelectedIndex).ReturnPoints, 0)
             If nudPoint.Value > 0 Then
                 nudValue.Value = CDec(_GraphData(cboLine.SelectedIndex).ReturnPoints(CInt(nudPoint.Value) - 1))
             End If
@@ -939,6 +954,7 @@ Public Class ucMultiGraph
 
     Private Sub Reset()
         If _GraphData Is Nothing Then Exit Sub
+        If cboLine.SelectedIndex < 0 Then Exit Sub
         If _GraphData(cboLine.SelectedIndex).ResetPoints Is Nothing Then Exit Sub
         _GraphData(cboLine.SelectedIndex).ResetPoints.CopyTo(_GraphData(cboLine.SelectedIndex).ReturnPoints, 0)
         If cboLine.SelectedIndex >= 0 Then
@@ -948,6 +964,7 @@ Public Class ucMultiGraph
         End If
 
         DrawGraph()
+        SetIsDirty = True
     End Sub
 
     Private Sub ResetLinear()
