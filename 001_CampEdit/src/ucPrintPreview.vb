@@ -11,6 +11,7 @@ Public Class ucPrintPreview
     ''' </summary>
     Private Sub btnSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetup.Click
         'open the printer setup dialog thru the options dialog
+        If _RegKey IsNot Nothing Then _RegKey.Close()
         _RegKey = Registry.CurrentUser.OpenSubKey("Software\SYSALIX\" & _
                                                   Assembly.GetEntryAssembly.GetName.Name, True)
         _bSetupOpened = True 'set this global var so we know if the options screen was opened from the print preview screen
@@ -22,6 +23,7 @@ Public Class ucPrintPreview
             .tcOptions.TabPages.Remove(.tpHistory)
             .ShowDialog()
         End With
+        frm.Dispose()
         If _bSetupOpened Then OptionsClosed()
 
     End Sub
