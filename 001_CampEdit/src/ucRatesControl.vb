@@ -286,6 +286,7 @@ Public Class ucRatesControl
       MidPoints(1) = Math.Min(0, Math.Max(MidPoints(0), (MidPoints(0) / 2) - (rcControl.nudExpoL.Value / 3)))
     Else
       MidPoints = New Single() {-100, rcControl.nudExpoL.Value / 2, 100}
+      Return MidPoints
     End If
     'right side
     If _MM.IsHeli Or Not _MM.DualRateDualValues Then
