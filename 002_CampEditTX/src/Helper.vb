@@ -35,7 +35,7 @@ Public Class Helper
         Const ALL_FIELDS = Not System.Reflection.BindingFlags.DeclaredOnly
         Dim DifferenceArrayList As New ArrayList
         Dim masterFields() As System.Reflection.FieldInfo = clsMem1.GetType().GetFields(ALL_FIELDS)
-        Dim fields() As System.Reflection.FieldInfo = clsMem1.GetType().GetFields(ALL_FIELDS)
+        Dim fields() As System.Reflection.FieldInfo = clsMem2.GetType().GetFields(ALL_FIELDS)
         For Each masterFI As System.Reflection.FieldInfo In masterFields
             ' Fields whose names start with "_" are not compared.
             If Not masterFI.Name.StartsWith("_") Then
