@@ -169,7 +169,7 @@ Public Class Loader
     End Function
 
     Public Shared Function GetTXNames() As String()
-        ' Sized for every entry. Slots beyond the enabled, non-"empty" names stay Nothing.
+        ' Sized for every entry, then trimmed to the enabled, non-"empty" names.
         Dim n(arTXs.Count - 1) As String
         Dim ti As TXInfo, i As Integer
 
@@ -181,6 +181,7 @@ Public Class Loader
             End If
         Next
 
+        ReDim Preserve n(i - 1)
         Return n
     End Function
 End Class
