@@ -555,7 +555,7 @@ Partial Public MustInherit Class clsMemoryBase
 
     Public Overridable Property G3_EleToFlpEnable() As Boolean
         Get
-            If btG3_EleToFlpEnable >= 0 Then Return Not ((Memory(btG3_EleToFlpEnable) And Helper.GetBitValue(btG3_EleToFlpEnableBit)) = Helper.GetBitValue(btG3_EleToFlpEnableBit))
+            If btG3_EleToFlpEnable >= 0 Then Return (Memory(btG3_EleToFlpEnable) And Helper.GetBitValue(btG3_EleToFlpEnableBit)) = Helper.GetBitValue(btG3_EleToFlpEnableBit)
         End Get
         Set(ByVal Value As Boolean)
             If btG3_EleToFlpEnable >= 0 Then Memory(btG3_EleToFlpEnable) = Helper.SetBit(Memory(btG3_EleToFlpEnable), btG3_EleToFlpEnableBit, Value)
