@@ -150,9 +150,9 @@ Partial Public MustInherit Class clsMemoryBase
                         Case 8
                             If btA_ElevonAil2 >= 0 Then Memory(btA_ElevonAil2 + ChannelSide) = SignedIntToByte(Value, 1)
                         Case 1
-                            If btA_ElevonEle1 >= 0 Then Memory(btA_ElevonEle1 + ChannelSide) = SignedIntToByte(Value, 1)
+                            If btA_ElevonEle1 >= 0 Then Memory(btA_ElevonEle1) = SignedIntToByte(Value, 1)
                         Case 9
-                            If btA_ElevonEle2 >= 0 Then Memory(btA_ElevonEle2 + ChannelSide) = SignedIntToByte(Value, 1)
+                            If btA_ElevonEle2 >= 0 Then Memory(btA_ElevonEle2) = SignedIntToByte(Value, 1)
                     End Select
                 Case TX.clsMemoryBase.MixerType.FlapTrim
                     If btA_FlapTrimValue >= 0 Then Memory(btA_FlapTrimValue) = SignedIntToByte(Value, 1)
