@@ -140,10 +140,10 @@ Partial Public MustInherit Class clsMemoryBase
                     _alConditionList = New ArrayList
                     For Each Cond As clsCondition In TXHeader.ConditionList
                         If Cond.ConditionEnabled Then
-                            ' Visits bt__CondPos up to bt__CondPos * br__CondCount in steps of
+                            ' Visits br__CondCount slots from bt__CondPos in steps of
                             ' br__CondOffset. For example, 4, 3 and 4 read 4, 8 and 12.
                             ' br__CondOffset must be positive.
-                            For i As Int32 = bt__CondPos To bt__CondPos * br__CondCount Step br__CondOffset
+                            For i As Int32 = bt__CondPos To bt__CondPos + br__CondOffset * (br__CondCount - 1) Step br__CondOffset
                                 PosByte = Memory(i)
                                 ' A zero byte never matches, and Exit For stops a condition
                                 ' from being added twice.
