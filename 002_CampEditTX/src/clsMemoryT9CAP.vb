@@ -157,7 +157,7 @@ Option Strict On
         btA_MixAirbrake = &H4D
         btA_MixAirbrakeBit = 6
         btA_EleToFlpRateUp = &HC2
-        btA_EleToFlpRateDown = &HBF
+        btA_EleToFlpRateDown = &HC1
         btA_EleToFlpSwitch = &HBF
         btA_MixEleToFlp = &H4D
         btA_MixEleToFlpBit = 4
