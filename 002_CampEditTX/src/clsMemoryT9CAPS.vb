@@ -183,8 +183,8 @@
         btA_MixAirbrakeBit = &H6
 
         btA_EleToFlpRateUp = &HC2
-        ' The down rate and the switch share byte &HBF.
-        btA_EleToFlpRateDown = &HBF
+        ' The down rate sits just below the up rate, as in the glider entries.
+        btA_EleToFlpRateDown = &HC1
         btA_EleToFlpSwitch = &HBF
         btA_MixEleToFlp = &H4D
         btA_MixEleToFlpBit = &H4
