@@ -425,7 +425,7 @@ Partial Public Class frmMain
         iOffset = (_mmSelected.Memory.Length * cbMemories.SelectedIndex) + _
         _TXHeader.txModelStart
 
-        Buffer.BlockCopy(_mmSelected.Memory, 0, _Memory, iOffset, _mmSelected.Memory.Length - 1)
+        Buffer.BlockCopy(_mmSelected.Memory, 0, _Memory, iOffset, _mmSelected.Memory.Length)
 
         ' update display
         DisplayModel(True)
@@ -577,13 +577,13 @@ Partial Public Class frmMain
 
                 ' copy the calculated model memory to the _Memory
                 Buffer.BlockCopy(mm.Memory, 0, _Memory, txInfo.MemSize * iOffset + _
-                txInfo.TXHeader.txModelStart, txInfo.MemSize - 1)
+                txInfo.TXHeader.txModelStart, txInfo.MemSize)
 
                 iOffset += 1
                 ' The next slot starts at MemSize * iOffset + txModelStart. With MemSize 100 and
                 ' txModelStart 64, slot 2 starts at 264. Conversion stops once a further whole
-                ' slot would reach the end of _Memory.
-                If ((txInfo.MemSize * (iOffset + 1)) + txInfo.TXHeader.txModelStart) >= _Memory.Length Then
+                ' slot would pass the end of _Memory.
+                If ((txInfo.MemSize * (iOffset + 1)) + txInfo.TXHeader.txModelStart) > _Memory.Length Then
                     Exit For
                 End If
             End If
@@ -591,7 +591,7 @@ Partial Public Class frmMain
         Next
 
         ' fill the remaining memory with new empty models
-        While ((txInfo.MemSize * (iOffset + 1)) + txInfo.TXHeader.txModelStart) < _Memory.Length
+        While ((txInfo.MemSize * (iOffset + 1)) + txInfo.TXHeader.txModelStart) <= _Memory.Length
             Dim arrBytes2(txInfo.MemSize - 1) As Byte
 
             ' convert the new settings to our mOdels
@@ -599,7 +599,7 @@ Partial Public Class frmMain
             mm2.ModelName = "MDL" & CStr(iOffset + 1)
             If CampEdit.TX.Helper.CopyMemoryProperties(mm2, _mmEmpty) Then
                 Buffer.BlockCopy(mm2.Memory, 0, _Memory, txInfo.MemSize * _
-                iOffset + txInfo.TXHeader.txModelStart, txInfo.MemSize - 1)
+                iOffset + txInfo.TXHeader.txModelStart, txInfo.MemSize)
                 iOffset += 1
             End If
         End While
