@@ -146,6 +146,7 @@ Friend Class MemHelper
                         frmN.RegKey = RegKey
                         frmN.Note = MM.Notes
                         frmN.ShowDialog()
+                        frmN.Dispose()
                     End If
                 End If
 
