@@ -14,7 +14,8 @@ Public Class FilesTests
     Public Sub OpenFillsModelListAndStatusBar()
         UI.Run(Sub()
                    Dim f As frmMain = NewMain()
-                   Dim romFile As String = Rom(MemoryOf(&H701S, {"ROM"}, {0}))
+                   ' the .rom file's one model ends where the file ends
+                   Dim romFile As String = Rom(MemoryOf(&H701S, {"ROM"}, {0}, &HA + 330))
                    Try
                        For Each id As Short In {&H400S, &H402S, &H701S, &H702S}
                            Key.SetValue("Warn" & Loader.GetTXInfoWithID(id).NameWithDLL, True)

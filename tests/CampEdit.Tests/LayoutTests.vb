@@ -37,6 +37,15 @@ Public Class LayoutTests
         Assert.Equal(New Integer() {0, 3, 4, 5, 6, 7, 8, 9, 10, 11, &H19, &H1E, &H36}, changed)
         Assert.Equal("ACRO    ", System.Text.Encoding.ASCII.GetString(m.Memory, 4, 8))
         Assert.Equal(New Byte() {&H80, 0, 7, 100, &H24}, New Byte() {m.Memory(0), m.Memory(3), m.Memory(&H19), m.Memory(&H1E), m.Memory(&H36)})
+
+        ' The acro elevator-to-flap down rate and its switch have a byte each, and the glider 3
+        ' elevator-to-flap switch-on reads back as it was written.
+        m.A_MixValue(clsMemoryBase.MixerType.EleToFlp, 5, 0) = -20
+        m.A_EleToFlpSwitch = &H62
+        m.G3_EleToFlpEnable = True
+        Assert.Equal(-20S, m.A_MixValue(clsMemoryBase.MixerType.EleToFlp, 5, 0))
+        Assert.Equal(&H62, CInt(m.A_EleToFlpSwitch))
+        Assert.True(m.G3_EleToFlpEnable)
     End Sub
 
     ''' <summary>The throttle's own expo byte reads back signed and leaves the rudder's expo alone.</summary>

@@ -17,7 +17,7 @@ Public Class LoaderTests
         Assert.Equal(&H702S, Loader.GetTXInfoByName("t9caps/t9chps").ID)
         Assert.Equal(246, Loader.GetTXMemCapacity("T8UAFS"))
         Assert.Equal(330, Loader.GetTXMemCapacity(&H702S))
-        Assert.Equal(New String() {"T8UAFS", "T8UAP", "T9CAP/T9CHP", "T9CAPS/T9CHPS"}, Loader.GetTXNames.Where(Function(n) n IsNot Nothing).OrderBy(Function(n) n).ToArray)
+        Assert.Equal(New String() {"T8UAFS", "T8UAP", "T9CAP/T9CHP", "T9CAPS/T9CHPS"}, Loader.GetTXNames.OrderBy(Function(n) n).ToArray)
         Dim bytes(329) As Byte
         Dim index As Integer = Loader.arTXs.Cast(Of Loader.TXInfo).ToList.FindIndex(Function(t) t.ID = &H701)
         Dim m As clsMemoryBase = Nothing

@@ -206,6 +206,7 @@ Public Class TabTests
     Public Sub ConditionEditorStoresFailSafeAndFunction()
         Dim m As clsMemoryBase = TabFiles.Typed(New TabFiles.CondLayout, clsMemoryBase.ModelType.ACRO)
         m.ChannelCtl(2) = 5
+        m.TrimMapToChannel(0) = 8
         m.Memory(&H13C) = 1
         Dim image() As Byte = FilesHelper.MemoryOf({m}, &H2000)
         image(17) = 1
@@ -214,6 +215,7 @@ Public Class TabTests
                             Assert.Equal(2, f.ctlTabCond.cboCondition.Items.Count)
                             Dim fnc As ucFNC = f.ctlTabCond.FNCs.UcFNC2
                             Assert.Equal(5, fnc.CtlIndex)
+                            Assert.Equal(1, f.ctlTabCond.FNCs.UcFNC7.TrimIndex) ' trim 1 on channel 8
                             f.ctlTabCond.nudFS3.Value = 40
                             Assert.True(f.mnuStore.Enabled, "the fail-safe edit marked the model changed")
                             f.mnuStore.PerformClick()
