@@ -1,5 +1,5 @@
 ''' <summary>
-''' The file jobs of the main window (issue 5): open, recent files, drop, save, close, demo,
+''' The file jobs of the main window: open, recent files, drop, save, close, demo,
 ''' exit, and the files it refuses.
 ''' </summary>
 Public Class FilesTests

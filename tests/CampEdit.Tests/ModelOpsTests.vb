@@ -1,5 +1,5 @@
 ''' <summary>
-''' Model operations (issue 7), each from the Model, Edit or File menu on a model of a T9CAP file
+''' Model operations, each from the Model, Edit or File menu on a model of a T9CAP file
 ''' (layout &amp;H701): copy and paste, reset, change type, close model, convert, export and
 ''' import; each result saved and opened again. Then the error paths: a file that is no model file,
 ''' a model file or a conversion for a layout that isn't loaded.

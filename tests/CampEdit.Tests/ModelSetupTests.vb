@@ -1,5 +1,5 @@
 ''' <summary>
-''' Model setup (issue 6): a model chosen in the list opens its tabs filled from its memory, an edit
+''' Model setup: a model chosen in the list opens its tabs filled from its memory, an edit
 ''' marks it changed, Store writes it back into the file's memory at its slot; and the rules the
 ''' tabs rest on: switch and position bytes, signed and scaled values, curve points.
 ''' </summary>
