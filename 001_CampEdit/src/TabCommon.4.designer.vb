@@ -1,4 +1,0 @@
-Partial Public Class TabCommon
-    Inherits CampEdit.ucBase
-
-End Class

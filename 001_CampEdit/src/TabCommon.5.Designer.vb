@@ -1,4 +1,0 @@
-Partial Class TabCommon
-    Inherits ucBase
-
-End Class
