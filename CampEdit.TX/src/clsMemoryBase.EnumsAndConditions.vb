@@ -1,6 +1,6 @@
 Imports Microsoft.VisualBasic.FileIO
 
-#Region "New class stuf"
+#Region "Enums and Conditions"
 Partial Public MustInherit Class clsMemoryBase
 #Region "Enums"
     Enum Channel As Byte

@@ -2,7 +2,7 @@
 Partial Public MustInherit Class clsMemoryBase
     Implements IDisposable
 
-#Region " Iternal Variables "
+#Region " Internal Variables "
     ''' <summary>
     ''' ArrayList holds Object, so nothing checks what is added. A wrong element type only shows up
     ''' when a reader casts it.

@@ -312,7 +312,7 @@ Partial Public Class TabCommon
     Private Sub nudSubtrim_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudSubTrim0.ValueChanged, nudSubTrim1.ValueChanged, nudSubTrim2.ValueChanged, nudSubTrim3.ValueChanged, nudSubTrim4.ValueChanged, nudSubTrim5.ValueChanged, nudSubTrim6.ValueChanged, nudSubTrim7.ValueChanged
         SetIsDirty = True
     End Sub
-    Private Sub nudThrotle_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nudThrottle_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetIsDirty = True
     End Sub
     Private Sub cboEngineStarterSwitch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEngineStarterSwitch.SelectedIndexChanged

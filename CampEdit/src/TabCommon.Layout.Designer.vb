@@ -1234,7 +1234,7 @@ Partial Public Class TabCommon
         Me.rcRudder.Switch2 = Nothing
         Me.rcRudder.SwitchPos = Nothing
         Me.rcRudder.SwitchVisible = False
-        Me.rcRudder.Swtich2Enabled = False
+        Me.rcRudder.Switch2Enabled = False
         Me.rcRudder.TabIndex = 3
         Me.rcRudder.Title = "Rudder"
         '
@@ -1250,7 +1250,7 @@ Partial Public Class TabCommon
         Me.rcThrottle.Switch2 = Nothing
         Me.rcThrottle.SwitchPos = Nothing
         Me.rcThrottle.SwitchVisible = False
-        Me.rcThrottle.Swtich2Enabled = False
+        Me.rcThrottle.Switch2Enabled = False
         Me.rcThrottle.TabIndex = 2
         Me.rcThrottle.Title = "Throttle"
         '
@@ -1266,7 +1266,7 @@ Partial Public Class TabCommon
         Me.rcElevator.Switch2 = Nothing
         Me.rcElevator.SwitchPos = Nothing
         Me.rcElevator.SwitchVisible = False
-        Me.rcElevator.Swtich2Enabled = False
+        Me.rcElevator.Switch2Enabled = False
         Me.rcElevator.TabIndex = 1
         Me.rcElevator.Title = "Elevator"
         '
@@ -1282,7 +1282,7 @@ Partial Public Class TabCommon
         Me.rcAileron.Switch2 = Nothing
         Me.rcAileron.SwitchPos = Nothing
         Me.rcAileron.SwitchVisible = False
-        Me.rcAileron.Swtich2Enabled = False
+        Me.rcAileron.Switch2Enabled = False
         Me.rcAileron.TabIndex = 0
         Me.rcAileron.Title = "Aileron"
         '

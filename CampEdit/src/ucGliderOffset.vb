@@ -27,8 +27,8 @@ Public Class ucGliderOffset
         MyBase.SetIsDirty = True
         gbOffset.Enabled = chkEnable.Checked
         gbRate.Enabled = chkEnable.Checked
-        ' cboVR starts disabled while the box starts checked, so it stays disabled until the check
-        ' state first changes.
+        ' The designer's Checked = True runs this handler too, so cboVR, disabled in the designer,
+        ' starts enabled with the box.
         cboVR.Enabled = chkEnable.Checked
         ' Notify the form that the checked state has changed
         RaiseEvent CheckChanged(sender, e)

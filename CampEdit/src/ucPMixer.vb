@@ -105,8 +105,8 @@ Public Class ucPMixer
             Return chkEnabled.Checked
         End Get
         Set(ByVal Value As Boolean)
-            ' Filling is not raised here, so a change runs chkEnable_CheckedChanged, which also
-            ' marks the model edited.
+            ' Filling is not raised here; FillData raises it around this call, so a change made
+            ' while loading runs chkEnable_CheckedChanged without marking the model edited.
             chkEnabled.Checked = Value
             pnlControls.Enabled = Value
         End Set

@@ -65,7 +65,7 @@ Public Class ucRatesControl
     End Set
   End Property
 
-  Public Property Swtich2Enabled() As Boolean
+  Public Property Switch2Enabled() As Boolean
     Get
       Return Switch2Control.Enabled
     End Get
@@ -267,9 +267,9 @@ Public Class ucRatesControl
     ' Needs InitSwitches to have run, since _MM is read without a check. The second switch is
     ' enabled only when the model has a second D/R switch value and the first switch is a stick.
     If (_MM.btA_DRSwitchValue2 > -1) Then
-      Swtich2Enabled = _MM.SwitchIsStick(Switch)
+      Switch2Enabled = _MM.SwitchIsStick(Switch)
     Else
-      Swtich2Enabled = False
+      Switch2Enabled = False
     End If
   End Sub
 
