@@ -364,21 +364,22 @@ Public Class ucMultiGraph
         ' The path is rebuilt on every draw and also serves as the hit-test region for mouse
         ' handling. Each line needs at least _PointCount ReturnPoints.
         gp.Reset()
-        For i = 0 To _PointCount - 2
-            ' Draw the point
-            rect = New RectangleF(scX(i) - 1, scY(l.ReturnPoints(i)) - 1, 3, 3)
-            gp.AddRectangle(rect)
+        ' One label font serves every point of this draw.
+        Using f As New Font(FontFamily.GenericMonospace, 7)
+            For i = 0 To _PointCount - 2
+                ' Draw the point
+                rect = New RectangleF(scX(i) - 1, scY(l.ReturnPoints(i)) - 1, 3, 3)
+                gp.AddRectangle(rect)
 
-            ' Draw the line to the next point
-            gp.AddLine(scX(i), scY(l.ReturnPoints(i)), scX(i + 1), scY(l.ReturnPoints(i + 1)))
+                ' Draw the line to the next point
+                gp.AddLine(scX(i), scY(l.ReturnPoints(i)), scX(i + 1), scY(l.ReturnPoints(i + 1)))
 
-            'Draw the label
-            If _showLabels Then
-                Using f As New Font(FontFamily.GenericMonospace, 7)
+                'Draw the label
+                If _showLabels Then
                     g.DrawString(l.ReturnPoints(i).ToString, f, Brush, scX(i), scY(l.ReturnPoints(i)))
-                End Using
-            End If
-        Next
+                End If
+            Next
+        End Using
 
         ' Draw the last rectangle
         rect = New RectangleF(scX(_PointCount - 1) - 1, scY(l.ReturnPoints(_PointCount - 1)) - 1, 3, 3)
