@@ -669,14 +669,9 @@ Partial Public MustInherit Class clsMemoryBase
     End Get
     Set(ByVal Value As Byte)
       If btH_ThrottleNeedleAccel >= 0 Then
-        ' When the layout has no second needle point block (offset -1), it holds one fewer idle-up
-        ' record. Indexes above 1 then move down one slot, so index 2 writes record 1 and index 3
-        ' writes record 2.
+        ' IdleUp is the record, as for the getter: callers have already moved idle ups above 1
+        ' down one record when the layout has no second needle point block.
         Dim NewIdleUp As Integer = IdleUp
-        'JR DSX12
-        If Me.btH_ThrottleNeedlePoint2 = -1 AndAlso IdleUp > 1 Then
-          NewIdleUp -= 1
-        End If
 
         If NewIdleUp <= 3 Then
           Memory(btH_ThrottleNeedleAccel + NewIdleUp * CByte(brNeedlePointCount + brNeedlePointOffset)) = Value

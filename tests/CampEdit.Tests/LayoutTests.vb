@@ -46,6 +46,11 @@ Public Class LayoutTests
         Assert.Equal(-20S, m.A_MixValue(clsMemoryBase.MixerType.EleToFlp, 5, 0))
         Assert.Equal(&H62, CInt(m.A_EleToFlpSwitch))
         Assert.True(m.G3_EleToFlpEnable)
+
+        ' A heli's needle accel is written at the record the caller names, where it is read.
+        Dim t8 As New clsMemoryT8UAP With {.Memory = New Byte(246) {}}
+        t8.H_ThrottleNeedleAccel(2) = 33
+        Assert.Equal(New Byte() {0, 33}, New Byte() {t8.H_ThrottleNeedleAccel(1), t8.H_ThrottleNeedleAccel(2)})
     End Sub
 
     ''' <summary>The throttle's own expo byte reads back signed and leaves the rudder's expo alone.</summary>
