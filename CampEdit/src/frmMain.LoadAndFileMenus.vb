@@ -152,14 +152,19 @@ Partial Public Class frmMain
             _bIsModelDirty = False
             sbpMemories.Icon = _Icon_Green
             Dim arrFiles As String() = e.Data.GetData(DataFormats.FileDrop)
-            ' Only the first dropped file is loaded.
-            Dim stream As FileStream = New FileStream(arrFiles(0), FileMode.Open)
-            _FileName = arrFiles(0)
-            _Memory = MemHelper.LoadMemoryFile(stream, arrFiles(0))
-            stream.Close()
-            _RecentFiles.Add(_FileName)
-            _RecentFiles.BuildMenu(mnuRecentFiles, AddressOf mnuRFHandler)
-            UpdateDisplay()
+            ' Only the first dropped file is loaded. A file that can't be read is refused as File
+            ' Open refuses it, and the open file stays.
+            Try
+                Using stream As FileStream = New FileStream(arrFiles(0), FileMode.Open)
+                    _Memory = MemHelper.LoadMemoryFile(stream, arrFiles(0))
+                End Using
+                _FileName = arrFiles(0)
+                _RecentFiles.Add(_FileName)
+                _RecentFiles.BuildMenu(mnuRecentFiles, AddressOf mnuRFHandler)
+                UpdateDisplay()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, CampEdit.Errors._Error)
+            End Try
         End If
     End Sub 'DragDrop
 

@@ -94,7 +94,10 @@ Public Class FilesTests
                End Sub)
     End Sub
 
-    ''' <summary>A file dropped on the window is taken (copy) and opened.</summary>
+    ''' <summary>
+    ''' A file dropped on the window is taken (copy) and opened; one that can't be read gives the
+    ''' error, and the open file stays.
+    ''' </summary>
     <Fact>
     Public Sub DroppedFileIsOpened()
         UI.Run(Sub()
@@ -106,6 +109,14 @@ Public Class FilesTests
                        Assert.Equal(DragDropEffects.Copy, drop.Effect)
                        UI.Invoke(f, "frmMain_DragDrop", f, drop)
                        Assert.Equal(name, f.sbpFilename.Text)
+                       Assert.Equal(Names, Models(f))
+
+                       UI.Messages.Clear()
+                       Dim bad As String = TempFile(".rom", "1", "2", "3", "4", "5", "256")
+                       UI.Invoke(f, "frmMain_DragDrop", f, New DragEventArgs(New DataObject(DataFormats.FileDrop, {bad}), 0, 10, 10, DragDropEffects.All, DragDropEffects.None))
+                       Dim overflow As String = Assert.Throws(Of OverflowException)(Function() Byte.Parse("256")).Message
+                       Assert.Equal({Errors._Error & ": " & overflow}, UI.Messages)
+                       Assert.Equal(name, UI.Field(f, "_FileName"))
                        Assert.Equal(Names, Models(f))
                    Finally
                        CloseMain(f)
