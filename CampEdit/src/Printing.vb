@@ -884,10 +884,11 @@ Module Printing
                                                 e.Graphics.DrawImage(gr.Image, graphSize + e.MarginBounds.Left, ypos, graphSize, graphSize)
                                                 e.Graphics.DrawString(Words.PitchCurve, labelFont, Brushes.Black, graphSize + e.MarginBounds.Left + 28, ypos + 5, New StringFormat)
                                             End If
-                                            ' LineCount advances by the graph height in rows plus
-                                            ' one, whether or not the graphs were drawn on this
-                                            ' page.
-                                            LineCount += CInt((graphSize / labelFont.GetHeight(e.Graphics))) + 1
+                                            ' LineCount advances by the full graph height (half the
+                                            ' margin width) in rows plus one, whether or not the
+                                            ' graphs were drawn or shrunk on this page, so every
+                                            ' page gives the later rows the same indices.
+                                            LineCount += CInt((((e.MarginBounds.Right - e.MarginBounds.Left) / 2) / labelFont.GetHeight(e.Graphics))) + 1
                                         End If
                                         For i As Integer = 0 To 3
                                             ClearValues(Columns, True)

@@ -70,7 +70,7 @@ Public Class PrintingTests
     ''' </summary>
     <Fact>
     Public Sub PrintDrawsEveryModelPageAfterPageOrTheChosenOne()
-        Dim whole, chosen As List(Of Page)
+        Dim whole, chosen, portrait As List(Of Page)
         Key.SetValue("Landscape", "True")
         Key.SetValue("PrintGraphs", "True")
         UI.Messages.Clear()
@@ -79,6 +79,8 @@ Public Class PrintingTests
                    whole = Print(f)
                    f.cbMemories.SelectedIndex = 4
                    chosen = Print(f)
+                   Key.SetValue("Landscape", "False")
+                   portrait = Print(f)
                    f.Dispose()
                End Sub)
         Assert.Empty(UI.Messages)
@@ -90,7 +92,17 @@ Public Class PrintingTests
         Assert.True(fifth.Count > 1, "the model goes on over pages")
         Assert.Equal(fifth.Select(Function(p) p.Picture), chosen.Select(Function(p) p.Picture))
         Assert.True(chosen.Last.Complete)
+        ' In portrait the heli's curve graphs are shrunk to fit the foot of its first page; its
+        ' next page still starts its table at the top, as in landscape.
+        Assert.Equal(TableTop(chosen(1).Picture), TableTop(portrait(1).Picture))
     End Sub
+
+    ''' <summary>The height of the first line drawn across the page, where its table starts.</summary>
+    Private Shared Function TableTop(ByVal Picture() As Byte) As Integer
+        Using bmp As New Drawing.Bitmap(New MemoryStream(Picture))
+            Return Enumerable.Range(0, bmp.Height).First(Function(y) Enumerable.Range(0, bmp.Width \ 4).Count(Function(x) bmp.GetPixel(x * 4, y).GetBrightness < 0.3) > bmp.Width \ 5)
+        End Using
+    End Function
 
     ''' <summary>
     ''' The settings Options keeps reach the page: the margins (GetMargins), portrait or landscape,
