@@ -707,7 +707,7 @@ Module Printing
                                         If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, Words.ThrottleDelay, Columns) Then GoTo PrintFooter
                                     Case "h"
                                         For IU As Integer = 0 To 3
-                                            If IU <> 2 And mm.btH_ThrottleNeedlePoint2 = -1 Then
+                                            If IU <> 2 Or mm.btH_ThrottleNeedlePoint2 > -1 Then
                                                 ClearValues(Columns, True)
                                                 'H's Needle Mix	ENA	Normal/2	N	Point 1:	0.0	Point 2:	0.0	Point 3:	46.9	Point 4:	100.0	Point 5:	-60.9	Point 6:	-60.9	
                                                 'Needle Accel	N 		 	 	 	 	 
@@ -1475,7 +1475,7 @@ Module Printing
                                                     Columns(8) = mm.GetTextForSwitchValue(mm.G2_StartOffsetControl, clsMemoryBase.SwitchTypes.Vr)
                                                     If Not PrintBoxedText(e, ypos, labelFont, labelFontBold, objBrush, "", Columns) Then GoTo PrintFooter
                                                 End If
-                                                If mm.btG1_SpeedOffsetEnable > -1 Then
+                                                If mm.btG2_SpeedOffsetEnable > -1 Then
                                                     ClearValues(Columns, True)
                                                     Columns(0) = ""
                                                     Columns(1) = String.Concat(Words.Aileron, "1")
