@@ -276,31 +276,33 @@ Public Class tabGliderType1
             ModelMemory.G1_ButterflyElevatorDelay = CByte(G1Butterfly.nudGliderBFEleDelay.Value)
             ModelMemory.G1_ButterflyPreset = CByte(G1Butterfly.nudGliderBFPreset.Value)
             'Save the start offset
-            ModelMemory.G1_StartOffsetEnable = G1StartOffset.chkEnable.Checked
-            ' The start offset is written whether or not its panel was enabled during filling.
-            ' When it was disabled, the controls' current values are stored as they are.
-            ModelMemory.G1_StartOffsetAileron1 = CShort(G1StartOffset.NudAileron1.Value)
-            ModelMemory.G1_StartOffsetElevator = CShort(G1StartOffset.nudElevator.Value)
-            ModelMemory.G1_StartOffsetFlap2 = CShort(G1StartOffset.nudFlap2.Value)
-            ' Flap1 and Aileron2 are stored only for model type 2, the only type for which
-            ' FillData loads them.
-            If (ModelMemory.ModelTypeValue = 2) Then
-                ModelMemory.G1_StartOffsetFlap1 = CShort(G1StartOffset.nudFlap1.Value)
-                ModelMemory.G1_StartOffsetAileron2 = CShort(G1StartOffset.NudAileron2.Value)
+            If (ModelMemory.btG1_StartOffsetEnable > -1) And (ModelMemory.ModelTypeValue < 3) Then
+                ModelMemory.G1_StartOffsetEnable = G1StartOffset.chkEnable.Checked
+                ModelMemory.G1_StartOffsetAileron1 = CShort(G1StartOffset.NudAileron1.Value)
+                ModelMemory.G1_StartOffsetElevator = CShort(G1StartOffset.nudElevator.Value)
+                ModelMemory.G1_StartOffsetFlap2 = CShort(G1StartOffset.nudFlap2.Value)
+                ' Flap1 and Aileron2 are stored only for model type 2, the only type for which
+                ' FillData loads them.
+                If (ModelMemory.ModelTypeValue = 2) Then
+                    ModelMemory.G1_StartOffsetFlap1 = CShort(G1StartOffset.nudFlap1.Value)
+                    ModelMemory.G1_StartOffsetAileron2 = CShort(G1StartOffset.NudAileron2.Value)
+                End If
+                ' SelectedItem is passed as it stands and is Nothing when no entry is selected. No
+                ' switch position is passed for this control.
+                ModelMemory.G1_StartOffsetControl = ModelMemory.GetSwitchValue(G1StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
             End If
-            ' SelectedItem is passed as it stands and is Nothing when no entry is selected. No
-            ' switch position is passed for this control.
-            ModelMemory.G1_StartOffsetControl = ModelMemory.GetSwitchValue(G1StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
             'Save speed offset
-            ModelMemory.G1_SpeedOffsetEnable = G1SpeedOffset.chkEnable.Checked
-            ModelMemory.G1_SpeedOffsetAileron1 = CShort(G1SpeedOffset.NudAileron1.Value)
-            ModelMemory.G1_SpeedOffsetElevator = CShort(G1SpeedOffset.nudElevator.Value)
-            ModelMemory.G1_SpeedOffsetFlap2 = CShort(G1SpeedOffset.nudFlap2.Value)
-            If (ModelMemory.ModelTypeValue = 2) Then
-                ModelMemory.G1_SpeedOffsetFlap1 = CShort(G1SpeedOffset.nudFlap1.Value)
-                ModelMemory.G1_SpeedOffsetAileron2 = CShort(G1SpeedOffset.NudAileron2.Value)
+            If (ModelMemory.btG1_SpeedOffsetEnable > -1) And (ModelMemory.ModelTypeValue < 3) Then
+                ModelMemory.G1_SpeedOffsetEnable = G1SpeedOffset.chkEnable.Checked
+                ModelMemory.G1_SpeedOffsetAileron1 = CShort(G1SpeedOffset.NudAileron1.Value)
+                ModelMemory.G1_SpeedOffsetElevator = CShort(G1SpeedOffset.nudElevator.Value)
+                ModelMemory.G1_SpeedOffsetFlap2 = CShort(G1SpeedOffset.nudFlap2.Value)
+                If (ModelMemory.ModelTypeValue = 2) Then
+                    ModelMemory.G1_SpeedOffsetFlap1 = CShort(G1SpeedOffset.nudFlap1.Value)
+                    ModelMemory.G1_SpeedOffsetAileron2 = CShort(G1SpeedOffset.NudAileron2.Value)
+                End If
+                ModelMemory.G1_SpeedOffsetControl = ModelMemory.GetSwitchValue(G1SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
             End If
-            ModelMemory.G1_SpeedOffsetControl = ModelMemory.GetSwitchValue(G1SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr, False)
 
             Return ModelMemory
         Catch ex As Exception

@@ -344,33 +344,37 @@ Public Class tabGliderType2
             ModelMemory.G2_ButterflyPreset = CType(G2Butterfly.nudGliderBFPreset.Value, Byte)
 
             'Start Offset
-            ModelMemory.G2_StartOffsetEnable = G2StartOffset.chkEnable.Checked
-            ModelMemory.G2_StartOffsetAileron1 = CType(G2StartOffset.NudAileron1.Value, Int16)
-            ModelMemory.G2_StartOffsetElevator = CType(G2StartOffset.nudElevator.Value, Int16)
-            ModelMemory.G2_StartOffsetFlap2 = CType(G2StartOffset.nudFlap2.Value, Int16)
+            If ModelMemory.btG2_StartOffsetEnable > -1 And ModelMemory.ModelTypeValue < 3 Then
+                ModelMemory.G2_StartOffsetEnable = G2StartOffset.chkEnable.Checked
+                ModelMemory.G2_StartOffsetAileron1 = CType(G2StartOffset.NudAileron1.Value, Int16)
+                ModelMemory.G2_StartOffsetElevator = CType(G2StartOffset.nudElevator.Value, Int16)
+                ModelMemory.G2_StartOffsetFlap2 = CType(G2StartOffset.nudFlap2.Value, Int16)
 
-            ' Flap1 and Aileron2 are stored only for model type 2. This matches FillData, which
-            ' disables those two controls for every other type.
-            If ModelMemory.ModelTypeValue = 2 Then
-                ModelMemory.G2_StartOffsetFlap1 = CType(G2StartOffset.nudFlap1.Value, Int16)
-                ModelMemory.G2_StartOffsetAileron2 = CType(G2StartOffset.NudAileron2.Value, Int16)
+                ' Flap1 and Aileron2 are stored only for model type 2. This matches FillData, which
+                ' disables those two controls for every other type.
+                If ModelMemory.ModelTypeValue = 2 Then
+                    ModelMemory.G2_StartOffsetFlap1 = CType(G2StartOffset.nudFlap1.Value, Int16)
+                    ModelMemory.G2_StartOffsetAileron2 = CType(G2StartOffset.NudAileron2.Value, Int16)
+                End If
+
+                ' A proportional control has no position, so Nothing is passed for it. SelectedItem is
+                ' Nothing when the combo has no selection.
+                ModelMemory.G2_StartOffsetControl = ModelMemory.GetSwitchValue(G2StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr)
             End If
-
-            ' A proportional control has no position, so Nothing is passed for it. SelectedItem is
-            ' Nothing when the combo has no selection.
-            ModelMemory.G2_StartOffsetControl = ModelMemory.GetSwitchValue(G2StartOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr)
 
 
             'Speed Offset
-            ModelMemory.G2_SpeedOffsetEnable = G2SpeedOffset.chkEnable.Checked
-            ModelMemory.G2_SpeedOffsetAileron1 = CType(G2SpeedOffset.NudAileron1.Value, Int16)
-            ModelMemory.G2_SpeedOffsetElevator = CType(G2SpeedOffset.nudElevator.Value, Int16)
-            ModelMemory.G2_SpeedOffsetFlap2 = CType(G2SpeedOffset.nudFlap2.Value, Int16)
-            If ModelMemory.ModelTypeValue = 2 Then
-                ModelMemory.G2_SpeedOffsetFlap1 = CType(G2SpeedOffset.nudFlap1.Value, Int16)
-                ModelMemory.G2_SpeedOffsetAileron2 = CType(G2SpeedOffset.NudAileron2.Value, Int16)
+            If ModelMemory.btG2_SpeedOffsetEnable > -1 And ModelMemory.ModelTypeValue < 3 Then
+                ModelMemory.G2_SpeedOffsetEnable = G2SpeedOffset.chkEnable.Checked
+                ModelMemory.G2_SpeedOffsetAileron1 = CType(G2SpeedOffset.NudAileron1.Value, Int16)
+                ModelMemory.G2_SpeedOffsetElevator = CType(G2SpeedOffset.nudElevator.Value, Int16)
+                ModelMemory.G2_SpeedOffsetFlap2 = CType(G2SpeedOffset.nudFlap2.Value, Int16)
+                If ModelMemory.ModelTypeValue = 2 Then
+                    ModelMemory.G2_SpeedOffsetFlap1 = CType(G2SpeedOffset.nudFlap1.Value, Int16)
+                    ModelMemory.G2_SpeedOffsetAileron2 = CType(G2SpeedOffset.NudAileron2.Value, Int16)
+                End If
+                ModelMemory.G2_SpeedOffsetControl = ModelMemory.GetSwitchValue(G2SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr)
             End If
-            ModelMemory.G2_SpeedOffsetControl = ModelMemory.GetSwitchValue(G2SpeedOffset.cboVR.SelectedItem, Nothing, clsMemoryBase.SwitchTypes.Vr)
 
             'Aileron to Flap
             If ModelMemory.btG2_AilToFlapEnable > -1 Then
