@@ -862,6 +862,9 @@ Module Printing
                                             ' each half the margin width. Both are shrunk to the
                                             ' height left on the page.
                                             Dim graphSize As Single = CType(((e.MarginBounds.Right - e.MarginBounds.Left) / 2), Single)
+                                            ' The rows they take are counted from the full size,
+                                            ' so every page gives the later rows the same indices.
+                                            Dim graphRows As Integer = CInt((graphSize / labelFont.GetHeight(e.Graphics))) + 1
                                             graphSize = Math.Min(graphSize, e.MarginBounds.Bottom - ypos)
                                             ' The graphs are drawn only on the page where this row
                                             ' is due or later. On a page that skips it, LineCount
@@ -884,11 +887,9 @@ Module Printing
                                                 e.Graphics.DrawImage(gr.Image, graphSize + e.MarginBounds.Left, ypos, graphSize, graphSize)
                                                 e.Graphics.DrawString(Words.PitchCurve, labelFont, Brushes.Black, graphSize + e.MarginBounds.Left + 28, ypos + 5, New StringFormat)
                                             End If
-                                            ' LineCount advances by the full graph height (half the
-                                            ' margin width) in rows plus one, whether or not the
-                                            ' graphs were drawn or shrunk on this page, so every
-                                            ' page gives the later rows the same indices.
-                                            LineCount += CInt((((e.MarginBounds.Right - e.MarginBounds.Left) / 2) / labelFont.GetHeight(e.Graphics))) + 1
+                                            ' LineCount advances by those rows whether or not the
+                                            ' graphs were drawn or shrunk on this page.
+                                            LineCount += graphRows
                                         End If
                                         For i As Integer = 0 To 3
                                             ClearValues(Columns, True)
